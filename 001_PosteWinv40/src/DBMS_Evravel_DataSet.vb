@@ -1,0 +1,6 @@
+Partial Class DBMS_Evravel_DataSet
+    Partial Public Class AisladoresDataTable
+    End Class
+
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class DSInformeApoyo
+End Class

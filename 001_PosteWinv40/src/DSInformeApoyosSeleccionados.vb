@@ -1,0 +1,6 @@
+Partial Class DSInformeApoyosSeleccionados
+    Partial Class DTApoyosSeleccionadosDataTable
+
+    End Class
+
+End Class

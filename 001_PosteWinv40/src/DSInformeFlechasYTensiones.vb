@@ -1,0 +1,2 @@
+Partial Class DSInformeFlechasYTensiones
+End Class

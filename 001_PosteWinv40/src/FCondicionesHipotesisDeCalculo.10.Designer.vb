@@ -1,0 +1,55 @@
+Partial Class FCondicionesHipotesisDeCalculo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ListaImagenes As System.Windows.Forms.ImageList
+    Friend WithEvents BAceptar As System.Windows.Forms.Button
+    Friend WithEvents BCancelar As System.Windows.Forms.Button
+    Friend WithEvents PanelContenido As System.Windows.Forms.Panel
+    Friend WithEvents TaBZonas As System.Windows.Forms.TabControl
+    Friend WithEvents TabZonaA As System.Windows.Forms.TabPage
+    Friend WithEvents TabZonaB As System.Windows.Forms.TabPage
+    Friend WithEvents TabZonaC As System.Windows.Forms.TabPage
+    Friend WithEvents TabZonaU As System.Windows.Forms.TabPage
+    Friend WithEvents GBFinDeLineaZonaA As System.Windows.Forms.GroupBox
+    Friend WithEvents GBZAFLH4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZAFLH4Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZAFLH4Cond As System.Windows.Forms.Label
+    Friend WithEvents LZAFLH4HT As System.Windows.Forms.Label
+    Friend WithEvents TBZAFLH4HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZAFLH4V As System.Windows.Forms.Label
+    Friend WithEvents LZAFLH4H As System.Windows.Forms.Label
+    Friend WithEvents LZAFLH4T As System.Windows.Forms.Label
+    Friend WithEvents TBZAFLH4V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAFLH4H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAFLH4T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZAFLH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZAFLH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZAFLH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZAFLH3Cond As System.Windows.Forms.Label
+    Friend WithEvents LZAFLH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZAFLH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZAFLH3V As System.Windows.Forms.Label
+    Friend WithEvents LZAFLH3H As System.Windows.Forms.Label
+    Friend WithEvents LZAFLH3T As System.Windows.Forms.Label
+    Friend WithEvents TBZAFLH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAFLH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAFLH3T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZAFLH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZAFLH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZAFLH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZAFLH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LZAFLH2H As System.Windows.Forms.Label
+    Friend WithEvents LZAFLH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZAFLH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAFLH2V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAFLH2H As System.Windows.Forms.TextBox
+    Friend WithEvents GBZAFLH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZAFLH1V As System.Windows.Forms.Label
+    Friend WithEvents LZAFLH1H As System.Windows.Forms.Label
+    Friend WithEvents LZAFLH1T As System.Windows.Forms.Label
+    Friend WithEvents TBZAFLH1V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAFLH1H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAFLH1T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZAFLH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBAnclajeZonaA As System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class FCondicionesHipotesisDeCalculo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GBZAANH4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZAANH4Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZAANH4Cond As System.Windows.Forms.Label
+    Friend WithEvents LZAANH4HT As System.Windows.Forms.Label
+    Friend WithEvents TBZAANH4HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZAANH4V As System.Windows.Forms.Label
+    Friend WithEvents LZAANH4H As System.Windows.Forms.Label
+    Friend WithEvents LZAANH4T As System.Windows.Forms.Label
+    Friend WithEvents TBZAANH4V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAANH4H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAANH4T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZAANH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZAANH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZAANH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZAANH3Cond As System.Windows.Forms.Label
+    Friend WithEvents LZAANH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZAANH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZAANH3V As System.Windows.Forms.Label
+    Friend WithEvents LZAANH3H As System.Windows.Forms.Label
+    Friend WithEvents LZAANH3T As System.Windows.Forms.Label
+    Friend WithEvents TBZAANH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAANH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAANH3T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZAANH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZAANH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZAANH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZAANH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LZAANH2H As System.Windows.Forms.Label
+    Friend WithEvents LZAANH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZAANH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAANH2V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAANH2H As System.Windows.Forms.TextBox
+    Friend WithEvents GBZAANH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZAANH1V As System.Windows.Forms.Label
+    Friend WithEvents LZAANH1H As System.Windows.Forms.Label
+    Friend WithEvents LZAANH1T As System.Windows.Forms.Label
+    Friend WithEvents TBZAANH1V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAANH1H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAANH1T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZAANH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBAmarreZonaA As System.Windows.Forms.GroupBox
+    Friend WithEvents GBZAAMH4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZAAMH4Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZAAMH4Cond As System.Windows.Forms.Label
+    Friend WithEvents LZAAMH4HT As System.Windows.Forms.Label
+    Friend WithEvents TBZAAMH4HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZAAMH4V As System.Windows.Forms.Label
+    Friend WithEvents LZAAMH4H As System.Windows.Forms.Label
+    Friend WithEvents LZAAMH4T As System.Windows.Forms.Label
+    Friend WithEvents TBZAAMH4V As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class FCondicionesHipotesisDeCalculo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TBZAAMH4H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAAMH4T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZAAMH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZAAMH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZAAMH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZAAMH3Cond As System.Windows.Forms.Label
+    Friend WithEvents LZAAMH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZAAMH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZAAMH3V As System.Windows.Forms.Label
+    Friend WithEvents LZAAMH3H As System.Windows.Forms.Label
+    Friend WithEvents LZAAMH3T As System.Windows.Forms.Label
+    Friend WithEvents TBZAAMH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAAMH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAAMH3T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZAAMH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZAAMH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZAAMH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZAAMH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LZAAMH2H As System.Windows.Forms.Label
+    Friend WithEvents LZAAMH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZAAMH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAAMH2V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAAMH2H As System.Windows.Forms.TextBox
+    Friend WithEvents GBZAAMH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZAAMH1V As System.Windows.Forms.Label
+    Friend WithEvents LZAAMH1H As System.Windows.Forms.Label
+    Friend WithEvents LZAAMH1T As System.Windows.Forms.Label
+    Friend WithEvents TBZAAMH1V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAAMH1H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZAAMH1T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZAAMH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBSuspensiónZonaA As System.Windows.Forms.GroupBox
+    Friend WithEvents GBZASH4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZASH4Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZASH4Cond As System.Windows.Forms.Label
+    Friend WithEvents LZASH4HT As System.Windows.Forms.Label
+    Friend WithEvents TBZASH4HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZASH4V As System.Windows.Forms.Label
+    Friend WithEvents LZASH4H As System.Windows.Forms.Label
+    Friend WithEvents LZASH4T As System.Windows.Forms.Label
+    Friend WithEvents TBZASH4V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZASH4H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZASH4T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZASH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZASH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZASH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZASH3Cond As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class FCondicionesHipotesisDeCalculo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LZASH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZASH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZASH3V As System.Windows.Forms.Label
+    Friend WithEvents LZASH3H As System.Windows.Forms.Label
+    Friend WithEvents LZASH3T As System.Windows.Forms.Label
+    Friend WithEvents TBZASH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZASH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZASH3T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZASH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZASH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZASH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZASH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LZASH2H As System.Windows.Forms.Label
+    Friend WithEvents LZASH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZASH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZASH2V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZASH2H As System.Windows.Forms.TextBox
+    Friend WithEvents GBZASH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZASH1V As System.Windows.Forms.Label
+    Friend WithEvents LZASH1H As System.Windows.Forms.Label
+    Friend WithEvents LZASH1T As System.Windows.Forms.Label
+    Friend WithEvents TBZASH1V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZASH1H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZASH1T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZASH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBFinDeLineaZonaB As System.Windows.Forms.GroupBox
+    Friend WithEvents GBZBFLH4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZBFLH4Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZBFLH4Cond As System.Windows.Forms.Label
+    Friend WithEvents LZBFLH4HT As System.Windows.Forms.Label
+    Friend WithEvents TBZBFLH4HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZBFLH4V As System.Windows.Forms.Label
+    Friend WithEvents LZBFLH4H As System.Windows.Forms.Label
+    Friend WithEvents LZBFLH4T As System.Windows.Forms.Label
+    Friend WithEvents TBZBFLH4V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBFLH4H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBFLH4T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZBFLH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZBFLH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZBFLH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZBFLH3Cond As System.Windows.Forms.Label
+    Friend WithEvents LZBFLH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZBFLH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZBFLH3V As System.Windows.Forms.Label
+    Friend WithEvents LZBFLH3H As System.Windows.Forms.Label
+    Friend WithEvents LZBFLH3T As System.Windows.Forms.Label
+    Friend WithEvents TBZBFLH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBFLH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBFLH3T As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class FCondicionesHipotesisDeCalculo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CBZBFLH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZBFLH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZBFLH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZBFLH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LZBFLH2H As System.Windows.Forms.Label
+    Friend WithEvents LZBFLH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZBFLH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBFLH2V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBFLH2H As System.Windows.Forms.TextBox
+    Friend WithEvents GBZBFLH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZBFLH1V As System.Windows.Forms.Label
+    Friend WithEvents LZBFLH1H As System.Windows.Forms.Label
+    Friend WithEvents LZBFLH1T As System.Windows.Forms.Label
+    Friend WithEvents TBZBFLH1V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBFLH1H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBFLH1T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZBFLH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBAnclajeZonaB As System.Windows.Forms.GroupBox
+    Friend WithEvents GBZBANH4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZBANH4Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZBANH4Cond As System.Windows.Forms.Label
+    Friend WithEvents LZBANH4HT As System.Windows.Forms.Label
+    Friend WithEvents TBZBANH4HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZBANH4V As System.Windows.Forms.Label
+    Friend WithEvents LZBANH4H As System.Windows.Forms.Label
+    Friend WithEvents LZBANH4T As System.Windows.Forms.Label
+    Friend WithEvents TBZBANH4V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBANH4H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBANH4T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZBANH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZBANH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZBANH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZBANH3Cond As System.Windows.Forms.Label
+    Friend WithEvents LZBANH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZBANH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZBANH3V As System.Windows.Forms.Label
+    Friend WithEvents LZBANH3H As System.Windows.Forms.Label
+    Friend WithEvents LZBANH3T As System.Windows.Forms.Label
+    Friend WithEvents TBZBANH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBANH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBANH3T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZBANH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZBANH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZBANH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZBANH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LZBANH2H As System.Windows.Forms.Label
+    Friend WithEvents LZBANH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZBANH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZBANH2V As System.Windows.Forms.TextBox
+End Class

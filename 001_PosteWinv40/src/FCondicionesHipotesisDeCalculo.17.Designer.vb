@@ -1,0 +1,52 @@
+Partial Class FCondicionesHipotesisDeCalculo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LZCFLH4V As System.Windows.Forms.Label
+    Friend WithEvents LZCFLH4H As System.Windows.Forms.Label
+    Friend WithEvents LZCFLH4T As System.Windows.Forms.Label
+    Friend WithEvents TBZCFLH4V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCFLH4H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCFLH4T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZCFLH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZCFLH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZCFLH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZCFLH3Cond As System.Windows.Forms.Label
+    Friend WithEvents LZCFLH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZCFLH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZCFLH3V As System.Windows.Forms.Label
+    Friend WithEvents LZCFLH3H As System.Windows.Forms.Label
+    Friend WithEvents LZCFLH3T As System.Windows.Forms.Label
+    Friend WithEvents TBZCFLH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCFLH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCFLH3T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZCFLH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZCFLH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZCFLH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZCFLH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LZCFLH2H As System.Windows.Forms.Label
+    Friend WithEvents LZCFLH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZCFLH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCFLH2V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCFLH2H As System.Windows.Forms.TextBox
+    Friend WithEvents GBZCFLH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZCFLH1V As System.Windows.Forms.Label
+    Friend WithEvents LZCFLH1H As System.Windows.Forms.Label
+    Friend WithEvents LZCFLH1T As System.Windows.Forms.Label
+    Friend WithEvents TBZCFLH1V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCFLH1H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCFLH1T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZCFLH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBAnclajeZonaC As GroupBox
+    Friend WithEvents GBZCANH4 As GroupBox
+    Friend WithEvents TBZCANH4Cond As TextBox
+    Friend WithEvents LZCANH4Cond As Label
+    Friend WithEvents LZCANH4HT As Label
+    Friend WithEvents TBZCANH4HT As TextBox
+    Friend WithEvents LZCANH4V As Label
+    Friend WithEvents LZCANH4H As Label
+    Friend WithEvents LZCANH4T As Label
+    Friend WithEvents TBZCANH4V As TextBox
+    Friend WithEvents TBZCANH4H As TextBox
+    Friend WithEvents TBZCANH4T As TextBox
+    Friend WithEvents CBZCANH4 As CheckBox
+End Class

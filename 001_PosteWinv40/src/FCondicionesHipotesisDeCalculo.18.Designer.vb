@@ -1,0 +1,53 @@
+Partial Class FCondicionesHipotesisDeCalculo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GBZCANH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZCANH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZCANH3Cond As System.Windows.Forms.Label
+    Friend WithEvents LZCANH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZCANH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZCANH3V As System.Windows.Forms.Label
+    Friend WithEvents LZCANH3H As System.Windows.Forms.Label
+    Friend WithEvents LZCANH3T As System.Windows.Forms.Label
+    Friend WithEvents TBZCANH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCANH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCANH3T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZCANH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZCANH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZCANH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZCANH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LZCANH2H As System.Windows.Forms.Label
+    Friend WithEvents LZCANH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZCANH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCANH2V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCANH2H As System.Windows.Forms.TextBox
+    Friend WithEvents GBZCANH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZCANH1V As System.Windows.Forms.Label
+    Friend WithEvents LZCANH1H As System.Windows.Forms.Label
+    Friend WithEvents LZCANH1T As System.Windows.Forms.Label
+    Friend WithEvents TBZCANH1V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCANH1H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCANH1T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZCANH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBAmarreZonaC As System.Windows.Forms.GroupBox
+    Friend WithEvents GBZCAMH4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZCAMH4Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZCAMH4Cond As System.Windows.Forms.Label
+    Friend WithEvents LZCAMH4HT As System.Windows.Forms.Label
+    Friend WithEvents TBZCAMH4HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZCAMH4V As System.Windows.Forms.Label
+    Friend WithEvents LZCAMH4H As System.Windows.Forms.Label
+    Friend WithEvents LZCAMH4T As System.Windows.Forms.Label
+    Friend WithEvents TBZCAMH4V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCAMH4H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCAMH4T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZCAMH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZCAMH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZCAMH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZCAMH3Cond As System.Windows.Forms.Label
+    Friend WithEvents LZCAMH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZCAMH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZCAMH3V As System.Windows.Forms.Label
+    Friend WithEvents LZCAMH3H As System.Windows.Forms.Label
+    Friend WithEvents LZCAMH3T As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,52 @@
+Partial Class FCondicionesHipotesisDeCalculo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TBZCAMH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCAMH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCAMH3T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZCAMH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZCAMH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZCAMH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZCAMH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LZCAMH2H As System.Windows.Forms.Label
+    Friend WithEvents LZCAMH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZCAMH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCAMH2V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCAMH2H As System.Windows.Forms.TextBox
+    Friend WithEvents GBZCAMH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZCAMH1V As System.Windows.Forms.Label
+    Friend WithEvents LZCAMH1H As System.Windows.Forms.Label
+    Friend WithEvents LZCAMH1T As System.Windows.Forms.Label
+    Friend WithEvents TBZCAMH1V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCAMH1H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCAMH1T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZCAMH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBSuspensionZonaC As System.Windows.Forms.GroupBox
+    Friend WithEvents GBZCSH4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZCSH4Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZCSH4Cond As System.Windows.Forms.Label
+    Friend WithEvents LZCSH4HT As System.Windows.Forms.Label
+    Friend WithEvents TBZCSH4HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZCSH4V As System.Windows.Forms.Label
+    Friend WithEvents LZCSH4H As System.Windows.Forms.Label
+    Friend WithEvents LZCSH4T As System.Windows.Forms.Label
+    Friend WithEvents TBZCSH4V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCSH4H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCSH4T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZCSH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZCSH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZCSH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZCSH3Cond As System.Windows.Forms.Label
+    Friend WithEvents LZCSH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZCSH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZCSH3V As System.Windows.Forms.Label
+    Friend WithEvents LZCSH3H As System.Windows.Forms.Label
+    Friend WithEvents LZCSH3T As System.Windows.Forms.Label
+    Friend WithEvents TBZCSH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCSH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCSH3T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZCSH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZCSH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZCSH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZCSH2 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class FCondicionesHipotesisDeCalculo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LZCSH2H As System.Windows.Forms.Label
+    Friend WithEvents LZCSH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZCSH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCSH2V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCSH2H As System.Windows.Forms.TextBox
+    Friend WithEvents GBZCSH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZCSH1V As System.Windows.Forms.Label
+    Friend WithEvents LZCSH1H As System.Windows.Forms.Label
+    Friend WithEvents LZCSH1T As System.Windows.Forms.Label
+    Friend WithEvents TBZCSH1V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCSH1H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZCSH1T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZCSH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBFinDeLineaZonaU As System.Windows.Forms.GroupBox
+    Friend WithEvents GBZUFLH4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZUFLH4Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZUFLH4Cond As System.Windows.Forms.Label
+    Friend WithEvents LZUFLH4HT As System.Windows.Forms.Label
+    Friend WithEvents TBZUFLH4HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZUFLH4V As System.Windows.Forms.Label
+    Friend WithEvents LZUFLH4H As System.Windows.Forms.Label
+    Friend WithEvents Label213 As System.Windows.Forms.Label
+    Friend WithEvents TBZUFLH4V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUFLH4H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUFLH4T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZUFLH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZUFLH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZUFLH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZUFLH3Cond As System.Windows.Forms.Label
+    Friend WithEvents LZUFLH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZUFLH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZUFLH3V As System.Windows.Forms.Label
+    Friend WithEvents LZUFLH3H As System.Windows.Forms.Label
+    Friend WithEvents LZUFLH3T As System.Windows.Forms.Label
+    Friend WithEvents TBZUFLH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUFLH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUFLH3T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZUFLH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZUFLH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZUFLH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZUFLH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LZUFLH2H As System.Windows.Forms.Label
+    Friend WithEvents LZUFLH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZUFLH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUFLH2V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUFLH2H As System.Windows.Forms.TextBox
+    Friend WithEvents GBZUFLH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZUFLH1V As System.Windows.Forms.Label
+    Friend WithEvents LZUFLH1H As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,52 @@
+Partial Class FCondicionesHipotesisDeCalculo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LZUFLH1T As System.Windows.Forms.Label
+    Friend WithEvents TBZUFLH1V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUFLH1H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUFLH1T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZUFLH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBAnclajeZonaU As System.Windows.Forms.GroupBox
+    Friend WithEvents GBZUANH4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZUANH4Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZUANH4Cond As System.Windows.Forms.Label
+    Friend WithEvents LZUANH4HT As System.Windows.Forms.Label
+    Friend WithEvents TBZUANH4HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZUANH4V As System.Windows.Forms.Label
+    Friend WithEvents LZUANH4H As System.Windows.Forms.Label
+    Friend WithEvents LZUANH4T As System.Windows.Forms.Label
+    Friend WithEvents TBZUANH4V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUANH4H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUANH4T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZUANH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZUANH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZUANH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZUANH3Cond As System.Windows.Forms.Label
+    Friend WithEvents LZUANH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZUANH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZUANH3V As System.Windows.Forms.Label
+    Friend WithEvents LZUANH3H As System.Windows.Forms.Label
+    Friend WithEvents LZUANH3T As System.Windows.Forms.Label
+    Friend WithEvents TBZUANH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUANH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUANH3T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZUANH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZUANH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZUANH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZUANH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LZUANH2H As System.Windows.Forms.Label
+    Friend WithEvents LZUANH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZUANH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUANH2V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUANH2H As System.Windows.Forms.TextBox
+    Friend WithEvents GBZUANH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZUANH1V As System.Windows.Forms.Label
+    Friend WithEvents LZUANH1H As System.Windows.Forms.Label
+    Friend WithEvents LZUANH1T As System.Windows.Forms.Label
+    Friend WithEvents TBZUANH1V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUANH1H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUANH1T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZUANH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBAmarreZonaU As System.Windows.Forms.GroupBox
+    Friend WithEvents GBZUAMH4 As System.Windows.Forms.GroupBox
+End Class

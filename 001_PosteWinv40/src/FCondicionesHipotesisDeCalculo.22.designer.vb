@@ -1,0 +1,52 @@
+Partial Class FCondicionesHipotesisDeCalculo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TBZUAMH4Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZUAMH4Cond As System.Windows.Forms.Label
+    Friend WithEvents LZUAMH4HT As System.Windows.Forms.Label
+    Friend WithEvents TBZUAMH4HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZUAMH4V As System.Windows.Forms.Label
+    Friend WithEvents LZUAMH4H As System.Windows.Forms.Label
+    Friend WithEvents LZUAMH4T As System.Windows.Forms.Label
+    Friend WithEvents TBZUAMH4V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUAMH4H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUAMH4T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZUAMH4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZUAMH3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZUAMH3Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZUAMH3Cond As System.Windows.Forms.Label
+    Friend WithEvents LZUAMH3HT As System.Windows.Forms.Label
+    Friend WithEvents TBZUAMH3HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZUAMH3V As System.Windows.Forms.Label
+    Friend WithEvents LZUAMH3H As System.Windows.Forms.Label
+    Friend WithEvents LZUAMH3T As System.Windows.Forms.Label
+    Friend WithEvents TBZUAMH3V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUAMH3H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUAMH3T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZUAMH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBZUAMH2 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZUAMH2V As System.Windows.Forms.Label
+    Friend WithEvents CBZUAMH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents LZUAMH2H As System.Windows.Forms.Label
+    Friend WithEvents LZUAMH2T As System.Windows.Forms.Label
+    Friend WithEvents TBZUAMH2T As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUAMH2V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUAMH2H As System.Windows.Forms.TextBox
+    Friend WithEvents GBZUAMH1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LZUAMH1V As System.Windows.Forms.Label
+    Friend WithEvents LZUAMH1H As System.Windows.Forms.Label
+    Friend WithEvents LZUAMH1T As System.Windows.Forms.Label
+    Friend WithEvents TBZUAMH1V As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUAMH1H As System.Windows.Forms.TextBox
+    Friend WithEvents TBZUAMH1T As System.Windows.Forms.TextBox
+    Friend WithEvents CBZUAMH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GBSuspensionZonaU As System.Windows.Forms.GroupBox
+    Friend WithEvents GBZUSH4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBZUSH4Cond As System.Windows.Forms.TextBox
+    Friend WithEvents LZUSH4Cond As System.Windows.Forms.Label
+    Friend WithEvents LZUSH4HT As System.Windows.Forms.Label
+    Friend WithEvents TBZUSH4HT As System.Windows.Forms.TextBox
+    Friend WithEvents LZUSH4V As System.Windows.Forms.Label
+    Friend WithEvents LZUSH4H As System.Windows.Forms.Label
+    Friend WithEvents LZUSH4T As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class FControladorMDI
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BImportarAisladoresNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BImportarConductoresNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BImportarParametrosNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BExportarNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BExportarAisladoresNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BExportarConductoresNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BExportarParametrosNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BImprimirNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BSalirNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BVentanasNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BCascadaNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BMosaicoVerticalNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BMosaicoHorizontalNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BCerrarTodoNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BAyudaNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BAyudaContenidoNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BAyudaIndiceNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BAyudaBuscarNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BAyudaAcercaDeNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BConfigAisladoresNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BConfigCablesNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BCalculosNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BCalcularLineaNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BElegirApoyosNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BGenerarPlanosNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Conductores_NLTableAdapter As PosteWin_v4._0.DBMS_Evravel_NL_DataSetTableAdapters.Conductores_NLTableAdapter
+    Friend WithEvents BConfigGeneralNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BVisualizaconFlechasCatenarias As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BGenerarInformes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BGenerarInfTodos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BGenerarInfPortada As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BGenerarInfCondCalculo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BGenerarInfTablaTendidos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BGenerarInfEsfuerzos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BGenerarInfApoyos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BGenerarInfApoyosSel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BGenerarInfApoyosEspeciales As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BPlanosSincronizados As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BPlanosSincronizadosNL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BCoordenadasApoyos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BCriteriosDeTraccionNL As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,19 @@
+Option Compare Text
+Option Strict On
+Imports System.Web
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Shared
+
+Partial Public Class FControladorMDI
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Running progress and its step, plus total and finished report counts, while generating all
+    ''' reports.
+    ''' </summary>
+    Private Structure DatosGeneracionInformes
+        Dim progresoGenerarTodosInformes, incrementoGenerarTodosInformes As Double
+        Dim totalInformes, numInformesTerminados As Integer
+    End Structure
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class FEditarCruzamiento
+    Inherits System.Windows.Forms.Form
+
+End Class
