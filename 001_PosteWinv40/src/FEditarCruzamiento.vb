@@ -100,7 +100,7 @@ Partial Public Class FEditarCruzamiento
     ''' </summary>
     ''' <param name="cruzamientoACopiar">Cruzamiento el cual se va a copiar</param>
     ''' <remarks></remarks>
-    Public Overloads Sub Show(ByRef cruzamientoACopiar As CCruzMadre)
+    Public Shadows Sub Show(ByRef cruzamientoACopiar As CCruzMadre)
         'Comprobamos si es nulo
         If cruzamientoACopiar IsNot Nothing Then
             'Cargamos los datos

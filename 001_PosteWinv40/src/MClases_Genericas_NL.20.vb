@@ -8,7 +8,7 @@ Partial Public Module MClases_Genericas_NL
         ''' <summary>
         ''' Clones onto a new instance through the overload that fills an existing object.
         ''' </summary>
-        Public Function Clonar() As CCondicionesCablesEnLineaNL
+        Public Overloads Function Clonar() As CCondicionesCablesEnLineaNL
             Return Clonar(New CCondicionesCablesEnLineaNL)
         End Function
     End Class

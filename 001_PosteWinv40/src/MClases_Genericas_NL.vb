@@ -24,7 +24,6 @@ Partial Public Module MClases_Genericas_NL
     End Structure
 
 
-    <Serializable()>
     Partial Public Class CGeneralNL
         Inherits CGeneral
 

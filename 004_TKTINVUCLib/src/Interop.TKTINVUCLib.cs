@@ -79,7 +79,6 @@ namespace TKTINVUCLib {
         /// an object already cleaned up.
         /// </summary>
         public void Dispose() {
-            this.Finalize();
             System.GC.SuppressFinalize(this);
         }
     }
@@ -152,7 +151,6 @@ namespace TKTINVUCLib {
         }
         
         public void Dispose() {
-            this.Finalize();
             System.GC.SuppressFinalize(this);
         }
     }
@@ -223,7 +221,6 @@ namespace TKTINVUCLib {
         }
         
         public void Dispose() {
-            this.Finalize();
             System.GC.SuppressFinalize(this);
         }
     }
