@@ -30,21 +30,21 @@ Public Class FCondicionesFlechaMinima
 
     Private Sub Cargar()
         ' Each zone list must hold at least one entry; only its first entry is shown and edited.
-        TBTemperaturaZonaA.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA.Item(0).GetTemperatura
-        TBVientoZonaA.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA.Item(0).GetViento
-        TBHieloZonaA.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA.Item(0).GetHielo
+        TBTemperaturaZonaA.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA(0).GetTemperatura
+        TBVientoZonaA.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA(0).GetViento
+        TBHieloZonaA.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA(0).GetHielo
 
-        TBTemperaturaZonaB.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB.Item(0).GetTemperatura
-        TBVientoZonaB.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB.Item(0).GetViento
-        TBHieloZonaB.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB.Item(0).GetHielo
+        TBTemperaturaZonaB.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB(0).GetTemperatura
+        TBVientoZonaB.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB(0).GetViento
+        TBHieloZonaB.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB(0).GetHielo
 
-        TBTemperaturaZonaC.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC.Item(0).GetTemperatura
-        TBVientoZonaC.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC.Item(0).GetViento
-        TBHieloZonaC.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC.Item(0).GetHielo
+        TBTemperaturaZonaC.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC(0).GetTemperatura
+        TBVientoZonaC.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC(0).GetViento
+        TBHieloZonaC.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC(0).GetHielo
 
-        TBTemperaturaZonaU.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU.Item(0).GetTemperatura
-        TBVientoZonaU.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU.Item(0).GetViento
-        TBHieloZonaU.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU.Item(0).GetHielo
+        TBTemperaturaZonaU.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU(0).GetTemperatura
+        TBVientoZonaU.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU(0).GetViento
+        TBHieloZonaU.Text = condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU(0).GetHielo
         ' Always reopens on zone A with the cursor in its temperature field.
         TabZonas.SelectedIndex = 0
         Me.TBTemperaturaZonaA.Select()
@@ -53,21 +53,21 @@ Public Class FCondicionesFlechaMinima
     Private Sub Guardar()
         ' CDbl throws on a non-numeric field, so this relies on ValidarNumerico having kept every
         ' field numeric.
-        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA.Item(0).SetTemperatura(CDbl(TBTemperaturaZonaA.Text))
-        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA.Item(0).SetViento(CDbl(TBVientoZonaA.Text))
-        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA.Item(0).SetHielo(CDbl(TBHieloZonaA.Text))
+        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA(0).SetTemperatura(CDbl(TBTemperaturaZonaA.Text))
+        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA(0).SetViento(CDbl(TBVientoZonaA.Text))
+        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA(0).SetHielo(CDbl(TBHieloZonaA.Text))
 
-        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB.Item(0).SetTemperatura(CDbl(TBTemperaturaZonaB.Text))
-        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB.Item(0).SetViento(CDbl(TBVientoZonaB.Text))
-        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB.Item(0).SetHielo(CDbl(TBHieloZonaB.Text))
+        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB(0).SetTemperatura(CDbl(TBTemperaturaZonaB.Text))
+        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB(0).SetViento(CDbl(TBVientoZonaB.Text))
+        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB(0).SetHielo(CDbl(TBHieloZonaB.Text))
 
-        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC.Item(0).SetTemperatura(CDbl(TBTemperaturaZonaC.Text))
-        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC.Item(0).SetViento(CDbl(TBVientoZonaC.Text))
-        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC.Item(0).SetHielo(CDbl(TBHieloZonaC.Text))
+        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC(0).SetTemperatura(CDbl(TBTemperaturaZonaC.Text))
+        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC(0).SetViento(CDbl(TBVientoZonaC.Text))
+        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC(0).SetHielo(CDbl(TBHieloZonaC.Text))
 
-        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU.Item(0).SetTemperatura(CDbl(TBTemperaturaZonaU.Text))
-        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU.Item(0).SetViento(CDbl(TBVientoZonaU.Text))
-        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU.Item(0).SetHielo(CDbl(TBHieloZonaU.Text))
+        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU(0).SetTemperatura(CDbl(TBTemperaturaZonaU.Text))
+        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU(0).SetViento(CDbl(TBVientoZonaU.Text))
+        condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU(0).SetHielo(CDbl(TBHieloZonaU.Text))
     End Sub
 
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click

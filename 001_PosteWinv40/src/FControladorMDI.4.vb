@@ -494,7 +494,7 @@ Partial Public Class FControladorMDI
         ' Only the primary screen's size is stored.
         MConfiguracion.RESOLUCION_X_USUARIO = Screen.PrimaryScreen.Bounds.Width
         MConfiguracion.RESOLUCION_Y_USUARIO = Screen.PrimaryScreen.Bounds.Height
-        MConfiguracion.TAMFUENTE_USUARIO = MFuncionesGenericas.apiGetDeviceCaps(Me.CreateGraphics.GetHdc, 88)
+        MConfiguracion.TAMFUENTE_USUARIO = Me.CreateGraphics.DpiX
     End Sub
 
     Private Sub BListadoCantones_Click(sender As Object, e As EventArgs) Handles BListadoCantones.Click

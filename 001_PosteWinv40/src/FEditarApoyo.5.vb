@@ -410,7 +410,7 @@ Partial Public Class FEditarApoyo
                 For Each posHipotesis As String In apoyoClonado.GetVectorPuntosCable()(0).GetEsfuerzosNL().Keys
                     Dim posZona As Integer = MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetPosicionZonaNL(posHipotesis)
 
-                    For Each punto In apoyoClonado.GetVectorPuntosCable()
+                    For Each punto As CPuntoCable In apoyoClonado.GetVectorPuntosCable()
                         For Each esfuerzoNL As MClases_Genericas_NL.CEsfuerzosNL In punto.GetEsfuerzosNL()(posHipotesis)
                             If esfuerzoNL.GetEsfuerzoVertical() > VMax Then
                                 VMax = esfuerzoNL.GetEsfuerzoVertical
@@ -437,7 +437,7 @@ Partial Public Class FEditarApoyo
 
                 VMax = 0
 
-                For Each punto In apoyoClonado.GetVectorPuntosCable()
+                For Each punto As CPuntoCable In apoyoClonado.GetVectorPuntosCable()
                     For Each esfuerzos As MClases_Genericas.CEsfuerzos In punto.GetEsfuerzos()
                         If esfuerzos.GetEsfuerzoVertical() > VMax Then
                             VMax = esfuerzos.GetEsfuerzoVertical

@@ -110,16 +110,16 @@ Partial Public Class FEditarConductores
    Private Sub ActualizarNombreColumnas()
       ' ZONA A
       ActualizarNombreColumnas(MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetCondicionesLimitanteTense.GetListaCondTenseZonaA,
-                               MConfiguracion.ZONAS_COTA.Item(0),
+                               MConfiguracion.ZONAS_COTA(0),
                                11, 2)
       ' ZONA B
       ActualizarNombreColumnas(MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetCondicionesLimitanteTense.GetListaCondTenseZonaB,
-                               MConfiguracion.ZONAS_COTA.Item(1),
+                               MConfiguracion.ZONAS_COTA(1),
                                13, 4)
 
       ' ZONA C
       ActualizarNombreColumnas(MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetCondicionesLimitanteTense.GetListaCondTenseZonaC,
-                               MConfiguracion.ZONAS_COTA.Item(2),
+                               MConfiguracion.ZONAS_COTA(2),
                                17, 4)
    End Sub
 

@@ -621,7 +621,7 @@ Partial Public Class FEditarCruzamiento
     Private Sub BInsertarLineasParalelas_Click(sender As System.Object, e As System.EventArgs) Handles BLineas.Click
         'Se crean las 2 líneas paralelas según el valor del ángulo. Ignoramos sentido 
         'porque es transitorio.
-        If FAnguloLinea.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        If FAnguloLinea.ShowDialog(FAnguloLinea.TBAngulo.Text) = Windows.Forms.DialogResult.OK Then
             ActualizarBordersLinea()
         End If
 

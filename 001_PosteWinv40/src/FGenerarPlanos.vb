@@ -1456,7 +1456,7 @@ Public Class FGenerarPlanos
     ''' factors. Example: 15 with wind 1 gives "15º+V", and −5 with ice 0.5 gives "-5º+½H". A
     ''' condition of Nothing gives an empty string.
     ''' </summary>
-    Private Function RellenarCondicion(ByRef condicion As MClases_Genericas.CCondicionTraccionOFlechasOTendidoOAngDesvCad) As String
+    Friend Shared Function RellenarCondicion(ByRef condicion As MClases_Genericas.CCondicionTraccionOFlechasOTendidoOAngDesvCad) As String
         If (Not condicion Is Nothing) Then
             'DECIMALES EN .
             Dim strCondicion As String = CStr(Math.Round(condicion.GetTemperatura(), 1)) & "º"

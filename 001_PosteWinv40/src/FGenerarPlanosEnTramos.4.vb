@@ -1,5 +1,7 @@
 Option Compare Text
 
+Imports PosteWin_v4._0.FGenerarPlanos
+
 Partial Public Class FGenerarPlanosEnTramos
     Inherits Form
 

@@ -71,7 +71,7 @@ Partial Public Class FGenerarPlanosEnTramos
             ' Half the difference between the posterior and anterior angles of the first cable
             ' point, in radians. For example, anterior 10 and posterior 30 give (30-10)/2 = 10
             ' degrees, about 0.1745.
-            Dim anguloBisectriz As Double = -(apoyo.GetVectorPuntosCable.Item(0).GetAnguloAnterior - (apoyo.GetVectorPuntosCable.Item(0).GetAnguloAnterior + apoyo.GetVectorPuntosCable.Item(0).GetAnguloPosterior) / 2) * PI / 180
+            Dim anguloBisectriz As Double = -(apoyo.GetVectorPuntosCable(0).GetAnguloAnterior - (apoyo.GetVectorPuntosCable(0).GetAnguloAnterior + apoyo.GetVectorPuntosCable(0).GetAnguloPosterior) / 2) * PI / 180
             If apoyo.EsDeAngulo Then
                 ' An angle pole that is the last point of the profile is turned by the pole angle
                 ' instead of the sex angle.

@@ -26,7 +26,7 @@ Partial Public Class FListadoApoyos
         DGVApoyos.Columns(2).Visible = Not General.EsModoNL()
 
         ' evento necesario para pintar el rectangulo de dibujo del apoyo seleccionado
-        AddHandler PBImgApoyoPerfil.Paint, AddressOf Graficar
+        AddHandler PBImgApoyoPerfil.Paint, AddressOf ActualizarImagenPerfil
     End Sub
 
     Private esPrimeraVez As Boolean = True

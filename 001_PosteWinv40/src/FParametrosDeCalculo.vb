@@ -229,17 +229,17 @@ Public Class FParametrosDeCalculo
             ' With RLAT off, condition 4H of the first two hypotheses in every zone is changed,
             ' and the mechanical safety coefficient is set to 2.5. Each zone list must hold at
             ' least two hypotheses.
-            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaA().Item(0).GetCondicion4H().SetActivo(-1)
-            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaA().Item(1).GetCondicion4H().SetActivo(-1)
+            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaA()(0).GetCondicion4H().SetActivo(-1)
+            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaA()(1).GetCondicion4H().SetActivo(-1)
 
-            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaB().Item(0).GetCondicion4H().SetActivo(-1)
-            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaB().Item(1).GetCondicion4H().SetActivo(-1)
+            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaB()(0).GetCondicion4H().SetActivo(-1)
+            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaB()(1).GetCondicion4H().SetActivo(-1)
 
-            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaC().Item(0).GetCondicion4H().SetActivo(-1)
-            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaC().Item(1).GetCondicion4H().SetActivo(-1)
+            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaC()(0).GetCondicion4H().SetActivo(-1)
+            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaC()(1).GetCondicion4H().SetActivo(-1)
 
-            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaU().Item(0).GetCondicion4H().SetActivo(-1)
-            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaU().Item(1).GetCondicion4H().SetActivo(-1)
+            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaU()(0).GetCondicion4H().SetActivo(-1)
+            parametrosCalculoClonado.GetcondicionesHipotesis().GetListaHipotesisZonaU()(1).GetCondicion4H().SetActivo(-1)
 
             parametrosCalculoClonado.GetCondicionesLimitanteTense().SetCoeficienteSeguridadMecanica(2.5)
         End If

@@ -533,7 +533,7 @@ Partial Public Class FPlanos
 
         ' Static, so the node survives between calls and is handed back to
         ' AnguloAPartirDeDistancia each time.
-        Static nodoPerfil As MPerfil.CNodo = Nothing
+        Static nodoPerfil As MClases_Genericas.CPunto = Nothing
         Dim angulo As Double
 
         If Planta.ExistePlanta AndAlso FControladorMDI.GetPlanosSincronizados() Then

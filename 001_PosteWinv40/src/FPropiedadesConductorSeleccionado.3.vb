@@ -64,9 +64,9 @@ Partial Public Class FPropiedadesConductorSeleccionado
         Dim i As Integer = 0
         ' The loop ends on the first match because i stops advancing once resultado is set. If the
         ' same name appears twice, the earlier entry is the one returned.
-        While (resultado Is Nothing And i < GetListadoAisladoresEnLinea().Count)
-            If (GetListadoAisladoresEnLinea().Item(i).GetDenominacion() = nombreAislador) Then
-                resultado = GetListadoAisladoresEnLinea().Item(i)
+        While (resultado Is Nothing And i < MConfiguracionEjecutable.General.GetListadoAisladoresEnLinea().Count)
+            If (MConfiguracionEjecutable.General.GetListadoAisladoresEnLinea().Item(i).GetDenominacion() = nombreAislador) Then
+                resultado = MConfiguracionEjecutable.General.GetListadoAisladoresEnLinea().Item(i)
             Else
                 i = i + 1
             End If

@@ -87,6 +87,25 @@ Partial Public Class FSIG
         End If
     End Sub
 
+    Private Sub BInsertarCapaOnline_Click(sender As Object, e As EventArgs) Handles BInsertarCapaOnline.Click
+        CambiarModoTrabajo(SIG_ModoTrabajo.NINGUNO)
+        If FCatalogoOnline.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim item As CCatalogoItemOnline = FCatalogoOnline.GetItemDelCatalogo()
+            Dim ruta As String = FCatalogoOnline.GetPathDestino()
+            Dim bb As CExtensionOnlineSIG = item.BoundingBox
+            Dim ci As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
+            Select Case item.DataType
+                Case COnlineDataType.OGCWMS
+                    'Mapa de 512 x 512 píxeles (el tamaño con el que se consulta GetFeatureInfo) y su fichero de georreferencia (.pgw)
+                    ruta = CSIGOnlineComunicaciones.DescargarFicheroBinarioDesdeWeb(QuitarParametrosURL(item.ResourceLink) & "?SERVICE=WMS&REQUEST=getmap&LAYERS=" & item.Name & "&FORMAT=image/png&SRS=" & item.GetSRS() & "&VERSION=1.1.1&WIDTH=512&HEIGHT=512&BBOX=" & String.Join(",", {bb.MinX, bb.MinY, bb.MaxX, bb.MaxY}.Select(Function(v) v.ToString(ci))), ruta)
+                    If ruta <> "" Then IO.File.WriteAllLines(IO.Path.ChangeExtension(ruta, "pgw"), {(bb.MaxX - bb.MinX) / 512, 0, 0, -(bb.MaxY - bb.MinY) / 512, bb.MinX + (bb.MaxX - bb.MinX) / 1024, bb.MaxY - (bb.MaxY - bb.MinY) / 1024}.Select(Function(v) v.ToString(ci)))
+                Case COnlineDataType.OGCWFS
+                    CSIGOnlineComunicaciones.GMLToShapefile(CSIGOnlineComunicaciones.ObtenerXMLDesdeWeb(item.ResourceLink & "?SERVICE=WFS&VERSION=1.0.0&REQUEST=getfeature&TYPENAME=" & item.Name), ruta)
+            End Select
+            CargarCapa(ruta, item)
+        End If
+    End Sub
+
     Private Class CTramo
         Dim puntoAnt As CPunto = Nothing 'Punto más cercano al inicio de trazado
         Dim puntoSig As CPunto = Nothing 'Punto más cercano al final de trazado

@@ -83,7 +83,7 @@ Partial Public Class FSIG
                                                     ' Every vertex of the whole layer shape is copied
                                                     ' into each crossing, not just the crossed segment.
                                                     For x As Integer = 0 To sh.numPoints - 1
-                                                        datosCruzamiento.listaNodos.Add(New CPunto(sh.Point(x).x, sh.Point(x).y))
+                                                        datosCruzamiento.listaNodos.Add(New CPunto(sh.Point(x).x, sh.Point(x).y, 0))
                                                     Next
 
                                                     datosCruzamiento.tipoCruzamiento = shapeFile.tipoCruzamiento
@@ -121,7 +121,7 @@ Partial Public Class FSIG
                                                     datosCruzamiento = xx.Item(i)
                                                     datosCruzamiento.listaNodos = New List(Of CPunto)
                                                     For x As Integer = 0 To sh.numPoints - 1
-                                                        datosCruzamiento.listaNodos.Add(New CPunto(sh.Point(x).x, sh.Point(x).y))
+                                                        datosCruzamiento.listaNodos.Add(New CPunto(sh.Point(x).x, sh.Point(x).y, 0))
                                                     Next
                                                     datosCruzamiento.puntoInterseccionEnPerfil1 = xx.Item(i).puntoInterseccionEnPerfil1
                                                     datosCruzamiento.tipoCruzamiento = shapeFile.tipoCruzamiento

@@ -140,7 +140,7 @@ Partial Public Class FSIG
             ' Only the first shape of the route polyline is read, and that shape holds every route
             ' vertex.
             Dim shp As MapWinGIS.Shape = CType(map.GetObject(GetShapeFileTmpTrazadoPolilinea.idShapeFile), MapWinGIS.Shapefile).Shape(0)
-            Dim puntosTrazado As Array = Nothing
+            Dim puntosTrazado As Object() = Nothing
 
             ' With no route shape, the array stays Nothing and the 3D view gets no route points.
             If Not (shp Is Nothing) Then

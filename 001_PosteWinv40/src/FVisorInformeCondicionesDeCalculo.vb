@@ -89,7 +89,7 @@ Public Class FVisorInformeCondicionesDeCalculo
         Next
 
         'Establecemos la velocidad del viento en el informe
-        informe.DataDefinition.FormulaFields("velocidadViento").Text = PasarATextoMultilineaCrystalReport(String.Format("La velocidad del viento para el cálculo es de {0} Km/h.", MConfiguracionEjecutable.General().GetParametrosDeCalculo().GetVelocidadViento()))
+        informe.DataDefinition.FormulaFields("velocidadViento").Text = PasarATextoMultilineaCrystalReport(String.Format("La velocidad del viento para el cálculo es de {0} Km/h.", MConfiguracionEjecutable.General.GetParametrosDeCalculo().GetVelocidadViento()))
 
         'Rellenamos las condiciones límite de tense
         For i As Integer = 0 To 4

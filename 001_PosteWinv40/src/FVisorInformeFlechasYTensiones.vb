@@ -364,7 +364,7 @@ Public Class FVisorInformeFlechasYTensiones
                 vanoIzqCateneriaDer = apoyoIni.GetCatenariaDER(-2).GetVano
 
                 'preguntamos si tiene conductor en aislacion decantacion
-                If auxCanton.GetConductoresDisponibles.Item(posConductorEnLinea) Then
+                If auxCanton.GetConductoresDisponibles()(posConductorEnLinea) Then
                     ' GetConductoresDisponibles is indexed by the same posConductorEnLinea as the
                     ' conductor list. Tenses, sags and Cs are only computed when it is True.
                     desnivel = apoyoIni.GetCatenariaDER(-2).GetDesnivel

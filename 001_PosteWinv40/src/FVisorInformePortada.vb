@@ -75,9 +75,9 @@ Public Class FVisorInformePortada
         listaZonas.Sort()
         ' Assumes at least one pole has a right catenary at index -2; with none, listaZonas(0)
         ' throws before any formula is filled.
-        Dim zonas As String = MConfiguracion.ZONAS_COTA.Item(listaZonas(0))
+        Dim zonas As String = MConfiguracion.ZONAS_COTA(listaZonas(0))
         For zonasCounter As Integer = 1 To listaZonas.Count - 1 Step 1
-            zonas = zonas & " , " & MConfiguracion.ZONAS_COTA.Item(listaZonas(zonasCounter))
+            zonas = zonas & " , " & MConfiguracion.ZONAS_COTA(listaZonas(zonasCounter))
         Next
         listaZonas.Clear()
 

@@ -304,6 +304,10 @@ Partial Public Module MClases_Genericas
     <Serializable()> _
     Public Class CPolilinea
         Inherits CEntidadBase
+        ''' <summary>Colores del CAD (índices ACI).</summary>
+        Public Enum EColores
+            ROJO = 1
+        End Enum
         Private listaPuntos As List(Of CPunto)
         Private cerrado, conRelleno As Boolean
 

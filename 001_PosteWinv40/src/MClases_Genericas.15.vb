@@ -10,6 +10,15 @@ Imports PosteWin_v4._0.clases_CD_Catalogo_XML
 Partial Public Module MClases_Genericas
 #Region "Apoyos"
     Partial Public Class CApoyo
+        ''' <summary>Función del apoyo: posición en MConfiguracion.FUNCIONES_APOYOS (GetIndexFuncion).</summary>
+        Public Enum EFuncionApoyo
+            SUSPENSION = 0
+            AMARRE = 1
+            ANCLAJE = 2
+            FIN_DE_LINEA = 3
+            ESPECIAL = 4
+            EXISTENTE = 5
+        End Enum
 
         ''' <summary>
         ''' The largest insulator length over conductors that reach type-0 cable points from either
@@ -449,7 +458,7 @@ Partial Public Module MClases_Genericas
         Public Function CantidadDeCatenariasDER() As Integer
             Dim cant As Integer = 0
             If catenariasDER IsNot Nothing Then
-                For Each c In catenariasDER
+                For Each c As CCatenaria In catenariasDER
                     If Not c Is Nothing Then cant += 1
                 Next
             End If
@@ -458,7 +467,7 @@ Partial Public Module MClases_Genericas
         Public Function CantidadDeCatenariasIZQ() As Integer
             Dim cant As Integer = 0
             If catenariasIZQ IsNot Nothing Then
-                For Each c In catenariasIZQ
+                For Each c As CCatenaria In catenariasIZQ
                     If Not c Is Nothing Then cant += 1
                 Next
             End If
@@ -482,7 +491,7 @@ Partial Public Module MClases_Genericas
 
             Try
                 Dim indexApoyoAnt = 0
-                For Each c In apoyoAnt.GetCatenariasDER()
+                For Each c As CCatenaria In apoyoAnt.GetCatenariasDER()
                     If c IsNot Nothing Then
                         ' Each non-empty right span takes the next fan-out entry that is not -1.
                         ' Empty spans use up no entry.
@@ -507,7 +516,7 @@ Partial Public Module MClases_Genericas
                 Next
                 MessageBox.Show($"Se ha cambiado el abaniqueo del apoyo '{apoyoAnt.GetDenominacion}' porque hace referencia a un punto cable inexistente !")
                 Dim p = 0
-                For Each c In apoyoAnt.GetCatenariasDER()
+                For Each c As CCatenaria In apoyoAnt.GetCatenariasDER()
                     If c IsNot Nothing Then
                         While (abaniqueoAnt(p) = -1)
                             p += 1

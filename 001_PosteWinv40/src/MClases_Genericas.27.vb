@@ -798,12 +798,31 @@ Partial Public Module MClases_Genericas
         SeleccionarLineaEnPlanta = 14
         SeleccionarDistanciaEnPerfil = 15
         SeleccionarCruzamientoACopiar = 16
+        BorrarApoyo = EliminarApoyo
+        BorrarCatenaria = EliminarCatenaria
+        InsertarCatenariasConVanosConstantes = InsertarCatenariaVanoConstante
+        InsertarCatenariasConAlturaConstante = InsertarCatenariaApoyoAlturaConstante
+        InsertarCatenariasConVanoYAlturaConstante = InsertarCatenariaVanoApoyoAlturaConstante
+        MoverApoyoManual = MoverApoyoConCambioAltura
+        MoverApoyoModoManual = MoverApoyoConCambioAltura
+        MoverApoyoConCambioAlturaNormal = MoverApoyoConCambioAltura
+        MoverApoyoSinAltura = MoverApoyoSinCambioAltura
+        MoverApoyoModoNormal = MoverApoyoSinCambioAltura
+        MoverApoyoTangente = MoverApoyoModoCatenariasTangente
+        MoverApoyoSeleccionar = MoverApoyoManualmente
+        MoverApoyoModoValorDado = MoverApoyoManualmente
+        MoverApoyoConCambioAlturaLibre = MoverApoyoManualmente
+        IntroducirPuntoEnDistanciasRespectoOrigen = SeleccionarDistanciaEnPerfil
+        EditarDistanciaRespectoOrigen = SeleccionarDistanciaEnPerfil
+        SeleccionarCruzamientoCopiar = SeleccionarCruzamientoACopiar
     End Enum
 
     Public Enum ETipoAperturaVentanaColorGridSIG As Integer
         AbrirConCancelacion = 0
         AbrirSinCancelacion = 1
         NoAbrir = 2
+        AbrirNormal = AbrirSinCancelacion
+        AbrirSinDialogo = NoAbrir
     End Enum
 
     Public Enum FUNCION_SHAPEFILE As Integer
@@ -827,6 +846,10 @@ Partial Public Module MClases_Genericas
         CREAR_SHAPE = 6
         ELIMINAR_SHAPE = 7
         IDENTITY = 8
+        FINALIZANDO_AGREGAR_SUPERFICIE = 9
+        MOVE_PAN = PAN
+        QUERY_MODE = IDENTITY
+        TRAZAR_PERFIL = INSERTAR_NODO_TRAZADO
     End Enum
 #End Region
 

@@ -96,7 +96,7 @@ Partial Public Module MClases_Genericas
         ''' <param name="posZona">La posicion de la zona.</param>
         ''' <param name="condicionMasDesfavorable">El índice del la condiciones más desfavorables</param>
         '''
-        Public Function CalcularTense(ByVal temperaturaFinal As Double, ByVal vientoFinal As Double, ByVal hieloFinal As Double, ByVal posZona As Integer, ByVal vano As Double, ByVal vanoRegulacion As Double, ByVal desnivel As Double, ByVal conductor As CConductorEnLinea, ByRef condicionMasDesfavorable As Integer, ByRef canton As CCanton) As Double
+        Public Function CalcularTense(ByVal temperaturaFinal As Double, ByVal vientoFinal As Double, ByVal hieloFinal As Double, ByVal posZona As Integer, ByVal vano As Double, ByVal vanoRegulacion As Double, ByVal desnivel As Double, ByVal conductor As CConductorEnLinea, ByRef condicionMasDesfavorable As Integer, Optional ByRef canton As CCanton = Nothing) As Double
             Dim temperatura, sobreCarga, sobreCargaFinal, hielo As Double
             Dim tenseInicial, tenseFinal As Double
             ' The running minimum starts at Double.MaxValue so that the first valid tension always

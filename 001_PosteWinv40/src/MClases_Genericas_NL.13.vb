@@ -82,16 +82,16 @@ Partial Public Module MClases_Genericas_NL
                             ' different conductor adds nothing; the search does not fall back to
                             ' another span.
                             Select Case ObtenerTenseMenosTensadoEnPuntoCable(punto, True)
-                                Case EtipoVano.VanoAnterior
+                                Case ETiposVanosPuntosCables.VANO_ANTERIOR
                                     If punto.GetCamposApoyoEspecial.GetPosConductorAnterior >= 0 AndAlso MConfiguracionEjecutable.General.GetListadoConductoresEnLinea.ElementAtOrDefault(punto.GetCamposApoyoEspecial.GetPosConductorAnterior) Is cable Then
                                         vectorRotura.Add(New RoturaAjuste(punto, MClases_Genericas_NL.ETiposVanosPuntosCables.VANO_ANTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
 
-                                Case EtipoVano.VanoSiguiente
+                                Case ETiposVanosPuntosCables.VANO_POSTERIOR
                                     If punto.GetCamposApoyoEspecial.GetposConductorPosterior >= 0 AndAlso MConfiguracionEjecutable.General.GetListadoConductoresEnLinea.ElementAtOrDefault(punto.GetCamposApoyoEspecial.GetposConductorPosterior) Is cable Then
                                         vectorRotura.Add(New RoturaAjuste(punto, MClases_Genericas_NL.ETiposVanosPuntosCables.VANO_POSTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
-                                Case EtipoVano.VanoDerivada
+                                Case ETiposVanosPuntosCables.VANO_DERIVACION
                                     If punto.GetCamposApoyoEspecial.GetPosConductorDerivacion >= 0 AndAlso MConfiguracionEjecutable.General.GetListadoConductoresEnLinea.ElementAtOrDefault(punto.GetCamposApoyoEspecial.GetPosConductorDerivacion) Is cable Then
                                         vectorRotura.Add(New RoturaAjuste(punto, MClases_Genericas_NL.ETiposVanosPuntosCables.VANO_DERIVACION, ajuste.GetValor1_Porcentaje))
                                     End If
@@ -105,12 +105,12 @@ Partial Public Module MClases_Genericas_NL
                             ' answered VanoDerivada for an ordinary support, the point would add
                             ' nothing.
                             Select Case ObtenerTenseMenosTensadoEnPuntoCable(punto, False)
-                                Case EtipoVano.VanoAnterior
+                                Case ETiposVanosPuntosCables.VANO_ANTERIOR
                                     If punto.GetPosConductorAnterior >= 0 AndAlso MConfiguracionEjecutable.General.GetListadoConductoresEnLinea.ElementAtOrDefault(punto.GetPosConductorAnterior) Is cable Then
                                         vectorRotura.Add(New RoturaAjuste(punto, MClases_Genericas_NL.ETiposVanosPuntosCables.VANO_ANTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
 
-                                Case EtipoVano.VanoSiguiente
+                                Case ETiposVanosPuntosCables.VANO_POSTERIOR
                                     If punto.GetPosConductorPosterior >= 0 AndAlso MConfiguracionEjecutable.General.GetListadoConductoresEnLinea.ElementAtOrDefault(punto.GetPosConductorPosterior) Is cable Then
                                         vectorRotura.Add(New RoturaAjuste(punto, MClases_Genericas_NL.ETiposVanosPuntosCables.VANO_POSTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
@@ -128,17 +128,17 @@ Partial Public Module MClases_Genericas_NL
                             ' This mirrors the least-tensioned case above; only the selection
                             ' helper differs.
                             Select Case ObtenerTenseMasTensadoEnPuntoCable(punto, True)
-                                Case EtipoVano.VanoAnterior
+                                Case ETiposVanosPuntosCables.VANO_ANTERIOR
                                     If punto.GetCamposApoyoEspecial.GetPosConductorAnterior >= 0 AndAlso MConfiguracionEjecutable.General.GetListadoConductoresEnLinea.ElementAtOrDefault(punto.GetCamposApoyoEspecial.GetPosConductorAnterior) Is cable Then
                                         vectorRotura.Add(New RoturaAjuste(punto, MClases_Genericas_NL.ETiposVanosPuntosCables.VANO_ANTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
 
-                                Case EtipoVano.VanoSiguiente
+                                Case ETiposVanosPuntosCables.VANO_POSTERIOR
                                     If punto.GetCamposApoyoEspecial.GetposConductorPosterior >= 0 AndAlso MConfiguracionEjecutable.General.GetListadoConductoresEnLinea.ElementAtOrDefault(punto.GetCamposApoyoEspecial.GetposConductorPosterior) Is cable Then
                                         vectorRotura.Add(New RoturaAjuste(punto, MClases_Genericas_NL.ETiposVanosPuntosCables.VANO_POSTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
 
-                                Case EtipoVano.VanoDerivada
+                                Case ETiposVanosPuntosCables.VANO_DERIVACION
                                     If punto.GetCamposApoyoEspecial.GetPosConductorDerivacion >= 0 AndAlso MConfiguracionEjecutable.General.GetListadoConductoresEnLinea.ElementAtOrDefault(punto.GetCamposApoyoEspecial.GetPosConductorDerivacion) Is cable Then
                                         vectorRotura.Add(New RoturaAjuste(punto, MClases_Genericas_NL.ETiposVanosPuntosCables.VANO_DERIVACION, ajuste.GetValor1_Porcentaje))
                                     End If
@@ -149,12 +149,12 @@ Partial Public Module MClases_Genericas_NL
                     Else
                         For Each punto As CPuntoCable In apoyo.GetVectorPuntosCable
                             Select Case ObtenerTenseMasTensadoEnPuntoCable(punto, False)
-                                Case EtipoVano.VanoAnterior
+                                Case ETiposVanosPuntosCables.VANO_ANTERIOR
                                     If punto.GetPosConductorAnterior >= 0 AndAlso MConfiguracionEjecutable.General.GetListadoConductoresEnLinea.ElementAtOrDefault(punto.GetPosConductorAnterior) Is cable Then
                                         vectorRotura.Add(New RoturaAjuste(punto, MClases_Genericas_NL.ETiposVanosPuntosCables.VANO_ANTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
 
-                                Case EtipoVano.VanoSiguiente
+                                Case ETiposVanosPuntosCables.VANO_POSTERIOR
                                     If punto.GetPosConductorPosterior >= 0 AndAlso MConfiguracionEjecutable.General.GetListadoConductoresEnLinea.ElementAtOrDefault(punto.GetPosConductorPosterior) Is cable Then
                                         vectorRotura.Add(New RoturaAjuste(punto, MClases_Genericas_NL.ETiposVanosPuntosCables.VANO_POSTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If

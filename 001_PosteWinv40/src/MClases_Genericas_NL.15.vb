@@ -72,15 +72,15 @@ Partial Public Module MClases_Genericas_NL
                     If apoyo.EsApoyoEspecial = True Then
                         For Each punto As CPuntoCable In apoyo.GetVectorPuntosCable
                             Select Case ObtenerTenseMenosTensadoEnPuntoCable(punto, True)
-                                Case GeneralSistemaNL.ETipoVanoEnPuntoCable.VANO_ANTERIOR
+                                Case ETiposVanosPuntosCables.VANO_ANTERIOR
                                     If Not (punto.GetCamposApoyoEspecial.GetPosConductorAnterior >= 0 AndAlso General.GetListadoConductoresEnLinea(punto.GetCamposApoyoEspecial.GetPosConductorAnterior).EsHiloTierra) Then
                                         salida.Add(New RoturaAjuste(punto, ETiposVanosPuntosCables.VANO_ANTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
-                                Case GeneralSistemaNL.ETipoVanoEnPuntoCable.VANO_POSTERIOR
+                                Case ETiposVanosPuntosCables.VANO_POSTERIOR
                                     If Not (punto.GetCamposApoyoEspecial.GetposConductorPosterior >= 0 AndAlso General.GetListadoConductoresEnLinea(punto.GetCamposApoyoEspecial.GetposConductorPosterior).EsHiloTierra) Then
                                         salida.Add(New RoturaAjuste(punto, ETiposVanosPuntosCables.VANO_POSTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
-                                Case GeneralSistemaNL.ETipoVanoEnPuntoCable.DERIVACION
+                                Case ETiposVanosPuntosCables.VANO_DERIVACION
                                     If Not (punto.GetCamposApoyoEspecial.GetPosConductorDerivacion >= 0 AndAlso General.GetListadoConductoresEnLinea(punto.GetCamposApoyoEspecial.GetPosConductorDerivacion).EsHiloTierra) Then
                                         salida.Add(New RoturaAjuste(punto, ETiposVanosPuntosCables.VANO_DERIVACION, ajuste.GetValor1_Porcentaje))
                                     End If
@@ -89,11 +89,11 @@ Partial Public Module MClases_Genericas_NL
                     Else
                         For Each punto As CPuntoCable In apoyo.GetVectorPuntosCable
                             Select Case ObtenerTenseMenosTensadoEnPuntoCable(punto, False)
-                                Case GeneralSistemaNL.ETipoVanoEnPuntoCable.VANO_ANTERIOR
+                                Case ETiposVanosPuntosCables.VANO_ANTERIOR
                                     If Not (punto.GetPosConductorAnterior >= 0 AndAlso General.GetListadoConductoresEnLinea(punto.GetPosConductorAnterior).EsHiloTierra) Then
                                         salida.Add(New RoturaAjuste(punto, ETiposVanosPuntosCables.VANO_ANTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
-                                Case GeneralSistemaNL.ETipoVanoEnPuntoCable.VANO_POSTERIOR
+                                Case ETiposVanosPuntosCables.VANO_POSTERIOR
                                     If Not (punto.GetPosConductorPosterior >= 0 AndAlso General.GetListadoConductoresEnLinea(punto.GetPosConductorPosterior).EsHiloTierra) Then
                                         salida.Add(New RoturaAjuste(punto, ETiposVanosPuntosCables.VANO_POSTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
@@ -105,15 +105,15 @@ Partial Public Module MClases_Genericas_NL
                     If apoyo.EsApoyoEspecial = True Then
                         For Each punto As CPuntoCable In apoyo.GetVectorPuntosCable
                             Select Case ObtenerTenseMasTensadoEnPuntoCable(punto, True)
-                                Case GeneralSistemaNL.ETipoVanoEnPuntoCable.VANO_ANTERIOR
+                                Case ETiposVanosPuntosCables.VANO_ANTERIOR
                                     If Not (punto.GetCamposApoyoEspecial.GetPosConductorAnterior >= 0 AndAlso General.GetListadoConductoresEnLinea(punto.GetCamposApoyoEspecial.GetPosConductorAnterior).EsHiloTierra) Then
                                         salida.Add(New RoturaAjuste(punto, ETiposVanosPuntosCables.VANO_ANTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
-                                Case GeneralSistemaNL.ETipoVanoEnPuntoCable.VANO_POSTERIOR
+                                Case ETiposVanosPuntosCables.VANO_POSTERIOR
                                     If Not (punto.GetCamposApoyoEspecial.GetposConductorPosterior >= 0 AndAlso General.GetListadoConductoresEnLinea(punto.GetCamposApoyoEspecial.GetposConductorPosterior).EsHiloTierra) Then
                                         salida.Add(New RoturaAjuste(punto, ETiposVanosPuntosCables.VANO_POSTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
-                                Case GeneralSistemaNL.ETipoVanoEnPuntoCable.DERIVACION
+                                Case ETiposVanosPuntosCables.VANO_DERIVACION
                                     If Not (punto.GetCamposApoyoEspecial.GetPosConductorDerivacion >= 0 AndAlso General.GetListadoConductoresEnLinea(punto.GetCamposApoyoEspecial.GetPosConductorDerivacion).EsHiloTierra) Then
                                         salida.Add(New RoturaAjuste(punto, ETiposVanosPuntosCables.VANO_DERIVACION, ajuste.GetValor1_Porcentaje))
                                     End If
@@ -122,11 +122,11 @@ Partial Public Module MClases_Genericas_NL
                     Else
                         For Each punto As CPuntoCable In apoyo.GetVectorPuntosCable
                             Select Case ObtenerTenseMasTensadoEnPuntoCable(punto, False)
-                                Case GeneralSistemaNL.ETipoVanoEnPuntoCable.VANO_ANTERIOR
+                                Case ETiposVanosPuntosCables.VANO_ANTERIOR
                                     If Not (punto.GetPosConductorAnterior >= 0 AndAlso General.GetListadoConductoresEnLinea(punto.GetPosConductorAnterior).EsHiloTierra) Then
                                         salida.Add(New RoturaAjuste(punto, ETiposVanosPuntosCables.VANO_ANTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If
-                                Case GeneralSistemaNL.ETipoVanoEnPuntoCable.VANO_POSTERIOR
+                                Case ETiposVanosPuntosCables.VANO_POSTERIOR
                                     If Not (punto.GetPosConductorPosterior >= 0 AndAlso General.GetListadoConductoresEnLinea(punto.GetPosConductorPosterior).EsHiloTierra) Then
                                         salida.Add(New RoturaAjuste(punto, ETiposVanosPuntosCables.VANO_POSTERIOR, ajuste.GetValor1_Porcentaje))
                                     End If

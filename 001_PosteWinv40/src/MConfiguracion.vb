@@ -11,6 +11,20 @@ Imports PosteWin_v4._0.MRestaurarGuardarConfiguraciones
 Module MConfiguracion
 
     ''' <summary>
+    ''' Tipos de cruzamiento (posición en TIPOS_CRUZAMIENTOS) con dos bordes en planta, el punto singular
+    ''' (genérico) y el par de cables, que no se dibuja en planta (ningún tipo lo es).
+    ''' </summary>
+    Public Enum CRUZAMIENTOTIPO
+        PAR_CABLES = -1
+        CT_BT = 2
+        SERVICIO = 3
+        VIA_ACCESO_COMUNICACION = 4
+        ELECTRICOS_SECCIONADORES = 5
+        ELECTRICOS_PROTECCIONES = 8
+        PUNTO_SINGULAR = 9
+    End Enum
+
+    ''' <summary>
     ''' Titulo de la aplicación
     ''' </summary>
     ''' <remarks></remarks>

@@ -215,7 +215,7 @@ Module MExportarDataGridView
                 Else
                     cell = New PdfPCell(New Phrase(titulosColumnas(i)))
                 End If
-                cell.BackgroundColor = New iTextSharp.text.Color(240, 240, 240)
+                cell.BackgroundColor = New iTextSharp.text.BaseColor(240, 240, 240)
                 tabla.AddCell(cell)
             Next
             'Se generan las celdas en la tabla
@@ -247,6 +247,44 @@ Module MExportarDataGridView
 
     End Function
 
+
+#End Region
+
+#Region "DGV to WORD"
+
+    ''' <summary>
+    ''' Writes the grid as an RTF document, which Word opens under the .doc name, with the same
+    ''' table as the PDF export.
+    ''' </summary>
+    Private Function Exportar_DGV_a_WORD(ByVal strExportFileName As String, ByRef dgv As DataGridView, Optional ByVal titulosColumnas() As String = Nothing) As Boolean
+        Try
+            Dim tabla As New PdfPTable(dgv.ColumnCount)
+            tabla.WidthPercentage = 90
+            For i As Integer = 0 To dgv.Columns.Count - 1
+                Dim cell As New PdfPCell(New Phrase(If(titulosColumnas Is Nothing, dgv.Columns(i).HeaderText, titulosColumnas(i))))
+                cell.BackgroundColor = New iTextSharp.text.BaseColor(240, 240, 240)
+                tabla.AddCell(cell)
+            Next
+            For Each row As DataGridViewRow In dgv.Rows
+                For Each cell As DataGridViewCell In row.Cells
+                    tabla.AddCell(If(cell.Value Is Nothing, "", cell.Value.ToString))
+                Next
+            Next
+            Using stream As New FileStream(strExportFileName, FileMode.Create)
+                Dim doc As Document = New Document(PageSize.A4.Rotate(), 10, 10, 10, 10)
+                iTextSharp.text.rtf.RtfWriter2.GetInstance(doc, stream)
+                doc.Open()
+                doc.Add(tabla)
+                doc.Close()
+            End Using
+
+            Return True
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Return False
+        End Try
+
+    End Function
 
 #End Region
 

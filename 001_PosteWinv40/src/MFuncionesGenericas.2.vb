@@ -2,6 +2,14 @@ Option Compare Text
 
 Partial Public Module MFuncionesGenericas
 
+    ''' <summary>
+    ''' Línea con coordenadas que mezclan enteros y reales, como hace Graphics.DrawLine con reales.
+    ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
+    Friend Sub DrawLine(ByVal grafico As Graphics, ByVal lapiz As Pen, ByVal x1 As Double, ByVal y1 As Double, ByVal x2 As Double, ByVal y2 As Double)
+        grafico.DrawLine(lapiz, CSng(x1), CSng(y1), CSng(x2), CSng(y2))
+    End Sub
+
 
     ''' <summary>
     ''' Función que se encarga de imprimir la imagen del perfil vertical de un apoyo para un determinado nivel

@@ -2,7 +2,7 @@ Option Compare Text
 
 Imports MapWinGIS
 Imports PosteWin_v4._0.MGeneral_Aplicacion
-Imports Interop.VECAD_OCXLib
+Imports VECAD_OCXLib
 
 
 Partial Module MPerfil

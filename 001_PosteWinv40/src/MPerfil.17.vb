@@ -52,14 +52,14 @@ Partial Module MPerfil
                     ModificarCatenariaIZQApoyoDER(apoyoAux.GetCatenariaIZQ, MConfiguracionEjecutable.General.GetListadoApoyos(posApoyoIZQTramoInsertarCatenaria - 1), apoyoAux)
 
 
-                    CalcularYDibujarAlturaMinimaCatenariasApoyo(posicionApoyo - 1)
+                    CalcularYDibujarAlturaMinimaCatenariasApoyo(posicionApoyo - 1, True, True, Nothing)
 
 
                 Else
 
                     ModificarCatenariaIZQApoyoDER(apoyoDelectado.GetCatenariaIZQ, apoyoAux, apoyoDelectado)
 
-                    CalcularYDibujarAlturaMinimaCatenariasApoyo(posicionApoyo)
+                    CalcularYDibujarAlturaMinimaCatenariasApoyo(posicionApoyo, True, True, Nothing)
 
                 End If
 
@@ -114,7 +114,7 @@ Partial Module MPerfil
                         ' deleting it.
                         apoyoAux1.SetCatenariaIZQ(catenariaAux)
 
-                        CalcularYDibujarAlturaMinimaCatenariasApoyo(posicionApoyo, False, True)
+                        CalcularYDibujarAlturaMinimaCatenariasApoyo(posicionApoyo, False, True, Nothing)
 
                         ApoyosYCatenariasEnPrimerPlano()
 
@@ -163,14 +163,14 @@ Partial Module MPerfil
                     ModificarCatenariaDERApoyoIZQ(apoyoAux1.GetCatenariaDER, apoyoAux1, MConfiguracionEjecutable.General.GetListadoApoyos(posApoyoDERTramoInsertarCatenaria + 1))
 
 
-                    CalcularYDibujarAlturaMinimaCatenariasApoyo(posicionApoyo + 1, False, True)
+                    CalcularYDibujarAlturaMinimaCatenariasApoyo(posicionApoyo + 1, False, True, Nothing)
 
 
                 Else
 
                     ModificarCatenariaIZQApoyoDER(apoyoDelectado.GetCatenariaDER, apoyoDelectado, apoyoAux1)
 
-                    CalcularYDibujarAlturaMinimaCatenariasApoyo(posicionApoyo + 1)
+                    CalcularYDibujarAlturaMinimaCatenariasApoyo(posicionApoyo + 1, True, True, Nothing)
 
                 End If
 
@@ -219,7 +219,7 @@ Partial Module MPerfil
 
                         apoyoAux.SetCatenariaDER(catenariaAux1)
 
-                        CalcularYDibujarAlturaMinimaCatenariasApoyo(posicionApoyo)
+                        CalcularYDibujarAlturaMinimaCatenariasApoyo(posicionApoyo, True, True, Nothing)
 
                         ApoyosYCatenariasEnPrimerPlano()
 
@@ -369,14 +369,14 @@ Partial Module MPerfil
 
                     End If
 
-                    If CalcularCatenariasTangenteAlTerreno(posApoyoIZQTramoInsertarCatenaria + 1, CalcularNodosTramoApoyo(posApoyoIZQTramoInsertarCatenaria + 1, ListaNodosDetectarColision, MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetDistMinCondTerreno()), sentidoDerechaInsertarCatenaria) Then
+                    If CalcularCatenariasTangenteAlTerreno(posApoyoIZQTramoInsertarCatenaria + 1, CalcularNodosTramoApoyo(posApoyoIZQTramoInsertarCatenaria + 1, ListaNodosDetectarColision, MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetDistMinCondTerreno(), True), sentidoDerechaInsertarCatenaria, True) Then
 
-                        DibujarApoyo(apoyoAux1, , , , True)
+                        DibujarApoyo(apoyoAux1, True, True, , True)
 
                         ' Only a successful tangent calculation yields a pole index.
                         pos = posApoyoIZQTramoInsertarCatenaria + 1
 
-                        CalcularYDibujarAlturaMinimaCatenariasApoyo(pos, True, True)
+                        CalcularYDibujarAlturaMinimaCatenariasApoyo(pos, True, True, Nothing)
 
                     ElseIf seHaCreadoApoyoVirtualModoTangente Then
 

@@ -18,7 +18,7 @@ Partial Module MPlanta
         ''' some radius around the pole's distance from origin is tested against the crossing
         ''' borders.
         ''' </summary>
-        Public Function DetectarColisionApoyoConCruzamiento(ByRef apoyo As CApoyo, ByRef cruzamiento) As Boolean
+        Public Function DetectarColisionApoyoConCruzamiento(ByRef apoyo As CApoyo, ByRef cruzamiento As Object) As Boolean
             'Determina si un apoyo colisiona con el cruzamiento.
             DetectarColisionApoyoConCruzamiento = False
             If cruzamiento IsNot Nothing AndAlso cruzamiento.GetTipoCruzamiento() <> EDTGTipoCruzamiento.cruce_especial_teleferico Then
@@ -67,7 +67,7 @@ Partial Module MPlanta
         ''' crossing width. With origin 100 and width 40, poles from 100 to 140 count. Types not
         ''' listed always give False.
         ''' </summary>
-        Public Function EstaApoyoComprendidoDentroDeCruzamiento(ByRef apoyo As CApoyo, ByRef cruzamiento)
+        Public Function EstaApoyoComprendidoDentroDeCruzamiento(ByRef apoyo As CApoyo, ByRef cruzamiento As Object)
             If cruzamiento Is Nothing Then Return False
             Dim tipoCruzamiento = cruzamiento.GetTipoCruzamiento
             If tipoCruzamiento = EDTGTipoCruzamiento.LAV OrElse tipoCruzamiento = EDTGTipoCruzamiento.Presa OrElse tipoCruzamiento = EDTGTipoCruzamiento.Puerto_Aeropuerto OrElse tipoCruzamiento = EDTGTipoCruzamiento.Direccion_CGL OrElse tipoCruzamiento = EDTGTipoCruzamiento.torre Then

@@ -101,7 +101,7 @@ Partial Module MPlanta
 
                 ' This is half the change in direction at the support, in radians. For example,
                 ' anterior 10 and posterior 30 give -(10 - 20) = 10 degrees, about 0.1745 rad.
-                Dim desv As Double = -1 * (apoyo.GetVectorPuntosCable.Item(0).GetAnguloAnterior - ((apoyo.GetVectorPuntosCable.Item(0).GetAnguloAnterior + apoyo.GetVectorPuntosCable.Item(0).GetAnguloPosterior) / 2)) * Math.PI / 180
+                Dim desv As Double = -1 * (apoyo.GetVectorPuntosCable(0).GetAnguloAnterior - ((apoyo.GetVectorPuntosCable(0).GetAnguloAnterior + apoyo.GetVectorPuntosCable(0).GetAnguloPosterior) / 2)) * Math.PI / 180
                 ' Angle supports face the bisector of their deflection. The last point of the
                 ' route and non-angle supports use the route direction instead.
                 If (apoyo.EsDeAngulo AndAlso apoyo.GetPuntoTopograficoTrazado IsNot General.GetTrazadoPerfil.Last) Then
