@@ -16,4 +16,12 @@ Partial Public Class FControladorMDI
         Dim totalInformes, numInformesTerminados As Integer
     End Structure
 
+    ''' <summary>
+    ''' Under Mono the MDI client cannot activate Nothing (it throws); the activation of the child that
+    ''' follows each of these calls is what brings it to the front.
+    ''' </summary>
+    Public Shadows Sub ActivateMdiChild(ByVal form As Form)
+        If form IsNot Nothing Then MyBase.ActivateMdiChild(form)
+    End Sub
+
 End Class

@@ -450,7 +450,6 @@ Partial Class FDatosGenerales
         '
         'ControlErrores
         '
-        Me.ControlErrores.BlinkRate = 0
         Me.ControlErrores.BlinkStyle = System.Windows.Forms.ErrorBlinkStyle.NeverBlink
         Me.ControlErrores.ContainerControl = Me
         Me.ControlErrores.RightToLeft = True

@@ -82,6 +82,10 @@ Partial Public Class FEditarApoyo
                 nivelSeleccionado = CInt(CDbl(DUDNivel.Text))
             End If
 
+            ' Under Mono, Items.Clear keeps the old selected index and SelectedItemChanged fires while the items are
+            ' refilled: the selection is cleared first, and NivelCambiado skips the refill.
+            rellenandoNiveles = True
+            DUDNivel.SelectedIndex = -1
             DUDNivel.Items.Clear()
             ' Levels 0 to the maximum give entries 1 to max+1, which are then reversed so the
             ' highest level is listed first. For example, a maximum of 2 gives 3, 2, 1.
@@ -97,6 +101,7 @@ Partial Public Class FEditarApoyo
                 DUDNivel.SelectedIndex = DUDNivel.Items.Count - 1
             End If
             DUDNivel.Text = DUDNivel.Items.Item(DUDNivel.SelectedIndex)
+            rellenandoNiveles = False
             DUDNivel.Enabled = True
         Else
             DUDNivel.Text = "" '// La coleccion 'Nivel' sólo queriamos para actualizar las pestañas [IMG Perfil] [Img Planta]
@@ -137,8 +142,9 @@ Partial Public Class FEditarApoyo
             imgApoyoPlanta.FillRectangle(fondoPlanta, 0, 0, PBImgApoyoPlanta.Width, PBImgApoyoPlanta.Height)
         End If
     End Sub
+    Private rellenandoNiveles As Boolean
     Private Sub NivelCambiado(ByVal sender As Object, ByVal e As EventArgs)
-        Representar()
+        If Not rellenandoNiveles Then Representar()
     End Sub
 #End Region
 #End Region

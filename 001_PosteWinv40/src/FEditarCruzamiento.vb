@@ -8,8 +8,8 @@ Partial Public Class FEditarCruzamiento
 
     Dim eliminandoNodo As Boolean = False
     Dim hayValoresCeldasIncorrectas As Boolean = False
-    'Indica que es el cruzamiento sobre el que se va a actuar:creado u original
-    Dim cruzamiento As CCruzMadre = Nothing
+    'Indica que es el cruzamiento sobre el que se va a actuar:creado u original (Object: sus métodos, propios de cada tipo de cruzamiento, se enlazan al ejecutarse)
+    Dim cruzamiento As Object = Nothing
 
     'Indica si se ha seleccionado una carretera en el formulario para cotas,
     'en tal caso el cruzamiento no se creará y se utilizará para calcular las cotas 

@@ -20,6 +20,8 @@ Public Class FEditarCruzamientos
 
     Public Sub New()
         InitializeComponent()
+        ' Mono drops a DataMember set before its table exists (the designer's order), so it is set again.
+        Me.BSCruzamientos.DataMember = "TablaCruzamientos"
         Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.DoubleBuffer, True)
         Me.SetStyle(ControlStyles.UserPaint, True)
     End Sub
@@ -264,7 +266,8 @@ Public Class FEditarCruzamientos
     Private Sub OrdenarSegunDistOrigen()
         Dim cruz As CCruzMadre = Nothing
         'Ordeno la tabla
-        Me.BSCruzamientos.Sort = "Distancia al punto origen ASC"
+        ' Sorted on the underlying DataView: Mono's BindingSource.Sort rejects column names with spaces.
+        CType(Me.BSCruzamientos.List, DataView).Sort = "Distancia al punto origen ASC"
         Me.BSCruzamientos.Position = 0
 
         'Ordeno los Cruzamientos de la Lista de Cruzamientos

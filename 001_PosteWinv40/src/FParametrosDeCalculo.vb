@@ -185,6 +185,8 @@ Public Class FParametrosDeCalculo
                     Else
                         ReDim Preserve indFilasRepetidas(UBound(indFilasRepetidas) + 1)
                     End If
+                    ' The new slot is not a claim yet, so its default 0 must not hide row 0.
+                    indFilasRepetidas(UBound(indFilasRepetidas)) = -1
 
                     selecc = 0
 

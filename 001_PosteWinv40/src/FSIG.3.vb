@@ -298,6 +298,9 @@ Partial Public Class FSIG
             EliminarCapasQueNoEstanEnLista()
             'Vaciar estructuras tmp
             VaciarEstructurasTmpShapeFiles()
+        ElseIf DialogResult = Windows.Forms.DialogResult.OK Then
+            'El SIG aceptado queda guardado en el proyecto
+            GuardarSIG()
         End If
 
     End Sub

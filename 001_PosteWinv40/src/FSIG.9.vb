@@ -339,6 +339,30 @@ Partial Public Class FSIG
         Return tmp
     End Function
 
+    ''' <summary>
+    ''' Guarda en el SIG del proyecto las capas abiertas (los shapefiles con su función y tipo de cruzamiento) y la
+    ''' anchura y altura de cruzamiento por defecto, que son las que CargarSIG vuelve a cargar.
+    ''' </summary>
+    Private Sub GuardarSIG()
+        If MConfiguracionEjecutable.General.GetSIG() Is Nothing Then MConfiguracionEjecutable.General.CrearSIG()
+        Dim sigProyecto As CSIG = MConfiguracionEjecutable.General.GetSIG()
+        sigProyecto.SetAnchuraCruzDefault(anchuraCruzDefault)
+        sigProyecto.SetAlturaCruzDefault(alturaCruzDefault)
+        sigProyecto.GetListadoCapas().Clear()
+        For Each grid As MapWinGIS.Grid In GetListadoGrids()
+            sigProyecto.GetListadoCapas().Add(New CCapaSIG(grid.Filename, CCapaSIG.ETipoCapa.Grid))
+        Next
+        For Each imagen As MapWinGIS.Image In GetImages()
+            sigProyecto.GetListadoCapas().Add(New CCapaSIG(imagen.Filename, CCapaSIG.ETipoCapa.Image))
+        Next
+        For Each shp As CShapeFile_SIG In GetShapesFilesTmp({FUNCION_SHAPEFILE.USUARIO, FUNCION_SHAPEFILE.CONTORNO})
+            Dim capa As New CCapaSIG(shp.shapeFile.Filename, CCapaSIG.ETipoCapa.ShapeFile)
+            capa.SetFuncionShapefile(shp.funcionShapeFile)
+            capa.SetTipoCruzamiento(shp.tipoCruzamiento)
+            sigProyecto.GetListadoCapas().Add(capa)
+        Next
+    End Sub
+
     Public Function GetAnchuraCruzDefault() As Double
         Return Me.anchuraCruzDefault
     End Function

@@ -300,11 +300,7 @@ Partial Public Module MClases_Genericas_NL
         End Function
 
 
-        ''' <summary>
-        ''' Shadows hides the base member, so a call made through a CGeneral reference reaches the
-        ''' base version, not this list.
-        ''' </summary>
-        Public Shadows Function GetListadoCantonesNL() As List(Of CCantonNL)
+        Public Overrides Function GetListadoCantonesNL() As List(Of CCantonNL)
             Return Me.listadoCantonesNL
         End Function
 

@@ -8,6 +8,7 @@
 // attribute is the class id, docks it inside itself, and hands it to AttachInterfaces and CreateSink.
 namespace AxVECAD_OCXLib.System.Windows.Forms
 {
+    using global::System.Linq;
     using ComTypes = global::System.Runtime.InteropServices.ComTypes;
 
     public abstract class AxHost : global::System.Windows.Forms.Control, global::System.ComponentModel.ISupportInitialize
@@ -83,9 +84,10 @@ namespace AxVECAD_OCXLib.System.Windows.Forms
                     return found;
                 global::System.Guid guid = new global::System.Guid(clsid);
                 var assemblies = new global::System.Collections.Generic.List<global::System.Reflection.Assembly>(global::System.AppDomain.CurrentDomain.GetAssemblies());
-                string dir = global::System.IO.Path.GetDirectoryName(typeof(AxHost).Assembly.Location);
+                // The folder of this assembly as it was loaded (CodeBase: a test runner may run a shadow copy) and the application's.
+                var dirs = new[] { global::System.IO.Path.GetDirectoryName(new global::System.Uri(typeof(AxHost).Assembly.CodeBase).LocalPath), global::System.AppDomain.CurrentDomain.BaseDirectory };
                 byte[] text = global::System.Text.Encoding.ASCII.GetBytes(clsid);
-                foreach (string file in global::System.IO.Directory.GetFiles(dir, "*.dll"))
+                foreach (string file in dirs.Where(global::System.IO.Directory.Exists).SelectMany(d => global::System.IO.Directory.GetFiles(d, "*.dll")).Distinct())
                 {
                     if (IndexOf(global::System.IO.File.ReadAllBytes(file), text) >= 0)
                         assemblies.Add(global::System.Reflection.Assembly.LoadFrom(file));

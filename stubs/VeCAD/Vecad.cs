@@ -166,9 +166,11 @@ namespace VeCADStandIn
             Focus();
             mouse = e.Location;
             double x = ToDwgX(e.X), y = ToDwgY(e.Y);
-            if (Raise(s => s.MouseDown(Button(e.Button), Flags(), e.X, e.Y, x, y))) return;
-            if (e.Button == MouseButtons.Middle || (e.Button == MouseButtons.Left && command == 107)) { dragging = true; dragFrom = e.Location; return; }
+            // A handler answering SetReturnInt(1) refuses the default picking and panning; a command the
+            // program started (zoom window or real time, distance) still takes its clicks.
+            bool refused = Raise(s => s.MouseDown(Button(e.Button), Flags(), e.X, e.Y, x, y));
             if (e.Button == MouseButtons.Right) { command = 0; commandPoints.Clear(); return; }
+            if ((e.Button == MouseButtons.Middle && !refused) || (e.Button == MouseButtons.Left && command == 107)) { dragging = true; dragFrom = e.Location; return; }
             if (e.Button != MouseButtons.Left) return;
             if (command == 106 || command == 952)
             {
@@ -180,7 +182,7 @@ namespace VeCADStandIn
                 command = 0; commandPoints.Clear();
                 return;
             }
-            int hEnt = GetEntityByCursor();
+            int hEnt = refused ? 0 : GetEntityByCursor();
             if (hEnt != 0) { SelectEntity(hEnt, 1); Raise(s => s.EntSelect(hEnt, 1)); }
         }
 

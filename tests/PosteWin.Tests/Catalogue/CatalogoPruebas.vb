@@ -4,14 +4,14 @@ Imports System.Windows.Forms
 
 ''' <summary>Datos y accesos comunes de las pruebas de los catálogos: una copia de las bases de datos que se entregan.</summary>
 Partial Public Class CatalogoTests
-    Private ReadOnly Programa As Assembly = GetType(FEditarConductores).Assembly
+    Private Shared ReadOnly Programa As Assembly = GetType(FEditarConductores).Assembly
 
     ''' <summary>
     ''' Copia la carpeta Config entregada junto al programa en una carpeta de la prueba y apunta a ella las tres
     ''' bases de datos (|DataDirectory| y CONEXION_SGBD_APOYOS) y la carpeta de configuración (ficheros de apoyos).
     ''' </summary>
     Private Shared Function PrepararBasesDeDatos() As String
-        Dim origen As String = Path.Combine(Path.GetDirectoryName(Programa.Location), "Config")
+        Dim origen As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Config")
         Dim destino As String = Path.Combine(Path.GetTempPath(), "catalogo_pruebas_" & Guid.NewGuid().ToString("N"), "Config")
         For Each fichero As String In Directory.GetFiles(origen, "*", SearchOption.AllDirectories)
             Dim copia As String = Path.Combine(destino, fichero.Substring(origen.Length + 1))
@@ -22,6 +22,8 @@ Partial Public Class CatalogoTests
         Modulo("MConfiguracion").GetField("CONEXION_SGBD_APOYOS").SetValue(Nothing, "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & destino & "\DBMS_Apoyos_Evravel.mdb;")
         Modulo("MRestaurarGuardarConfiguraciones").GetField("directorioConfiguracion", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, destino & "\")
         Modulo("MSGBDElegirApoyos").GetField("ds_sgbd", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Nothing)
+        MConfiguracionEjecutable.General = New MClases_Genericas.CGeneral()
+        Llamar(Modulo("MRestaurarGuardarConfiguraciones"), "ComprobarYEstablecerConfiguracion")
         Return destino
     End Function
 
@@ -32,8 +34,12 @@ Partial Public Class CatalogoTests
     ''' <summary>Llama a un método (también privado o de un módulo) como lo hace el propio programa.</summary>
     Private Shared Function Llamar(obj As Object, metodo As String, ParamArray args() As Object) As Object
         Dim tipo As Type = If(TypeOf obj Is Type, CType(obj, Type), obj.GetType())
-        Dim m As MethodInfo = tipo.GetMethods(BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).
-            First(Function(x) x.Name = metodo AndAlso x.GetParameters().Length = args.Length)
+        Dim m As MethodInfo = Nothing
+        Do While m Is Nothing
+            m = tipo.GetMethods(BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly).
+                FirstOrDefault(Function(x) x.Name = metodo AndAlso x.GetParameters().Length = args.Length)
+            tipo = tipo.BaseType
+        Loop
         Return m.Invoke(If(TypeOf obj Is Type, Nothing, obj), args)
     End Function
 
@@ -56,7 +62,7 @@ Partial Public Class CatalogoTests
                                    If cuadro Is Nothing Then Return
                                    reloj.Stop()
                                    If antes IsNot Nothing Then antes(cuadro)
-                                   Dim b As Button = TryCast(cuadro.Controls.Find(boton, True).FirstOrDefault(), Button)
+                                   Dim b As Button = If(boton = "", Nothing, TryCast(cuadro.Controls.Find(boton, True).FirstOrDefault(), Button))
                                    If b IsNot Nothing Then b.PerformClick() Else cuadro.DialogResult = DialogResult.Yes
                                End Sub
         reloj.Start()

@@ -151,7 +151,6 @@ Partial Public Class CatalogoTests
         apoyo.SetIndexArmado(0)
         apoyo.SetIndexKTerreno(1)
         apoyo.SetDistMinFases(1.0)
-        apoyo.SetDistanciaMinimaMasaPuntosCables(0.2)
         Dim puntos(3) As CPuntoCable
         For i As Integer = 0 To 3
             puntos(i) = New CPuntoCable(0)
@@ -162,6 +161,7 @@ Partial Public Class CatalogoTests
             Next
         Next
         apoyo.SetVectorPuntosCable(puntos)
+        apoyo.SetDistanciaMinimaMasaPuntosCables(0.2)
         apoyo.SetAltura(8, False)
         Return apoyo
     End Function

@@ -3,9 +3,17 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports PosteWin_v4._0.MClases_Genericas
 
-''' <summary>Línea pequeña hecha por las pruebas del núcleo y acceso a los módulos Friend del programa.</summary>
+' Las pruebas comparten el único CGeneral del programa (MConfiguracionEjecutable.General) y sus formularios: una a una.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>Línea pequeña hecha por las pruebas del núcleo y acceso a las partes Friend del programa.</summary>
 Friend Module CorePruebas
     Friend ReadOnly Directorio As String = Path.Combine(Path.GetTempPath(), "core_pruebas_" & Process.GetCurrentProcess().Id)
+
+    ''' <summary>Tensión de tendido (daN) del conductor a 15 ºC sin sobrecarga, la condición limitante de la zona A.</summary>
+    Friend Const TENSE_TENDIDO As Double = 300
+    ''' <summary>Peso del conductor (kg/m).</summary>
+    Friend Const PESO As Double = 0.189
 
     ''' <summary>Llama a un método (también Friend o Private) de un módulo del programa.</summary>
     Friend Function LlamarModulo(modulo As String, metodo As String, ParamArray args() As Object) As Object
@@ -14,17 +22,24 @@ Friend Module CorePruebas
         Return m.Invoke(Nothing, args)
     End Function
 
-    ''' <summary>La instancia por defecto de un formulario del programa (My.Forms), la misma que usa el código del programa.</summary>
+    ''' <summary>Llama a un método (también Friend o Private) de un objeto del programa.</summary>
+    Friend Function Llamar(obj As Object, metodo As String, ParamArray args() As Object) As Object
+        Dim m As MethodInfo = obj.GetType().GetMethods(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).First(Function(x) x.Name = metodo AndAlso x.GetParameters().Length = args.Length)
+        Return m.Invoke(obj, args)
+    End Function
+
+    ''' <summary>La instancia por defecto de un formulario del programa (My.Forms), la que usa el propio programa.</summary>
     Friend Function Formulario(nombre As String) As Form
         Dim t As Type = GetType(CGeneral).Assembly.GetType("PosteWin_v4._0.My.MyProject")
         Dim forms As Object = t.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing)
         Return CType(forms.GetType().GetProperty(nombre).GetValue(forms), Form)
     End Function
 
-    ''' <summary>Llama a un método (también privado) de un objeto del programa.</summary>
-    Friend Function Llamar(obj As Object, metodo As String, ParamArray args() As Object) As Object
-        Dim m As MethodInfo = obj.GetType().GetMethods(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).First(Function(x) x.Name = metodo AndAlso x.GetParameters().Length = args.Length)
-        Return m.Invoke(obj, args)
+    ''' <summary>La ventana principal con la de planos cargada (su perfil y su planta), como al arrancar el programa.</summary>
+    Friend Function VentanaPrincipal() As Form
+        Dim planos As Form = Formulario("FPlanos")
+        If Llamar(planos, "GetPerfil") Is Nothing Then Llamar(planos, "FContenidoPlanos_Load", planos, EventArgs.Empty)
+        Return Formulario("FControladorMDI")
     End Function
 
     ''' <summary>Un proyecto nuevo con los parámetros de cálculo por defecto.</summary>
@@ -34,18 +49,65 @@ Friend Module CorePruebas
         Return MConfiguracionEjecutable.General
     End Function
 
-    ''' <summary>Tres apoyos en línea recta (vanos de 100 y 150 m, el del medio 5 m más alto) unidos por sus catenarias.</summary>
-    Friend Sub CrearLineaTresApoyos(general As CGeneral)
+    ''' <summary>
+    ''' Línea de tres apoyos (vanos de 100 y 150 m con 5 m de desnivel, en planta una recta) y un conductor
+    ''' trifásico tendido a TENSE_TENDIDO a 15 ºC, con las condiciones de la zona A que el usuario da en los
+    ''' diálogos de parámetros; los cantones verificados, como los deja la ventana de cantones.
+    ''' </summary>
+    Friend Function CrearLineaTresApoyos() As CGeneral
+        Dim planos As Form = Formulario("FPlanos")
+        VentanaPrincipal()
+        Dim general As CGeneral = NuevoGeneral()
+        Dim p As CParametrosDeCalculo = general.GetParametrosDeCalculo
+        p.GetCondicionesLimitanteTense.GetListaCondTenseZonaA()(0) = New CCondicionLimTense()
+        p.GetCondicionesLimitanteTense.GetListaCondTenseZonaA()(0).SetTemperatura(15)
+        p.GetCondicionesFlechaMaxima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA()(0) = New CCondicionTraccionOFlechasOTendidoOAngDesvCad(50, 0, 0)
+        p.GetCondicionesFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA()(0) = New CCondicionTraccionOFlechasOTendidoOAngDesvCad(15, 0, 0)
+        For Each zona In {p.GetCondicionesTendidos.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA(), p.GetCondicionesTendidos.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaB(), p.GetCondicionesTendidos.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaC(), p.GetCondicionesTendidos.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaU()}
+            For n As Integer = 0 To zona.Length - 1
+                zona(n) = New CCondicionTraccionOFlechasOTendidoOAngDesvCad(-5 + 5 * n, 0, 0)
+            Next
+        Next
+
+        Dim aislador As New CAislador("U70BS")
+        aislador.SetLongitud(1.0) : aislador.SetPeso(5) : aislador.SetSuperficieExpuesta(0.1)
+        Dim conductor As New CConductorEnLinea()
+        conductor.SetNombre("LA-56") : conductor.SetPeso(PESO) : conductor.SetSeccion(54.6) : conductor.SetModuloElasticidad(7900)
+        conductor.SetCoeficienteDilatacion(0.0000191) : conductor.SetCargaRotura(1640) : conductor.SetDiametroAparente(9.45)
+        conductor.SetNumCables(3) : conductor.SetIndexFuncionCable(0)
+        conductor.SetAisladorSuspension(aislador) : conductor.SetAisladorAmarre(aislador)
+        conductor.GetValoresCondiciones.GetCondicionesZonaA()(0) = TENSE_TENDIDO
+        DirectCast(general.GetListadoConductoresEnLinea, List(Of CConductorEnLinea)).Add(conductor)
+        general.GetListadoAisladoresEnLinea.Add(aislador)
+
+        Dim traza As New CPolilinea("[LWPOLYLINE]")
+        traza.InsertarPunto(New CPunto(0, 0, 0))
+        traza.InsertarPunto(New CPunto(250, 0, 0))
+        general.SetNombreCapaTrazado("Trazado")
+        general.GetListadoCapasPlanta.Add("Trazado", New List(Of CEntidadBase) From {traza})
+
         Dim xs() As Double = {0, 100, 250}
         Dim zs() As Double = {200, 205, 200}
+        Dim planta As Object = Llamar(planos, "GetPlanta")
         For i As Integer = 0 To 2
+            general.GetTrazadoPerfil.Add(New CPuntoTopografico(CStr(i + 1), New CPunto(xs(i), 0, zs(i))))
             general.GetListadoApoyos.Add(New CApoyo(New CPunto(xs(i), 0, zs(i)), 14, If(i = 1, 0, 3), False, Nothing, 0, 0, 0, 0, 0, CStr(i + 1), 0))
+            Llamar(planta, "InsertarApoyo", i, False)
         Next
         For i As Integer = 1 To 2
             Dim catenaria As New CCatenaria(0)
             catenaria.SetEsPreferente(True)
+            catenaria.SetVano(xs(i) - xs(i - 1))
+            catenaria.SetDesnivel(zs(i) - zs(i - 1))
+            catenaria.SetIndexZona(0)
+            catenaria.CalcularB()
             general.GetListadoApoyos(i - 1).SetCatenariaDER(catenaria, 0)
             general.GetListadoApoyos(i).SetCatenariaIZQ(catenaria, 0)
         Next
-    End Sub
+
+        general.CalcularCantones()
+        general.SetHayQueCalcularCantones(False)
+        general.CalcularPuntosCable()
+        Return general
+    End Function
 End Module

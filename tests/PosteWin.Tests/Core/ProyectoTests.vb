@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Windows.Forms
 Imports PosteWin_v4._0.MClases_Genericas
 Imports Xunit
 
@@ -6,22 +7,66 @@ Imports Xunit
 Public Class ProyectoTests
 
     <Fact>
+    Public Sub NuevoProyectoVaciaLaLinea()
+        Dim ventana As Form = VentanaPrincipal()
+        Dim general As CGeneral = CrearLineaTresApoyos()
+        general.GetListadoCruzamientos.Add(New CCarretera(1, 2, "A-23", 40))
+        general.SetKElegida(1000)
+        general.SetDirectorioProyecto(Path.Combine(Directorio, "Viejo"))
+
+        Llamar(ventana, "ProyectoNuevo")
+
+        Assert.Empty(general.GetListadoApoyos)
+        Assert.Empty(general.GetListadoConductoresEnLinea)
+        Assert.Empty(general.GetListadoCantones)
+        Assert.Empty(general.GetListadoCruzamientos)
+        Assert.Equal(850.0, general.GetKElegida)
+        Assert.Equal("", general.GetDirectorioProyecto)
+        Assert.True(general.GetHayQueCalcularCantones)
+        Assert.Equal("Postewin v5.2", ventana.Text)
+    End Sub
+
+    <Fact>
     Public Sub GuardarYAbrirDevuelveLaLineaComoEstaba()
-        Dim general As CGeneral = NuevoGeneral()
-        CrearLineaTresApoyos(general)
+        Dim ventana As Form = VentanaPrincipal()
+        Dim general As CGeneral = CrearLineaTresApoyos()
+        general.GetListadoCruzamientos.Add(New CCarretera(1, 2, "A-23", 40))
         general.GetParametrosDeCalculo.SetVelocidadViento(140)
         Dim dir As String = Path.Combine(Directorio, "Linea1")
-        LlamarModulo("MRestaurarGuardarConfiguraciones", "GuardarProyecto", dir, False)
+        general.SetDirectorioProyecto(dir)
+
+        Llamar(ventana, "BGuardar_Click", ventana, EventArgs.Empty)
         Assert.True(File.Exists(Path.Combine(dir, "Linea1.plp")))
 
         NuevoGeneral()
         LlamarModulo("MRestaurarGuardarConfiguraciones", "CargarProyecto", dir)
         Dim abierto As CGeneral = MConfiguracionEjecutable.General
         Assert.NotSame(general, abierto)
-        Assert.Equal(3, abierto.GetListadoApoyos.Count)
         Assert.Equal({"1", "2", "3"}, abierto.GetListadoApoyos.Select(Function(a) a.GetDenominacion).ToArray())
+        Assert.Equal(100.0, abierto.GetListadoApoyos(0).GetCatenariaDER(0).GetVano)
+        Assert.Same(abierto.GetListadoApoyos(0).GetCatenariaDER(0), abierto.GetListadoApoyos(1).GetCatenariaIZQ(0))
+        Assert.Equal("LA-56", abierto.GetListadoConductoresEnLinea(0).GetNombre)
+        Assert.Equal(TENSE_TENDIDO, abierto.GetListadoConductoresEnLinea(0).GetValoresCondiciones.GetCondicionesZonaA()(0))
         Assert.Equal(140.0, abierto.GetParametrosDeCalculo.GetVelocidadViento)
+        Assert.Equal("A-23", abierto.GetListadoCruzamientos.Single().GetDenominacion)
+        Assert.Equal(general.GetListadoCantones(0).GetVanoRegulacion, abierto.GetListadoCantones(0).GetVanoRegulacion)
         Assert.Equal(dir, abierto.GetDirectorioProyecto)
+        Assert.Equal("Linea1", abierto.GetNombreProyecto)
+    End Sub
+
+    <Fact>
+    Public Sub GuardarOtraVezGuardaElAnteriorComoCopia()
+        Dim general As CGeneral = CrearLineaTresApoyos()
+        Dim dir As String = Path.Combine(Directorio, "Linea2")
+        general.SetDirectorioProyecto(dir)
+        LlamarModulo("MRestaurarGuardarConfiguraciones", "GuardarProyecto", dir, False)
+        Dim primero As Byte() = File.ReadAllBytes(Path.Combine(dir, "Linea2.plp"))
+
+        general.GetParametrosDeCalculo.SetVelocidadViento(160)
+        LlamarModulo("MRestaurarGuardarConfiguraciones", "GuardarProyecto", dir, False)
+
+        Assert.Equal(primero, File.ReadAllBytes(Path.Combine(dir, "Linea2.bck")))
+        Assert.NotEqual(primero, File.ReadAllBytes(Path.Combine(dir, "Linea2.plp")))
     End Sub
 
 End Class

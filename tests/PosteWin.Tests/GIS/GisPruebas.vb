@@ -52,12 +52,15 @@ Friend Module GisPruebas
         Return CType(forms.GetType().GetProperty(nombre).GetValue(forms), Form)
     End Function
 
-    ''' <summary>Ventana SIG con la planta cargada (la ventana de planos se abre al arrancar el programa).</summary>
     Friend Function NuevoSIG() As FSIG
-        If Not Formulario("FPlanos").Visible Then Formulario("FPlanos").Show()
-        Application.DoEvents()
         Return New FSIG()
     End Function
+
+    ''' <summary>Abre la ventana de planos, como al arrancar el programa: su planta calcula los cortes del trazado con los grids.</summary>
+    Friend Sub AbrirPlanos()
+        If Not Formulario("FPlanos").Visible Then Formulario("FPlanos").Show()
+        Application.DoEvents()
+    End Sub
 
     Friend Function CargarCapa(sig As FSIG, ruta As String) As Integer
         Return CInt(Llamar(sig, "CargarCapa", ruta, Nothing, ETipoAperturaVentanaColorGridSIG.NoAbrir))

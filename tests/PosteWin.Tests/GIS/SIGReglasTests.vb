@@ -11,6 +11,7 @@ Public Class SIGReglasTests
 
     <Fact>
     Public Sub CotasFueraDelGridTomanLaValidaAnterior()
+        AbrirPlanos()
         Dim sig As FSIG = NuevoSIG()
         CargarCapa(sig, CrearGrid("mdt11"))
         Trazar(sig, 1405, 2255, 1605, 2255)
@@ -24,6 +25,7 @@ Public Class SIGReglasTests
 
     <Fact>
     Public Sub TrazadoSinNingunaCotaNoEsValido()
+        AbrirPlanos()
         Dim sig As FSIG = NuevoSIG()
         CargarCapa(sig, CrearGrid("mdt12"))
         Trazar(sig, 3000, 3000, 3200, 3000)
@@ -33,10 +35,11 @@ Public Class SIGReglasTests
 
     <Fact>
     Public Sub PoligonoCruzadoDaSuAnchuraEnElTrazado()
+        AbrirPlanos()
         Dim sig As FSIG = NuevoSIG()
         CargarCapa(sig, CrearGrid("mdt13"))
-        CargarCapa(sig, CrearShapefile("edificio13", SHP_POLYGON, 1200, 2200, 1240, 2200, 1240, 2300, 1200, 2300, 1200, 2200))
-        sig.GetShapesFilesTmp({FUNCION_SHAPEFILE.USUARIO})(0).tipoCruzamiento = 7
+        CargarCapa(sig, CrearShapefile("recinto13", SHP_POLYGON, 1200, 2200, 1240, 2200, 1240, 2300, 1200, 2300, 1200, 2200))
+        sig.GetShapesFilesTmp({FUNCION_SHAPEFILE.USUARIO})(0).tipoCruzamiento = 9
         Trazar(sig, 1105, 2255, 1305, 2255)
         Llamar(sig, "ObtenerCoordenadasPerfil")
         Llamar(sig, "ComprobarCotasValidas")

@@ -33,6 +33,7 @@ Public Class SIGTests
 
     <Fact>
     Public Sub TrazadoTomaLasCotasDelGrid()
+        AbrirPlanos()
         Dim sig As FSIG = NuevoSIG()
         CargarCapa(sig, CrearGrid("mdt2"))
         Trazar(sig, 1105, 2255, 1305, 2255)
@@ -69,6 +70,7 @@ Public Class SIGTests
 
     <Fact>
     Public Sub CruzamientoConUnaLineaDeUnaCapa()
+        AbrirPlanos()
         Dim sig As FSIG = NuevoSIG()
         CargarCapa(sig, CrearGrid("mdt4"))
         CargarCapa(sig, CrearShapefile("linea4", SHP_POLYLINE, 1200, 2100, 1200, 2400))
@@ -95,6 +97,63 @@ Public Class SIGTests
         visor.Close()
         Assert.NotNull(tin)
         Assert.InRange(tin.NumTriangles, 100, 800)
+    End Sub
+
+    <Fact>
+    Public Sub CapaOnlineDesdeElServidorDeLaLista()
+        Dim datos As String = Path.Combine(Directorio, "wms")
+        Directory.CreateDirectory(datos)
+        File.Copy(CrearGrid("mdt6"), Path.Combine(datos, "mdt6.asc"), True)
+        Dim libre As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        libre.Start()
+        Dim puerto As String = CType(libre.LocalEndpoint, Net.IPEndPoint).Port.ToString()
+        libre.Stop()
+        Dim servidor As New Threading.Thread(Sub() SIGOnline.Program.Main({puerto, datos})) With {.IsBackground = True}
+        servidor.Start()
+        Threading.Thread.Sleep(500)
+        Dim config As String = GetType(FSIG).Assembly.GetType("PosteWin_v4._0.MRestaurarGuardarConfiguraciones").GetMethod("GetDirectorioConfiguracion", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(Nothing, Nothing)
+        Directory.CreateDirectory(config)
+        File.WriteAllText(config & "servidoresSIG.xml", "<listaServidores><servidor direccion=""http://127.0.0.1:" & puerto & "/wms?SERVICE=WMS&amp;REQUEST=GetCapabilities"" nombre=""SIG local""/></listaServidores>")
+
+        Dim sig As FSIG = NuevoSIG()
+        Dim catalogo As Form = Formulario("FCatalogoOnline")
+        AddHandler catalogo.Shown, Sub()
+                                       CType(Campo(catalogo, "_CBListaServidores"), ComboBox).SelectedIndex = 1
+                                       Llamar(catalogo, "BConectar_Click", catalogo, EventArgs.Empty)
+                                       catalogo.GetType().GetField("capaSeleccionada", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(catalogo, Llamar(catalogo, "ObtenerItemDelCatalogoValido", "mdt6 (OGCWMS)", Campo(catalogo, "catalogItems")))
+                                       catalogo.DialogResult = DialogResult.OK
+                                   End Sub
+        Llamar(sig, "BInsertarCapaOnline_Click", sig, EventArgs.Empty)
+
+        Dim imagen As MapWinGIS.Image = sig.GetImages().Single()
+        Assert.Equal(500 / 512, imagen.dX, 6)
+        Assert.Equal(1000 + 500 / 1024, imagen.XllCenter, 6)
+        Dim mapa As New System.Drawing.Bitmap(imagen.Picture)
+        Assert.True(mapa.GetPixel(500, 256).R > mapa.GetPixel(10, 256).R)
+    End Sub
+
+    <Fact>
+    Public Sub TrazadoAceptadoPasaAlProyectoConSusCapas()
+        MConfiguracionEjecutable.General = New CGeneral()
+        MConfiguracionEjecutable.General.SetParametrosDeCalculo(New CParametrosDeCalculo())
+        AbrirPlanos()
+        Dim sig As FSIG = Formulario("FSIG")
+        Dim grid As String = CrearGrid("mdt7")
+        AddHandler sig.Shown, Sub()
+                                  CargarCapa(sig, grid)
+                                  CargarCapa(sig, CrearShapefile("linea7", SHP_POLYLINE, 1200, 2100, 1200, 2400))
+                                  Trazar(sig, 1105, 2255, 1305, 2255)
+                                  Llamar(sig, "BAceptar_Click", sig, EventArgs.Empty)
+                              End Sub
+        Assert.Equal(DialogResult.OK, sig.ShowDialog())
+        CType(Formulario("FPlanos"), FPlanos).CargarPlanoSIG()
+
+        Dim capas As List(Of CCapaSIG) = MConfiguracionEjecutable.General.GetSIG().GetListadoCapas()
+        Assert.Contains(capas, Function(c) c.GetRutaAbsoluta() = grid AndAlso c.GetTipoCapa() = CCapaSIG.ETipoCapa.Grid)
+        Assert.Equal(EModoEntradaDatos.MODO_SIG, MConfiguracionEjecutable.General.GetModoEntradaDatos())
+        Dim perfil As List(Of CPuntoTopografico) = MConfiguracionEjecutable.General.GetTrazadoPerfil()
+        Assert.Equal(110, perfil.First.GetCoordenadas.GetZ, 6)
+        Assert.Equal(1305, perfil.Last.GetCoordenadas.GetX, 6)
     End Sub
 
 End Class

@@ -1,0 +1,11 @@
+Imports Xunit
+
+''' <summary>Inicio de sesión como lo hace el programa al mostrar la ventana principal.</summary>
+Public Class RegistroTests
+
+    <Fact>
+    Public Sub ElInicioDeSesionHabilitaLaVentanaPrincipal()
+        Assert.True(CBool(LlamarModulo("MConnect", "Login")))
+    End Sub
+
+End Class

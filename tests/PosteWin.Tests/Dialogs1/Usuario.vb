@@ -1,0 +1,95 @@
+Imports System.Globalization
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+
+''' <summary>
+''' Plays a user on the program's modal dialogs: each step waits until a shown form of its type is
+''' open and then runs on that form's message loop; message boxes met on the way are recorded
+''' (title: text) and answered. The program reads decimals with a comma, so it runs under es-ES.
+''' </summary>
+Friend Class Usuario
+    Private ReadOnly pasos As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly reloj As New System.Windows.Forms.Timer With {.Interval = 40}
+    Private esperas As Integer
+    Public ReadOnly Mensajes As New List(Of String)
+    Public Property RespuestaMensajes As DialogResult = DialogResult.OK
+    Private fallo As Exception
+
+    Public Function Luego(Of T As Form)(accion As Action(Of T)) As Usuario
+        pasos.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) accion(DirectCast(f, T))))
+        Return Me
+    End Function
+
+    Public Function Ejecutar(mostrar As Func(Of DialogResult)) As DialogResult
+        Dim cultura = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("es-ES")
+        AddHandler reloj.Tick, AddressOf Paso
+        reloj.Start()
+        Dim resultado As DialogResult
+        Try
+            resultado = mostrar()
+        Finally
+            reloj.Stop()
+            Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        If fallo IsNot Nothing Then Throw New Exception("Un paso falló", fallo)
+        Assert.True(pasos.Count = 0, "Pasos sin ejecutar: " & pasos.Count & " " & String.Join(" | ", Mensajes))
+        Return resultado
+    End Function
+
+    Private Sub Paso(sender As Object, e As EventArgs)
+        esperas += 1
+        Dim abiertas = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
+        Dim caja = abiertas.FirstOrDefault(Function(f) f.GetType().FullName.Contains("MessageBox"))
+        If caja IsNot Nothing Then
+            Dim texto = caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Mensajes.Add(caja.Text & ": " & If(texto Is Nothing, "", CStr(texto.GetValue(caja))))
+            caja.DialogResult = RespuestaMensajes
+        ElseIf esperas > 250 Then
+            ' About ten seconds with nothing to do: the last dialog is closed so the test fails
+            ' instead of hanging.
+            If abiertas.Count > 0 Then abiertas.Last().Close()
+        ElseIf pasos.Count > 0 Then
+            Dim siguiente = pasos.Peek()
+            Dim destino = abiertas.LastOrDefault(Function(f) f.GetType() Is siguiente.Key)
+            If destino IsNot Nothing Then
+                pasos.Dequeue()
+                esperas = 0
+                destino.BeginInvoke(New Action(Sub()
+                                                   Try
+                                                       siguiente.Value.Invoke(destino)
+                                                   Catch ex As Exception
+                                                       fallo = ex
+                                                       pasos.Clear()
+                                                       For Each f In abiertas.AsEnumerable().Reverse()
+                                                           f.Close()
+                                                       Next
+                                                   End Try
+                                               End Sub))
+            End If
+        End If
+    End Sub
+End Class
+
+Friend Module Controles
+    ''' <summary>The form's control of that name, at any depth.</summary>
+    <Runtime.CompilerServices.Extension()>
+    Public Function Buscar(Of C As Control)(f As Form, nombre As String) As C
+        Return DirectCast(f.Controls.Find(nombre, True).First(), C)
+    End Function
+
+    ''' <summary>Types a value into a box, and moves the focus on so its Leave check runs.</summary>
+    <Runtime.CompilerServices.Extension()>
+    Public Sub Escribir(f As Form, nombre As String, valor As String)
+        Dim caja = f.Buscar(Of Control)(nombre)
+        caja.Focus()
+        caja.Text = valor
+        f.SelectNextControl(caja, True, True, True, True)
+    End Sub
+
+    <Runtime.CompilerServices.Extension()>
+    Public Sub Pulsar(f As Form, nombre As String)
+        f.Buscar(Of Button)(nombre).PerformClick()
+    End Sub
+End Module
