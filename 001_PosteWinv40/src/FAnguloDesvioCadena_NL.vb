@@ -286,6 +286,8 @@ Public Class FAnguloDesvioCadena_NL
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub TCControlZonas_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TCControlZonas.SelectedIndexChanged
+        ' Mono raises this also when TabPages.Clear removes the last page, with no tab selected.
+        If TCControlZonas.SelectedIndex < 0 Then Exit Sub
         ' Actualizamos los datos en el TabPage de la nueva zona
         ActualizarTabPage()
     End Sub

@@ -142,6 +142,8 @@ Public Class FAnguloDesvioPlanta_NL
     End Sub
 
     Private Sub TCControlZonas_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TCControlZonas.SelectedIndexChanged
+        ' Mono raises this also when TabPages.Clear removes the last page, with no tab selected.
+        If TCControlZonas.SelectedIndex < 0 Then Exit Sub
         ActualizarTabPage()
     End Sub
 End Class

@@ -811,6 +811,8 @@ Public Class FCondicionesClima_NL
 #Region "Cambio de zona"
 
     Private Sub TCControlZonas_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TCControlZonas.SelectedIndexChanged
+        ' Mono raises this also when TabPages.Clear removes the last page, with no tab selected.
+        If TCControlZonas.SelectedIndex < 0 Then Exit Sub
         ActualizarTabPage()
     End Sub
 

@@ -224,6 +224,8 @@ Public Class FCondicionesFlecha_NL
     ''' Se actualiza el tabpage en función de la ZonaNL
     ''' </summary>
     Private Sub TCControlZonas_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TCControlZonas.SelectedIndexChanged
+        ' Mono raises this also when TabPages.Clear removes the last page, with no tab selected.
+        If TCControlZonas.SelectedIndex < 0 Then Exit Sub
         ActualizarTabPage()
     End Sub
     Private Sub ActualizarTabPage()

@@ -226,6 +226,8 @@ Public Class FConfigChile_NL
     End Sub
 
     Private Sub TCControlZonas_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TCControlZonas.SelectedIndexChanged
+        ' Mono raises this also when TabPages.Clear removes the last page, with no tab selected.
+        If TCControlZonas.SelectedIndex < 0 Then Exit Sub
         ' Save before refreshing: posZonaActual still holds the tab being left, and
         ' ActualizarTabPage moves it to the new tab.
         Me.GuardarTabPage()

@@ -366,6 +366,8 @@ Public Class FConfigPeru_NL
     End Sub
 
     Private Sub TCControlZonas_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TCControlZonas.SelectedIndexChanged
+        ' Mono raises this also when TabPages.Clear removes the last page, with no tab selected.
+        If TCControlZonas.SelectedIndex < 0 Then Exit Sub
         ' Save before refreshing: posZonaActual still holds the zone being left, and
         ' ActualizarTabPage then moves it to the newly selected tab.
         GuardarTabPage()

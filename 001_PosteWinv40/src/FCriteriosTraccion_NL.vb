@@ -606,6 +606,8 @@ Public Class FCriteriosTraccion_NL
 
 #Region "Eventos del TCControlZonas"
     Private Sub TCControlZonas_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TCControlZonas.SelectedIndexChanged
+        ' Mono raises this also when TabPages.Clear removes the last page, with no tab selected.
+        If TCControlZonas.SelectedIndex < 0 Then Exit Sub
         ActualizarTabPage()
     End Sub
 

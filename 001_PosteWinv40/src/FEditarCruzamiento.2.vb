@@ -182,6 +182,8 @@ Partial Public Class FEditarCruzamiento
             CBTipoCableLineaExistenteLinElect.Items.Add(TIPOS_CABLES(i))
         Next
 
+        ' Under Mono the selected index survives Items.Clear and moves as items are added, so it is cleared first.
+        DUDNumeroCablesTierraLinElect.SelectedIndex = -1
         DUDNumeroCablesTierraLinElect.Items.Clear()
         ' Filling in reverse puts NUMERO_CABLES_TIERRA(0) at the last index, which is why
         ' ResetearValores selects Count - 1. With three values, index 2 holds

@@ -157,8 +157,8 @@ Partial Class FZonas_NL
         '
         'BindingSourceZonas
         '
-        Me.BindingSourceZonas.DataMember = "Zonas"
         Me.BindingSourceZonas.DataSource = Me.DSZonas
+        Me.BindingSourceZonas.DataMember = "Zonas"
         '
         'DSZonas
         '

@@ -431,7 +431,7 @@ Partial Public Module MClases_Genericas
         ''' </summary>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        Public Function VerificarPosicionYNumeroDeCablesFaseTierra() As Boolean
+        Public Overridable Function VerificarPosicionYNumeroDeCablesFaseTierra() As Boolean
             Return VerificarPosicionYNumeroDeCablesFaseTierra(ListadoCantones) ''Si llamamos a este sin argumentos es porque solo queremos stipular si los conductores hacen un circuito equilibrado, es decir es para comprobar que se cumple la condición de que la tensión inducida sea nula 
         End Function
 

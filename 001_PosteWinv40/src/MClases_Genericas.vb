@@ -556,7 +556,7 @@ Partial Public Module MClases_Genericas
         End Function
 
 
-        Public Sub GuardarDatosTemporalesTodosApoyosTrasElegirSeleccionados()
+        Public Overridable Sub GuardarDatosTemporalesTodosApoyosTrasElegirSeleccionados()
             For Each apoyo As CApoyo In General.GetListadoApoyos()
                 GuardarDatosTemporalesEnApoyoTrasElegirApoyos(apoyo)
             Next

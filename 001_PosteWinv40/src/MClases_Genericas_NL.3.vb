@@ -187,7 +187,7 @@ Partial Public Module MClases_Genericas_NL
             End If
         End Sub
 
-        Public Overloads Function VerificarPosicionYNumeroDeCablesFaseTierra() As Boolean
+        Public Overrides Function VerificarPosicionYNumeroDeCablesFaseTierra() As Boolean
             Return VerificarPosicionYNumeroDeCablesFaseTierra(listadoCantonesNL)
         End Function
 
@@ -305,7 +305,7 @@ Partial Public Module MClases_Genericas_NL
             End If
             Return
         End Sub
-        Public Sub GuardarDatosTemporalesTodosApoyosTrasElegirSeleccionados()
+        Public Overrides Sub GuardarDatosTemporalesTodosApoyosTrasElegirSeleccionados()
             Dim apoyo As CApoyo
             For Each apoyo In MConfiguracionEjecutable.General.GetListadoApoyos()
                 GuardarDatosTemporalesEnApoyoTrasElegirApoyos(apoyo)

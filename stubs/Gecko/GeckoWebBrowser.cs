@@ -46,8 +46,11 @@ namespace Gecko
         public void Navigate(string url)
         {
             IsBusy = true;
-            Url = string.IsNullOrEmpty(url) ? null : (Uri.TryCreate(url, UriKind.Absolute, out var u) ? u : new Uri(Path.GetFullPath(url)));
-            DocumentText = Url != null && Url.IsFile && File.Exists(Url.LocalPath) ? ReadPage(Url.LocalPath) : "";
+            string path = null;
+            Url = null;
+            if (!string.IsNullOrEmpty(url) && File.Exists(url)) { path = Path.GetFullPath(url); Url = Uri.TryCreate(path, UriKind.Absolute, out var fu) ? fu : null; }
+            else if (!string.IsNullOrEmpty(url) && Uri.TryCreate(url, UriKind.Absolute, out var u)) { Url = u; if (u.IsFile && File.Exists(u.LocalPath)) path = u.LocalPath; }
+            DocumentText = path != null ? ReadPage(path) : "";
             view.Text = HtmlToText(DocumentText);
             IsBusy = false;
             DocumentCompleted?.Invoke(this, new GeckoDocumentCompletedEventArgs(Url, Window));
@@ -67,7 +70,8 @@ namespace Gecko
 
         internal static string HtmlToText(string html)
         {
-            var s = Regex.Replace(html, @"<(script|style|head)\b.*?</\1\s*>", "", RegexOptions.Singleline | RegexOptions.IgnoreCase);
+            // Comments, scripts and the page's export menus (class no-print), which only scripts drive, are not shown.
+            var s = Regex.Replace(html, @"<!--.*?-->|<(script|style|head)\b.*?</\1\s*>|<(button|ul)\b[^>]*\bno-print\b[^>]*>.*?</\2\s*>", "", RegexOptions.Singleline | RegexOptions.IgnoreCase);
             s = Regex.Replace(s, @"\s+", " ");
             s = Regex.Replace(s, @"<br\s*/?>|</(tr|p|div|h\d|li|table|caption)\s*>", "\r\n", RegexOptions.IgnoreCase);
             s = Regex.Replace(s, @"</t[dh]\s*>", "\t", RegexOptions.IgnoreCase);

@@ -54,17 +54,30 @@ Partial Public Class CatalogoTests
         Loop
     End Function
 
-    ''' <summary>Cuando se abra el siguiente cuadro modal, el usuario pulsa su botón (o contesta al mensaje).</summary>
+    ''' <summary>
+    ''' Cuando se abra el siguiente cuadro modal, el usuario lo rellena (antes) y pulsa su botón; a un mensaje le
+    ''' contesta con el primero (Sí). Un cuadro que no se cierra con el botón se cierra, para que la prueba falle y no se quede esperando.
+    ''' </summary>
     Private Shared Sub PulsarAlAbrir(boton As String, Optional antes As Action(Of Form) = Nothing)
         Dim reloj As New Timer With {.Interval = 100}
+        Dim visto As Form = Nothing
         AddHandler reloj.Tick, Sub()
-                                   Dim cuadro As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
-                                   If cuadro Is Nothing Then Return
-                                   reloj.Stop()
-                                   If antes IsNot Nothing Then antes(cuadro)
-                                   Dim b As Button = If(boton = "", Nothing, TryCast(cuadro.Controls.Find(boton, True).FirstOrDefault(), Button))
-                                   If b IsNot Nothing Then b.PerformClick() Else cuadro.DialogResult = DialogResult.Yes
+                                   Dim cuadro As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                   If cuadro Is Nothing OrElse (visto IsNot Nothing AndAlso Not visto.Visible) Then
+                                       If visto IsNot Nothing Then reloj.Stop()
+                                   ElseIf visto IsNot Nothing Then
+                                       cuadro.Close()
+                                   Else
+                                       visto = cuadro
+                                       If antes IsNot Nothing Then antes(cuadro)
+                                       Dim b As Button = If(boton = "", Todos(cuadro).OfType(Of Button)().First(), CType(cuadro.Controls.Find(boton, True).First(), Button))
+                                       cuadro.BeginInvoke(New Action(AddressOf b.PerformClick))
+                                   End If
                                End Sub
         reloj.Start()
     End Sub
+
+    Private Shared Function Todos(control As Control) As IEnumerable(Of Control)
+        Return control.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Todos(c)))
+    End Function
 End Class

@@ -43,14 +43,19 @@ Partial Public Class CatalogoTests
         Dim catalogo As DBMS_Evravel_DataSet = Campo(cuadro, "DBMS_Evravel_DataSet")
         CType(Campo(cuadro, "ConductoresTableAdapter"), DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter).ObtenerTodasLasTuplasConductores(catalogo.Conductores)
         Dim enLinea As List(Of CConductorEnLinea) = MConfiguracionEjecutable.General.GetListadoConductoresEnLinea()
-        enLinea.Clear()
+        MConfiguracionEjecutable.General.GetListadoAisladoresEnLinea().Add(New CAislador("U70BS"))
         Dim tipos As ComboBox = Campo(cuadro, "CBTipoConductores")
         tipos.SelectedItem = "Aluminio"
         Llamar(cuadro, "ActualizarConductoresDisponibles")
         Dim disponibles As DataGridView = Campo(cuadro, "DGVConductoresDisponibles")
         disponibles.CurrentCell = disponibles.Rows.Cast(Of DataGridViewRow)().First(Function(f) CStr(f.Cells(0).Value) = "LA-110").Cells(0)
 
-        PulsarAlAbrir("BAceptar")
+        PulsarAlAbrir("BAceptar", Sub(propiedades)
+                                      For Each aisladores As ComboBox In Todos(propiedades).OfType(Of ComboBox)().Where(Function(c) c.Name.StartsWith("CBAisladores"))
+                                          aisladores.SelectedIndex = 0
+                                      Next
+                                      propiedades.Controls.Find("TBNumCablesLinea", True)(0).Text = "3"
+                                  End Sub)
         Llamar(cuadro, "BAnadirCond_Click", cuadro, EventArgs.Empty)
         Llamar(cuadro, "BAceptar_Click", cuadro, EventArgs.Empty)
 
@@ -59,6 +64,7 @@ Partial Public Class CatalogoTests
         Assert.Equal(4310, cable.GetCargaRotura(), 6)
         Assert.Equal(0.0000178, cable.GetCoeficienteDilatacion(), 10)
         Assert.Equal(1, cable.GetNumeroReferencia())
+        Assert.Equal("U70BS", cable.GetAisladorSuspension().GetDenominacion())
     End Sub
 
     <Fact>
@@ -113,10 +119,6 @@ Partial Public Class CatalogoTests
         ventana.Close()
         Assert.DoesNotContain("LA-56", New DBMS_Evravel_NL_DataSetTableAdapters.Conductores_NLTableAdapter().GetData().Select(Function(f) f.Nombre))
     End Sub
-
-    Private Shared Function Todos(control As Control) As IEnumerable(Of Control)
-        Return control.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Todos(c)))
-    End Function
 
     <Fact>
     Public Sub SeEligeElApoyoMasLigeroQueAguantaLosEsfuerzos()

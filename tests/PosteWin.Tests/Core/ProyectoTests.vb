@@ -12,9 +12,9 @@ Public Class ProyectoTests
         Dim general As CGeneral = CrearLineaTresApoyos()
         general.GetListadoCruzamientos.Add(New CCarretera(1, 2, "A-23", 40))
         general.SetKElegida(1000)
-        general.SetDirectorioProyecto(Path.Combine(Directorio, "Viejo"))
+        general.SetDirectorioProyecto(Path.Combine(DirectorioCore, "Viejo"))
 
-        Llamar(ventana, "ProyectoNuevo")
+        Invocar(ventana, "ProyectoNuevo")
 
         Assert.Empty(general.GetListadoApoyos)
         Assert.Empty(general.GetListadoConductoresEnLinea)
@@ -32,14 +32,14 @@ Public Class ProyectoTests
         Dim general As CGeneral = CrearLineaTresApoyos()
         general.GetListadoCruzamientos.Add(New CCarretera(1, 2, "A-23", 40))
         general.GetParametrosDeCalculo.SetVelocidadViento(140)
-        Dim dir As String = Path.Combine(Directorio, "Linea1")
+        Dim dir As String = Path.Combine(DirectorioCore, "Linea1")
         general.SetDirectorioProyecto(dir)
 
-        Llamar(ventana, "BGuardar_Click", ventana, EventArgs.Empty)
+        Invocar(ventana, "BGuardar_Click", ventana, EventArgs.Empty)
         Assert.True(File.Exists(Path.Combine(dir, "Linea1.plp")))
 
         NuevoGeneral()
-        LlamarModulo("MRestaurarGuardarConfiguraciones", "CargarProyecto", dir)
+        InvocarModulo("MRestaurarGuardarConfiguraciones", "CargarProyecto", dir)
         Dim abierto As CGeneral = MConfiguracionEjecutable.General
         Assert.NotSame(general, abierto)
         Assert.Equal({"1", "2", "3"}, abierto.GetListadoApoyos.Select(Function(a) a.GetDenominacion).ToArray())
@@ -57,13 +57,13 @@ Public Class ProyectoTests
     <Fact>
     Public Sub GuardarOtraVezGuardaElAnteriorComoCopia()
         Dim general As CGeneral = CrearLineaTresApoyos()
-        Dim dir As String = Path.Combine(Directorio, "Linea2")
+        Dim dir As String = Path.Combine(DirectorioCore, "Linea2")
         general.SetDirectorioProyecto(dir)
-        LlamarModulo("MRestaurarGuardarConfiguraciones", "GuardarProyecto", dir, False)
+        InvocarModulo("MRestaurarGuardarConfiguraciones", "GuardarProyecto", dir, False)
         Dim primero As Byte() = File.ReadAllBytes(Path.Combine(dir, "Linea2.plp"))
 
         general.GetParametrosDeCalculo.SetVelocidadViento(160)
-        LlamarModulo("MRestaurarGuardarConfiguraciones", "GuardarProyecto", dir, False)
+        InvocarModulo("MRestaurarGuardarConfiguraciones", "GuardarProyecto", dir, False)
 
         Assert.Equal(primero, File.ReadAllBytes(Path.Combine(dir, "Linea2.bck")))
         Assert.NotEqual(primero, File.ReadAllBytes(Path.Combine(dir, "Linea2.plp")))

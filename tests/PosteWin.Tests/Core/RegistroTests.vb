@@ -5,7 +5,7 @@ Public Class RegistroTests
 
     <Fact>
     Public Sub ElInicioDeSesionHabilitaLaVentanaPrincipal()
-        Assert.True(CBool(LlamarModulo("MConnect", "Login")))
+        Assert.True(CBool(InvocarModulo("MConnect", "Login")))
     End Sub
 
 End Class

@@ -108,4 +108,34 @@ Public Class ParametrosDeCalculoNLTests
         Assert.Equal(2, Parametros.GetCalculosDistanciasNL.GetConfigPeru.GetCondiciones.Count)
         Assert.Equal(2, MConfiguracionEjecutable.General.GetCriteriosTraccionNL.Count)
     End Sub
+
+    <Fact>
+    Public Sub Climas_UnClimaNuevoQuedaEnSuZona()
+        Abrir(Of FCondicionesClima_NL)("BCondicionesClimaNL", Sub(f)
+                                                                  f.Pulsar("BAgregarNuevoClima")
+                                                                  Dim dgv = f.Buscar(Of DataGridView)("DGVClima")
+                                                                  Dim valores() As String = {"Viento 120", "50", "45", "60", "40", "0", "0", "0", "900", "0", "-5"}
+                                                                  For i As Integer = 0 To valores.Length - 1
+                                                                      dgv.CurrentRow.Cells(i).Value = valores(i)
+                                                                  Next
+                                                                  f.Pulsar("BAceptar")
+                                                              End Sub)
+        Dim climas = Parametros.GetCondicionesClimasNL.GetListadoClimas()(0)
+        Dim clima = climas.Single(Function(c) c.GetDescripcion = "Viento 120")
+        Assert.Equal(45.0, clima.GetPresionVientoConductorDmayor)
+        Assert.Equal(-5.0, clima.GetTemperatura)
+    End Sub
+
+    <Fact>
+    Public Sub Climas_UnClimaIncompletoSeRechazaConSuMensaje()
+        Dim u = Abrir(Of FCondicionesClima_NL)("BCondicionesClimaNL", Sub(f)
+                                                                          f.Pulsar("BAgregarNuevoClima")
+                                                                          f.Buscar(Of DataGridView)("DGVClima").CurrentRow.Cells(0).Value = "Hielo"
+                                                                          f.Pulsar("BAceptar")
+                                                                          f.Pulsar("BCancelar")
+                                                                      End Sub)
+        Assert.Single(u.Mensajes)
+        Assert.StartsWith("Dato incompleto: El campo '", u.Mensajes(0))
+        Assert.DoesNotContain(Parametros.GetCondicionesClimasNL.GetListadoClimas()(0), Function(c) c.GetDescripcion = "Hielo")
+    End Sub
 End Class

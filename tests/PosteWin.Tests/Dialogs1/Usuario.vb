@@ -88,8 +88,18 @@ Friend Module Controles
         f.SelectNextControl(caja, True, True, True, True)
     End Sub
 
+    ''' <summary>Clicks a button, or a tool strip button, of that name.</summary>
     <Runtime.CompilerServices.Extension()>
     Public Sub Pulsar(f As Form, nombre As String)
-        f.Buscar(Of Button)(nombre).PerformClick()
+        Dim boton = f.Controls.Find(nombre, True).OfType(Of Button)().FirstOrDefault()
+        If boton IsNot Nothing Then
+            boton.PerformClick()
+        Else
+            Descendientes(f).OfType(Of ToolStrip)().SelectMany(Function(b) b.Items.Find(nombre, True)).First().PerformClick()
+        End If
     End Sub
+
+    Private Function Descendientes(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(h) {h}.Concat(Descendientes(h)))
+    End Function
 End Module

@@ -1,11 +1,29 @@
+Imports System.Reflection
 Imports System.Windows.Forms
+Imports PosteWin_v4._0.MClases_Genericas
+
+Namespace Dialogs2
 
 ''' <summary>Manejo de los diálogos modales de la edición de apoyos y cruzamientos y de los listados en las pruebas.</summary>
 Friend Module Dialogs2Pruebas
 
-    ''' <summary>Un control del formulario por su nombre.</summary>
-    Friend Function Ctl(f As Form, nombre As String) As Control
-        Return f.Controls.Find(nombre, True)(0)
+    Private Const Todos As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+
+    ''' <summary>La instancia por defecto de un formulario del programa (My.Forms), la que usa el propio programa.</summary>
+    Friend Function Ventana(nombre As String) As Form
+        Dim forms As Object = GetType(CGeneral).Assembly.GetType("PosteWin_v4._0.My.MyProject").GetProperty("Forms", Todos).GetValue(Nothing)
+        Return CType(forms.GetType().GetProperty(nombre).GetValue(forms), Form)
+    End Function
+
+    ''' <summary>Llama a un método (también privado) de un objeto del programa, o de un módulo si obj es su nombre.</summary>
+    Friend Function Ejecutar(obj As Object, metodo As String, ParamArray args() As Object) As Object
+        Dim t As Type = If(TypeOf obj Is String, GetType(CGeneral).Assembly.GetType("PosteWin_v4._0." & CStr(obj)), obj.GetType())
+        Return t.GetMethods(Todos).First(Function(m) m.Name = metodo AndAlso m.GetParameters().Length = args.Length).Invoke(If(TypeOf obj Is String, Nothing, obj), args)
+    End Function
+
+    ''' <summary>Un control (o componente) del formulario por su nombre en el diseñador.</summary>
+    Friend Function Ctl(f As Form, nombre As String) As Object
+        Return f.GetType().GetProperty(nombre, Todos).GetValue(f)
     End Function
 
     ''' <summary>
@@ -40,3 +58,5 @@ Friend Module Dialogs2Pruebas
     End Sub
 
 End Module
+
+End Namespace

@@ -62,6 +62,16 @@ Friend Module GisPruebas
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Lo que hace el usuario la próxima vez que se muestra el formulario (una sola vez).</summary>
+    Friend Sub AlMostrar(f As Form, accion As Action)
+        Dim h As EventHandler = Nothing
+        h = Sub(s, e)
+                RemoveHandler f.Shown, h
+                accion()
+            End Sub
+        AddHandler f.Shown, h
+    End Sub
+
     Friend Function CargarCapa(sig As FSIG, ruta As String) As Integer
         Return CInt(Llamar(sig, "CargarCapa", ruta, Nothing, ETipoAperturaVentanaColorGridSIG.NoAbrir))
     End Function

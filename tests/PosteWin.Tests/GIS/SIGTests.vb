@@ -69,17 +69,32 @@ Public Class SIGTests
     End Sub
 
     <Fact>
-    Public Sub CruzamientoConUnaLineaDeUnaCapa()
+    Public Sub CruzamientoConUnaCapaPasaAlProyecto()
+        MConfiguracionEjecutable.General = New CGeneral()
+        MConfiguracionEjecutable.General.SetParametrosDeCalculo(New CParametrosDeCalculo())
         AbrirPlanos()
-        Dim sig As FSIG = NuevoSIG()
-        CargarCapa(sig, CrearGrid("mdt4"))
-        CargarCapa(sig, CrearShapefile("linea4", SHP_POLYLINE, 1200, 2100, 1200, 2400))
-        sig.GetShapesFilesTmp({FUNCION_SHAPEFILE.USUARIO})(0).tipoCruzamiento = 0
-        Trazar(sig, 1105, 2255, 1305, 2255)
-        Llamar(sig, "ObtenerCoordenadasPerfil")
-        Assert.True(CBool(Llamar(sig, "ComprobarCotasValidas")))
-        Llamar(sig, "CrearCruzamientos")
-        Dim cruces As List(Of CCruzMadre) = sig.GetListaCruzamiemtos()
+        Dim sig As FSIG = Formulario("FSIG")
+        Dim capas As Form = Formulario("FShapeFileCruzamientosSIG")
+        AlMostrar(sig, Sub()
+                           sig.ResetearTodasLasCapas()
+                           CargarCapa(sig, CrearGrid("mdt4"))
+                           CargarCapa(sig, CrearShapefile("linea4", SHP_POLYLINE, 1200, 2100, 1200, 2400))
+                           Trazar(sig, 1105, 2255, 1305, 2255)
+                           Llamar(sig, "BCruzamientos_Click", sig, EventArgs.Empty)
+                           Llamar(sig, "BAceptar_Click", sig, EventArgs.Empty)
+                       End Sub)
+        AlMostrar(capas, Sub()
+                             CType(Campo(capas, "_RBLineasElectricas"), RadioButton).Checked = True
+                             CType(Campo(capas, "_LBShapesFilesDisponibles"), ListBox).SelectedIndex = 0
+                             Llamar(capas, "BInsertarShapeFile_Click", capas, EventArgs.Empty)
+                             CType(Campo(capas, "_BContinuar"), Button).PerformClick()
+                         End Sub)
+        Dim detectados As Form = Formulario("FCruzDetectadosSIG")
+        AlMostrar(detectados, Sub() Llamar(detectados, "BAceptar_Click", detectados, EventArgs.Empty))
+        Dim principal As Form = Formulario("FControladorMDI")
+        Llamar(principal, "BImportarSIG_Click", principal, EventArgs.Empty)
+
+        Dim cruces As List(Of CCruzMadre) = MConfiguracionEjecutable.General.GetListadoCruzamientos()
         Assert.Single(cruces)
         Assert.Equal(0, cruces(0).GetTipoCruzamiento())
         Assert.Equal(95, cruces(0).GetDistanciaPuntoOrigen(), 6)
@@ -117,12 +132,12 @@ Public Class SIGTests
 
         Dim sig As FSIG = NuevoSIG()
         Dim catalogo As Form = Formulario("FCatalogoOnline")
-        AddHandler catalogo.Shown, Sub()
-                                       CType(Campo(catalogo, "_CBListaServidores"), ComboBox).SelectedIndex = 1
-                                       Llamar(catalogo, "BConectar_Click", catalogo, EventArgs.Empty)
-                                       catalogo.GetType().GetField("capaSeleccionada", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(catalogo, Llamar(catalogo, "ObtenerItemDelCatalogoValido", "mdt6 (OGCWMS)", Campo(catalogo, "catalogItems")))
-                                       catalogo.DialogResult = DialogResult.OK
-                                   End Sub
+        AlMostrar(catalogo, Sub()
+                                CType(Campo(catalogo, "_CBListaServidores"), ComboBox).SelectedIndex = 1
+                                Llamar(catalogo, "BConectar_Click", catalogo, EventArgs.Empty)
+                                catalogo.GetType().GetField("capaSeleccionada", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(catalogo, Llamar(catalogo, "ObtenerItemDelCatalogoValido", "mdt6 (OGCWMS)", Campo(catalogo, "catalogItems")))
+                                catalogo.DialogResult = DialogResult.OK
+                            End Sub)
         Llamar(sig, "BInsertarCapaOnline_Click", sig, EventArgs.Empty)
 
         Dim imagen As MapWinGIS.Image = sig.GetImages().Single()
@@ -139,14 +154,15 @@ Public Class SIGTests
         AbrirPlanos()
         Dim sig As FSIG = Formulario("FSIG")
         Dim grid As String = CrearGrid("mdt7")
-        AddHandler sig.Shown, Sub()
-                                  CargarCapa(sig, grid)
-                                  CargarCapa(sig, CrearShapefile("linea7", SHP_POLYLINE, 1200, 2100, 1200, 2400))
-                                  Trazar(sig, 1105, 2255, 1305, 2255)
-                                  Llamar(sig, "BAceptar_Click", sig, EventArgs.Empty)
-                              End Sub
-        Assert.Equal(DialogResult.OK, sig.ShowDialog())
-        CType(Formulario("FPlanos"), FPlanos).CargarPlanoSIG()
+        AlMostrar(sig, Sub()
+                           sig.ResetearTodasLasCapas()
+                           CargarCapa(sig, grid)
+                           CargarCapa(sig, CrearShapefile("linea7", SHP_POLYLINE, 1200, 2100, 1200, 2400))
+                           Trazar(sig, 1105, 2255, 1305, 2255)
+                           Llamar(sig, "BAceptar_Click", sig, EventArgs.Empty)
+                       End Sub)
+        Dim principal As Form = Formulario("FControladorMDI")
+        Llamar(principal, "BImportarSIG_Click", principal, EventArgs.Empty)
 
         Dim capas As List(Of CCapaSIG) = MConfiguracionEjecutable.General.GetSIG().GetListadoCapas()
         Assert.Contains(capas, Function(c) c.GetRutaAbsoluta() = grid AndAlso c.GetTipoCapa() = CCapaSIG.ETipoCapa.Grid)

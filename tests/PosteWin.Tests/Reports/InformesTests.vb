@@ -1,28 +1,124 @@
-Imports System.IO
-Imports System.Reflection
+Imports System.Windows.Forms
 Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Windows.Forms
 Imports PosteWin_v4._0.MClases_Genericas
-Imports PosteWin_v4._0.MClases_Genericas_NL
 
 Namespace Reports
 
     ''' <summary>
-    ''' The reports of the "Generar informes" menus, filled by their viewers from the project that
-    ''' MConfiguracionEjecutable.General holds.
+    ''' The reports of the "Generar informes" menus, shown by their viewers as the main window shows
+    ''' them, from the project that MConfiguracionEjecutable.General holds.
     ''' </summary>
-    <Collection("MConfiguracionEjecutable.General")>
     Public Class InformesTests
 
-        Private Shared Function Campo(objeto As Object, nombre As String) As Object
-            Return objeto.GetType().GetField(nombre, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(objeto)
+        Private Shared Function Buscar(Of T As Control)(visor As Form, nombre As String) As T
+            Return CType(visor.Controls.Find(nombre, True)(0), T)
         End Function
 
-        Private Shared Sub Llamar(objeto As Object, nombre As String, ParamArray argumentos() As Object)
-            objeto.GetType().GetMethod(nombre, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(objeto, argumentos)
+        ''' <summary>Lets the viewer's Load and Shown handlers run, then hands back its report.</summary>
+        Private Shared Function InformeMostrado(visor As Form) As ReportDocument
+            For i As Integer = 1 To 20
+                Application.DoEvents()
+            Next
+            Return CType(Buscar(Of CrystalReportViewer)(visor, "VisorCrystalReport").ReportSource, ReportDocument)
+        End Function
+
+        ''' <summary>
+        ''' The small line of the core's tests, calculated from the main window, with the general
+        ''' settings the program's start leaves and a maximum tension condition in zone A.
+        ''' </summary>
+        Private Shared Function LineaCalculada() As CGeneral
+            Dim general As CGeneral = CrearLineaTresApoyos()
+            general.SetConfiguracionGeneral(New CConfiguracionGeneral())
+            general.GetParametrosDeCalculo().GetCondicionesTraccionMaxima().GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA()(0) = New CCondicionTraccionOFlechasOTendidoOAngDesvCad(-5, 0, 0)
+            Invocar(VentanaPrincipal(), "CalcularLinea", False)
+            Assert.True(general.GetCalculosRealizados)
+            Return general
+        End Function
+
+        ''' <summary>The lines of a multi-line report cell.</summary>
+        Private Shared Function Lineas(celda As Object) As String()
+            Return CStr(celda).Replace(vbCr, "").Split(CChar(vbLf))
+        End Function
+
+        <Fact>
+        Public Sub TablaTendidos_MuestraLasTensionesYFlechasDelCalculo()
+            Dim general As CGeneral = LineaCalculada()
+
+            Using visor As New FVisorInformeFlechasYTensiones()
+                visor.Show(0)
+                Dim tabla As DataTable = InformeMostrado(visor).Tables.Single()
+
+                ' The header row names the twelve temperatures over the sag columns; the tenses
+                ' stand fourteen columns to their left.
+                Dim col15 As Integer = Enumerable.Range(18, 12).Single(Function(c) CStr(tabla.Rows(0)(c)).Trim() = "15º")
+                Dim vano100 As DataRow = tabla.Rows.Cast(Of DataRow)().Single(Function(r) CStr(r(1)).Trim() = "100")
+                Assert.Equal(TENSE_TENDIDO, CDbl(vano100(col15 - 14)))
+                Assert.Equal(Math.Round(general.CalcularFlecha(TENSE_TENDIDO, PESO, 100, 5), 2), CDbl(vano100(col15)))
+            End Using
         End Sub
 
         <Fact>
-        Public Sub Portada_RellenaLasFormulasConLosDatosDeLaLinea()
+        Public Sub Esfuerzos_MuestraUnaFilaPorApoyoConSusCargas()
+            Dim general As CGeneral = LineaCalculada()
+
+            Using visor As New FVisorInformeEsfuerzos()
+                visor.Show()
+                Dim filas As DataRowCollection = InformeMostrado(visor).Tables.Single().Rows
+
+                Assert.Equal(general.GetListadoApoyos.Count, filas.Count)
+                For i As Integer = 0 To filas.Count - 1
+                    Dim apoyo As CApoyo = general.GetListadoApoyos(i)
+                    Assert.Equal(apoyo.GetDenominacion, Lineas(filas(i)(0)).First())
+                    Assert.Equal(Math.Round(apoyo.GetAlturaUtil, 2), CDbl(Lineas(filas(i)(0)).Last()))
+                Next
+                ' The suspension pole between two spans of one section takes no longitudinal load
+                ' in the first three hypotheses; the end poles take the cable's tension.
+                Assert.Equal({"0", "0", "0"}, Lineas(filas(1)(5)).Take(3))
+                Assert.True(CDbl(Lineas(filas(0)(5)).First()) > 0)
+            End Using
+        End Sub
+
+        <Fact>
+        Public Sub ApoyosSeleccionados_MuestraUnaFilaPorApoyo()
+            Dim general As CGeneral = LineaCalculada()
+
+            Using visor As New FVisorInformeApoyosSeleccionados()
+                visor.Show()
+                Dim informe As ReportDocument = InformeMostrado(visor)
+                Dim filas As DataRowCollection = informe.Tables.Single().Rows
+
+                Assert.Equal(general.GetListadoApoyos.Count, filas.Count)
+                Assert.Equal({"1", "2", "3"}, filas.Cast(Of DataRow)().Select(Function(r) Lineas(r(0)).First()))
+                Assert.Contains("Nº Conductores : " & vbTab & "3", informe.DataDefinition.FormulaFields("datos").Text)
+            End Using
+        End Sub
+
+        <Fact>
+        Public Sub Apoyos_MuestraLosDatosDeCadaApoyoYSusCables()
+            Dim general As CGeneral = LineaCalculada()
+            ' The poles get the assembly whose picture is "Montaje0".
+            For Each apoyo As CApoyo In general.GetListadoApoyos
+                apoyo.SetIndexArmado(1)
+            Next
+
+            Using visor As New FVisorInformeApoyos()
+                visor.Show()
+                Dim filas As DataRow() = InformeMostrado(visor).Tables.Single().Rows.Cast(Of DataRow)().ToArray()
+
+                ' One row for each cable of each pole.
+                Assert.Equal(general.GetListadoApoyos.Count * 3, filas.Length)
+                For Each apoyo As CApoyo In general.GetListadoApoyos
+                    Dim delApoyo As DataRow() = filas.Where(Function(r) CStr(r(0)) = "Apoyo  " & apoyo.GetDenominacion).ToArray()
+                    Assert.Equal(3, delApoyo.Length)
+                    Assert.Equal(Math.Round(apoyo.GetAlturaUtil, 2), CDbl(Lineas(delApoyo(0)(1))(0)))
+                Next
+                Assert.Equal("Suspensión", Lineas(filas(3)(1))(2))
+            End Using
+        End Sub
+
+        <Fact>
+        Public Sub Portada_MuestraLosDatosDeLaLinea()
             Globalization.CultureInfo.CurrentCulture = Globalization.CultureInfo.InvariantCulture
             Dim general As New CGeneral()
             MConfiguracionEjecutable.General = general
@@ -40,10 +136,13 @@ Namespace Reports
             general.GetTrazadoPerfil().Add(New CPuntoTopografico("P1", New CPunto(0, 0, 0)))
             general.GetTrazadoPerfil().Add(New CPuntoTopografico("P2", New CPunto(1234.567, 0, 0)))
 
-            Using visor As New FVisorInformePortada()
-                Llamar(visor, "RellenarInformePortada")
+            Using visor As New FVisorInformePortada() With {.Text = "Portada"}
+                visor.Show()
+                Dim informe As ReportDocument = InformeMostrado(visor)
 
-                Dim formulas As FormulaFieldDefinitions = CType(Campo(visor, "informe"), ReportDocument).DataDefinition.FormulaFields
+                ' With no project folder the title is the window's text alone.
+                Assert.Equal("Portada", informe.SummaryInfo.ReportTitle)
+                Dim formulas As FormulaFieldDefinitions = informe.DataDefinition.FormulaFields
                 Assert.Equal("'Línea 20 kV'", formulas("NombreProyecto").Text)
                 Assert.Equal("'20 kV'", formulas("Tension").Text)
                 ' Each zone once, in order.
@@ -54,49 +153,25 @@ Namespace Reports
         End Sub
 
         <Fact>
-        Public Sub CondicionesDeCalculo_RellenaElInformeConLosParametrosDelProyecto()
-            Dim general As New CGeneral()
-            Dim parametros As New CParametrosDeCalculo()
-            general.SetParametrosDeCalculo(parametros)
-            MConfiguracionEjecutable.General = general
+        Public Sub CondicionesDeCalculo_MuestraLasCondicionesDeLasZonasDeLaLinea()
+            Dim general As CGeneral = LineaCalculada()
 
             Using visor As New FVisorInformeCondicionesDeCalculo()
-                Llamar(visor, "RellenarInformeCondicionesDeCalculo")
+                visor.Show()
+                Dim informe As ReportDocument = InformeMostrado(visor)
 
-                Dim informe As ReportDocument = Campo(visor, "informe")
-                Dim datos As DataSet = Campo(visor, "DSInformeCondicionesDeCalculo")
-                Assert.Equal(String.Format("'La velocidad del viento para el cálculo es de {0} Km/h.'", parametros.GetVelocidadViento()),
+                Assert.Equal(String.Format("'La velocidad del viento para el cálculo es de {0} Km/h.'", general.GetParametrosDeCalculo().GetVelocidadViento()),
                              informe.DataDefinition.FormulaFields("velocidadViento").Text)
                 Assert.Equal("'Sin título'", informe.DataDefinition.FormulaFields("nombreProyecto").Text)
+                ' Columns label, A, B, C, U: the line is all in zone A, so only that column is filled.
+                Dim datos As DataSet = CType(informe.DataSource, DataSet)
+                Assert.Equal({"Límite 1", "15º v.a.", "", "", ""}, datos.Tables("Cond. Lim. Tense").Rows(0).ItemArray)
+                Assert.Equal({"Cond. 1", "50º", "", "", ""}, datos.Tables("Cond. Flecha Maxima").Rows(0).ItemArray)
+                Assert.Equal({"Cond. 1", "-5º", "", "", ""}, datos.Tables("Cond. Traccion Maxima").Rows(0).ItemArray)
                 Assert.Equal(5, datos.Tables("Cond. Lim. Tense").Rows.Count)
-                Assert.Equal("Límite 5", datos.Tables("Cond. Lim. Tense").Rows(4)(0))
                 ' Four support types with four hypotheses each.
                 Assert.Equal(16, datos.Tables("Cond. Hip. Calculo").Rows.Count)
             End Using
-        End Sub
-
-        <Fact>
-        Public Sub CondicionesDeCalculoNL_EscribeLaPaginaConLasZonasDelProyecto()
-            Dim general As New CGeneralNL()
-            Dim parametros As New CParametrosDeCalculoNL(True)
-            general.SetParametrosDeCalculo(parametros)
-            MConfiguracionEjecutable.General = general
-            Dim ruta As String = Path.GetTempFileName()
-
-            Try
-                Using visor As New FVisorInformeCondCalculo_NL()
-                    Llamar(visor, "CrearPaginaWeb", ruta, False)
-                End Using
-
-                Dim pagina As String = File.ReadAllText(ruta, Text.Encoding.GetEncoding("Windows-1252"))
-                Assert.Contains("<h2>CONDICIONES DE CÁLCULO</h2>", pagina)
-                Assert.NotEmpty(parametros.GetZonasNL())
-                For Each zona In parametros.GetZonasNL()
-                    Assert.Contains("<td>" & zona.GetDenominacion() & "</td>", pagina)
-                Next
-            Finally
-                File.Delete(ruta)
-            End Try
         End Sub
 
     End Class

@@ -1,0 +1,48 @@
+Imports System.Windows.Forms
+Imports PosteWin_v4._0.MClases_Genericas
+Imports PosteWin_v4._0.MClases_Genericas_NL
+Imports Xunit
+
+''' <summary>Cálculo de la línea en la versión universal (NL) y las reglas en que descansa.</summary>
+Public Class CalculoLineaNLTests
+
+    <Fact>
+    Public Sub CalcularLineaNLDaLaCatenariaDelCriterioDeTraccion()
+        Dim general As CGeneralNL = CrearLineaTresApoyosNL()
+        Dim ventana As Form = VentanaPrincipal()
+        Invocar(ventana, "CalcularLineaNL", False)
+
+        Assert.True(general.GetCalculosRealizados)
+        ' Con el clima EDS el cable está a la tensión de su criterio: K = T / p (T en kg).
+        Dim kCriterio As Double = TENSE_TENDIDO / 0.981 / PESO_NL
+        For Each apoyo As CApoyo In general.GetListadoApoyos.Take(2)
+            For cable As Integer = 0 To 2
+                Assert.Equal(kCriterio, apoyo.GetCatenariaDER(cable).GetKMaxima, 3)
+                Assert.InRange(apoyo.GetCatenariaDER(cable).GetKMinima, 0.5 * kCriterio, 0.99 * kCriterio)
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub CadaCantonTomaLosCriteriosDeTraccionDeSuZona()
+        Dim general As CGeneralNL = CrearLineaTresApoyosNL()
+        Dim condicion As CCondicionesCablesEnLineaNL = general.GetListadoCantonesNL.Single().GetListadoCondicionesCablesEnLinea.Single()
+        Dim conductor As CConductorNL = general.GetListadoConductoresEnLinea(0)
+        ' El criterio en % de la carga de rotura da la tensión de tendido.
+        Assert.Equal(ETiposDeTense.PORCENTAJE_CARGA_ROTURA, condicion.GetTipoTense)
+        Assert.Equal(TENSE_TENDIDO, condicion.CalcularTenseCriterio(conductor), 6)
+
+        ' Un criterio de constante de catenaria máxima da esa constante tal cual; uno de otro cable no entra.
+        general.GetCriteriosTraccionNL(0)(0).SetCargaRotura(0)
+        general.GetCriteriosTraccionNL(0)(0).SetMaximaCteCatenaria(1200)
+        Dim otro As New CCriterioTraccionNL()
+        otro.SetCargaRotura(50)
+        otro.SetCable(New CConductorNL("LA-110", 2))
+        general.GetCriteriosTraccionNL(0).Add(otro)
+        general.ObtenerCondicionesConductoresEnLineaEnCantonesNL()
+        condicion = general.GetListadoCantonesNL.Single().GetListadoCondicionesCablesEnLinea.Single()
+        Assert.Equal(ETiposDeTense.MAXIMA_CTE_CATENARIA, condicion.GetTipoTense)
+        Assert.Equal(1200.0, condicion.CalcularTenseCriterio(conductor))
+    End Sub
+
+End Class

@@ -1,0 +1,76 @@
+Imports System.Windows.Forms
+Imports PosteWin_v4._0.MClases_Genericas
+Imports Xunit
+
+Namespace Dialogs2
+
+    ''' <summary>Listado de cruzamientos, alta y edición de uno, y elección del punto de colisión.</summary>
+    Public Class CruzamientosTests
+
+        <Fact>
+        Public Sub UnCruzamientoAgregadoYEditadoQuedaEnLaLinea()
+            Dim general As CGeneral = CrearLineaTresApoyos()
+            general.SetConfiguracionGeneral(New CConfiguracionGeneral())
+            Dim lista As Form = Ventana("FEditarCruzamientos")
+            Dim editor As Form = Ventana("FEditarCruzamiento")
+            Ejecutar(Ventana("FControladorMDI"), "BCruzamientos_Click", Nothing, EventArgs.Empty)
+            AlMostrar(editor, Sub()
+                                  CType(Ctl(editor, "CBTiposCruzamiento"), ComboBox).SelectedIndex = TiposCruzamiento.GENERICO
+                                  Ctl(editor, "TBDenominacion").Text = "Camino 1"
+                                  Ctl(editor, "TBDistOrigen").Text = "120"
+                                  Ctl(editor, "TBAnchuraEnTrazadoCruzGen").Text = "6"
+                                  Ctl(editor, "TBDistMinHor").Text = "7"
+                                  Ctl(editor, "TBdistMinVert").Text = "6"
+                                  Pulsar(editor, "BAceptar")
+                              End Sub)
+            Ejecutar(lista, "AgregarNuevoCruzamiento", Nothing, EventArgs.Empty)
+            AlMostrar(editor, Sub()
+                                  Ctl(editor, "TBDenominacion").Text = "Camino 2"
+                                  Pulsar(editor, "BAceptar")
+                              End Sub)
+            Dim tabla = CType(Ctl(lista, "DGVCruzamientos"), DataGridView)
+            tabla.CurrentCell = tabla.Rows(0).Cells(1)
+            Ejecutar(lista, "PropiedadesCruzamiento_Click", Nothing, EventArgs.Empty)
+            Ejecutar(lista, "BAceptar_Click", Nothing, EventArgs.Empty)
+
+            Assert.Equal(1, general.GetListadoCruzamientos.Count)
+            Dim cruzamiento As CCruzMadre = general.GetListadoCruzamientos(0)
+            Assert.Equal("Camino 2", cruzamiento.GetDenominacion)
+            Assert.Equal(TiposCruzamiento.GENERICO, cruzamiento.GetTipoCruzamiento)
+            Assert.Equal(120.0, cruzamiento.GetDistanciaPuntoOrigen)
+            Assert.Equal(7.0, cruzamiento.GetDistMinHor)
+        End Sub
+
+        <Fact>
+        Public Sub UnBordeDeUnSoloNodoNoDejaAceptar()
+            CrearLineaTresApoyos().SetConfiguracionGeneral(New CConfiguracionGeneral())
+            Dim editor As Form = Ventana("FEditarCruzamiento")
+            Dim habilitado As Boolean
+            AlMostrar(editor, Sub()
+                                  CType(Ctl(editor, "CBTiposCruzamiento"), ComboBox).SelectedIndex = TiposCruzamiento.VIALES_AUTOPISTA
+                                  Ctl(editor, "TBDenominacion").Text = "Carretera 1"
+                                  Ctl(editor, "TBDistMinHor").Text = "7"
+                                  Ctl(editor, "TBdistMinVert").Text = "6"
+                                  CType(Ctl(editor, "DSBorder1"), DataSet).Tables(0).Rows.Add("120", "-10")
+                                  Ejecutar(editor, "ComprobarErroresEnDGV")
+                                  habilitado = Ctl(editor, "BAceptar").Enabled
+                              End Sub)
+            Ejecutar(editor, "Show", 1, 250.0, New List(Of String))
+            Assert.False(habilitado)
+        End Sub
+
+        <Fact>
+        Public Sub ElPuntoDeColisionEsElElegido()
+            Dim f As Form = Ventana("FSeleccionarPuntoColision")
+            AlMostrar(f, Sub()
+                             Dim dgv = CType(Ctl(f, "DGVPuntosColision"), DataGridView)
+                             dgv.CurrentCell = dgv.Rows(1).Cells(0)
+                             Pulsar(f, "BAceptar")
+                         End Sub)
+            Assert.Equal(DialogResult.OK, CType(Ejecutar(f, "ShowDialog", New List(Of Double) From {35.5, 80.25}), DialogResult))
+            Assert.Equal(80.25, CDbl(Ejecutar(f, "GetDistPuntoColisionSeleccionado")))
+        End Sub
+
+    End Class
+
+End Namespace

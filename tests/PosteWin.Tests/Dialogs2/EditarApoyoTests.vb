@@ -1,0 +1,44 @@
+Imports System.Windows.Forms
+Imports PosteWin_v4._0.MClases_Genericas
+Imports Xunit
+
+Namespace Dialogs2
+
+    ''' <summary>Edición de un apoyo desde la ventana de planos.</summary>
+    Public Class EditarApoyoTests
+
+        <Fact>
+        Public Sub EditarUnApoyoDejaSuAlturaYFuncionEnLaLinea()
+            Dim general As CGeneral = CrearLineaTresApoyos()
+            general.SetConfiguracionGeneral(New CConfiguracionGeneral())
+            Dim editor As Form = Ventana("FEditarApoyo")
+            AlMostrar(editor, Sub()
+                                  CType(Ctl(editor, "CBFuncion"), ComboBox).Text = "Amarre"
+                                  Ctl(editor, "TBAlturaUtil").Text = "20"
+                                  Pulsar(editor, "BAceptar")
+                              End Sub)
+            Assert.Equal(DialogResult.OK, CType(Ejecutar(editor, "ShowDialog", 1), DialogResult))
+            Ejecutar(Ventana("FPlanos"), "ActualizarApoyosTrasEditarlos", Ejecutar(editor, "GetListadoApoyosModificados"))
+            Assert.Equal(20.0, general.GetListadoApoyos(1).GetAltura)
+            Assert.Equal(1, general.GetListadoApoyos(1).GetIndexFuncion)
+        End Sub
+
+        <Fact>
+        Public Sub UnaDenominacionRepetidaNoDejaAceptar()
+            Dim general As CGeneral = CrearLineaTresApoyos()
+            general.SetConfiguracionGeneral(New CConfiguracionGeneral())
+            Dim editor As Form = Ventana("FEditarApoyo")
+            Dim habilitado As Boolean
+            AlMostrar(editor, Sub()
+                                  Ctl(editor, "TBDenominacion").Text = " 3 "
+                                  habilitado = Ctl(editor, "BAceptar").Enabled
+                                  Pulsar(editor, "BCancelar")
+                              End Sub)
+            Ejecutar(editor, "ShowDialog", 1)
+            Assert.False(habilitado)
+            Assert.Equal("2", general.GetListadoApoyos(1).GetDenominacion)
+        End Sub
+
+    End Class
+
+End Namespace

@@ -1,0 +1,86 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports PosteWin_v4._0.MClases_Genericas
+Imports Xunit
+
+Namespace Dialogs2
+
+    ''' <summary>Listados de vanos, apoyos y cantones, coordenadas de los apoyos y comprobaciones tras calcular la línea.</summary>
+    Public Class ListadosTests
+
+        Private Function LineaCalculada() As CGeneral
+            Dim general As CGeneral = CrearLineaTresApoyos()
+            general.SetConfiguracionGeneral(New CConfiguracionGeneral())
+            Ejecutar(VentanaPrincipal(), "CalcularLinea", False)
+            Return general
+        End Function
+
+        ''' <summary>Abre un listado desde la ventana principal y devuelve las filas de su tabla como textos.</summary>
+        Private Function Filas(nombre As String, tabla As String, manejador As String, Optional exportarA As String = Nothing) As List(Of String())
+            Dim f As Form = Ventana(nombre)
+            Dim filasLeidas As New List(Of String())
+            AlMostrar(f, Sub()
+                             Dim dgv = CType(Ctl(f, tabla), DataGridView)
+                             For Each fila As DataGridViewRow In dgv.Rows
+                                 filasLeidas.Add(fila.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)).ToArray())
+                             Next
+                             If exportarA IsNot Nothing Then Ejecutar("MExportarDataGridView", "Exportar_DGV_a_CSV", exportarA, dgv, True, ";", Nothing)
+                         End Sub)
+            Ejecutar(VentanaPrincipal(), manejador, Nothing, EventArgs.Empty)
+            Return filasLeidas
+        End Function
+
+        <Fact>
+        Public Sub ElListadoDeVanosMuestraLosVanosYSeExporta()
+            LineaCalculada()
+            Dim csv As String = Path.Combine(Path.GetTempPath(), "vanos_" & Process.GetCurrentProcess().Id & ".csv")
+            Dim vanos = Filas("FListadoVanos", "DGVVanos", "BListadoVanos_Click", csv)
+            Assert.Equal({"100", "150"}, vanos.Select(Function(v) v(1)).ToArray())
+            Assert.Equal("205", vanos(0)(3))
+            Assert.Contains("150", File.ReadAllLines(csv).Last())
+        End Sub
+
+        <Fact>
+        Public Sub ElListadoDeApoyosMuestraLosApoyos()
+            LineaCalculada()
+            Dim apoyos = Filas("FListadoApoyos", "DGVApoyos", "BListadoDeApoyos_Click")
+            Assert.Equal({"1", "2", "3"}, apoyos.Select(Function(a) a(0)).ToArray())
+            Assert.Equal({"Fin de línea", "Suspensión", "Fin de línea"}, apoyos.Select(Function(a) a(1)).ToArray())
+        End Sub
+
+        <Fact>
+        Public Sub ElListadoDeCantonesMuestraElCanton()
+            Dim general As CGeneral = LineaCalculada()
+            Dim cantones = Filas("FListadoCantones", "DGVCantones", "BListadoCantones_Click")
+            Assert.Equal(general.GetListadoCantones.Count, cantones.Count)
+            Assert.Equal("1", cantones(0)(0))
+        End Sub
+
+        <Fact>
+        Public Sub LasCoordenadasDeLosApoyosSonLasDeLaLinea()
+            LineaCalculada()
+            Dim coordenadas = Filas("FCoordenadasApoyos", "dgvCoordenadasApoyos", "BCoordenadasApoyos_Click")
+            Assert.Equal({"1", "0", "0", "200"}, coordenadas(0))
+            Assert.Equal({"3", "250", "0", "200"}, coordenadas(2))
+        End Sub
+
+        <Fact>
+        Public Sub LasComprobacionesListanLosApoyosDemasiadoCercanos()
+            Dim general As CGeneral = CrearLineaTresApoyos()
+            general.SetConfiguracionGeneral(New CConfiguracionGeneral())
+            general.GetDatosGenerales.SetDistMinApoyos(120)
+            Ejecutar(VentanaPrincipal(), "CalcularLinea", False)
+            Dim comprobaciones As Form = Ventana("FComprobacionesCalculoLinea")
+            Dim texto As String = Ctl(comprobaciones, "RTBComprobaciones").Text
+            Console.WriteLine(texto)
+            Assert.Contains("Apoyo 1 == > ADVERTENCIA", texto)
+            Assert.Contains("Apoyo 2 == > ADVERTENCIA", texto)
+            Assert.Contains("Apoyo 3 == > O.K.", texto)
+            Assert.Contains("No se respeta la distancia mínima con los apoyos laterales.", texto)
+            Assert.Contains("EXISTEN ADVERTENCIAS.", texto)
+            comprobaciones.Close()
+        End Sub
+
+    End Class
+
+End Namespace
