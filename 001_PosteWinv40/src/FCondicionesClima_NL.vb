@@ -174,6 +174,9 @@ Public Class FCondicionesClima_NL
 
         Me.EliminarEventosEnDGV()
 
+        ' Mono keeps the grid's current cell across the rows dropped below and fails on it when
+        ' the form is shown again.
+        Me.DGVClima.CurrentCell = Nothing
         EliminarDataSetInnecesarios()
     End Sub
 

@@ -25,7 +25,6 @@ Public Class FSeleccionarAisladores
         listadoAisladoresOriginal = MConfiguracionEjecutable.General.GetListadoAisladoresEnLinea
 
         Me.AisladoresTableAdapter.ObtenerTodasLasTuplasAisladores(Me.DBMS_Evravel_DataSet.Aisladores)
-        Me.DGVAisladoresDisponibles.Columns(0).Visible = False
         ' All edits, additions and removals go to listadoAisladoresCopia;
         ' listadoAisladoresOriginal is rewritten only in BAceptar_Click, so closing any other way
         ' leaves it as it was.

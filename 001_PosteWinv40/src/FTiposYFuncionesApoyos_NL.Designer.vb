@@ -118,8 +118,8 @@ Partial Class FTiposYFuncionesApoyos_NL
         '
         'BindingSourceApoyos
         '
-        Me.BindingSourceApoyos.DataMember = "Apoyos"
         Me.BindingSourceApoyos.DataSource = Me.DSApoyos
+        Me.BindingSourceApoyos.DataMember = "Apoyos"
         '
         'DSApoyos
         '

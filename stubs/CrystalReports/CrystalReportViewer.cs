@@ -24,12 +24,7 @@ namespace CrystalDecisions.Windows.Forms
         public CrystalReportViewer()
         {
             var bar = new ToolStrip { Dock = DockStyle.Top };
-            bar.Items.Add("Actualizar", null, (s, e) =>
-            {
-                var args = new ViewerEventArgs();
-                ReportRefresh?.Invoke(this, args);
-                if (!args.Handled) RefreshReport();
-            });
+            bar.Items.Add("Actualizar", null, (s, e) => RefreshReport());
             Controls.Add(tabs);
             Controls.Add(bar);
         }
@@ -47,11 +42,18 @@ namespace CrystalDecisions.Windows.Forms
         public object ReportSource
         {
             get => reportSource;
-            set { reportSource = value; RefreshReport(); }
+            set { reportSource = value; Render(); }
         }
 
-        /// <summary>Shows the report again from its current formulas and data.</summary>
+        /// <summary>Raises ReportRefresh, so that the program can refill the report's data, then shows the report again.</summary>
         public void RefreshReport()
+        {
+            var args = new ViewerEventArgs();
+            ReportRefresh?.Invoke(this, args);
+            if (!args.Handled) Render();
+        }
+
+        void Render()
         {
             tabs.TabPages.Clear();
             if (!(reportSource is ReportDocument report)) return;

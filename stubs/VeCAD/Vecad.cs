@@ -165,7 +165,8 @@ namespace VeCADStandIn
             base.OnMouseDown(e);
             Focus();
             mouse = e.Location;
-            double x = ToDwgX(e.X), y = ToDwgY(e.Y);
+            var at = Snap(e.X, e.Y);
+            double x = at[0], y = at[1];
             // A handler answering SetReturnInt(1) refuses the default picking and panning; a command the
             // program started (zoom window or real time, distance) still takes its clicks.
             bool refused = Raise(s => s.MouseDown(Button(e.Button), Flags(), e.X, e.Y, x, y));
@@ -200,7 +201,8 @@ namespace VeCADStandIn
                 dragFrom = e.Location;
             }
             mouse = e.Location;
-            Raise(s => s.MouseMove(Button(e.Button), Flags(), e.X, e.Y, ToDwgX(e.X), ToDwgY(e.Y)));
+            var at = Snap(e.X, e.Y);
+            Raise(s => s.MouseMove(Button(e.Button), Flags(), e.X, e.Y, at[0], at[1]));
         }
 
         protected override void OnMouseUp(MouseEventArgs e)
@@ -208,14 +210,16 @@ namespace VeCADStandIn
             base.OnMouseUp(e);
             dragging = false;
             mouse = e.Location;
-            Raise(s => s.MouseUp(Button(e.Button), Flags(), e.X, e.Y, ToDwgX(e.X), ToDwgY(e.Y)));
+            var at = Snap(e.X, e.Y);
+            Raise(s => s.MouseUp(Button(e.Button), Flags(), e.X, e.Y, at[0], at[1]));
         }
 
         protected override void OnMouseDoubleClick(MouseEventArgs e)
         {
             base.OnMouseDoubleClick(e);
             mouse = e.Location;
-            Raise(s => s.MouseDblClk(Button(e.Button), Flags(), e.X, e.Y, ToDwgX(e.X), ToDwgY(e.Y)));
+            var at = Snap(e.X, e.Y);
+            Raise(s => s.MouseDblClk(Button(e.Button), Flags(), e.X, e.Y, at[0], at[1]));
         }
 
         protected override void OnMouseWheel(MouseEventArgs e)

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 
-''' <summary>Datos y accesos comunes de las pruebas de los catálogos: una copia de las bases de datos que se entregan.</summary>
+' Datos y accesos comunes de las pruebas de los catálogos: una copia de las bases de datos que se entregan.
 Partial Public Class CatalogoTests
     Private Shared ReadOnly Programa As Assembly = GetType(FEditarConductores).Assembly
 
@@ -56,7 +56,7 @@ Partial Public Class CatalogoTests
 
     ''' <summary>
     ''' Cuando se abra el siguiente cuadro modal, el usuario lo rellena (antes) y pulsa su botón; a un mensaje le
-    ''' contesta con el primero (Sí). Un cuadro que no se cierra con el botón se cierra, para que la prueba falle y no se quede esperando.
+    ''' contesta con el primero (Sí). Un cuadro que no se cierra con el botón se cancela, para que la prueba falle y no se quede esperando.
     ''' </summary>
     Private Shared Sub PulsarAlAbrir(boton As String, Optional antes As Action(Of Form) = Nothing)
         Dim reloj As New Timer With {.Interval = 100}
@@ -66,7 +66,7 @@ Partial Public Class CatalogoTests
                                    If cuadro Is Nothing OrElse (visto IsNot Nothing AndAlso Not visto.Visible) Then
                                        If visto IsNot Nothing Then reloj.Stop()
                                    ElseIf visto IsNot Nothing Then
-                                       cuadro.Close()
+                                       cuadro.DialogResult = DialogResult.Cancel
                                    Else
                                        visto = cuadro
                                        If antes IsNot Nothing Then antes(cuadro)

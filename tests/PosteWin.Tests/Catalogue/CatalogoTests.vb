@@ -68,6 +68,31 @@ Partial Public Class CatalogoTests
     End Sub
 
     <Fact>
+    Public Sub CableNLSeEligeDelCatalogoNLConSusPropiedades()
+        MConfiguracionEjecutable.General = New MClases_Genericas_NL.CGeneralNL()
+        Llamar(Modulo("MRestaurarGuardarConfiguraciones"), "ComprobarYEstablecerConfiguracion")
+        MConfiguracionEjecutable.General.GetListadoAisladoresEnLinea().Add(New CAislador("U70BS"))
+        Dim cuadro As New FSeleccionarCables_NL()
+        Llamar(cuadro, "FSeleccionarCables_Load", cuadro, EventArgs.Empty)
+        Dim disponibles As DataGridView = Campo(cuadro, "DGVCablesDisponibles")
+        disponibles.CurrentCell = disponibles.Rows.Cast(Of DataGridViewRow)().First(Function(f) CStr(f.Cells(0).Value) = "LA-110").Cells(0)
+
+        PulsarAlAbrir("BAceptar", Sub(propiedades)
+                                      For Each aisladores As ComboBox In Todos(propiedades).OfType(Of ComboBox)().Where(Function(c) c.Name.StartsWith("CBAisladores"))
+                                          aisladores.SelectedIndex = 0
+                                      Next
+                                      propiedades.Controls.Find("TBNumCablesLinea", True)(0).Text = "3"
+                                  End Sub)
+        Llamar(cuadro, "BAnadirCableALinea_Click", cuadro, EventArgs.Empty)
+        Llamar(cuadro, "BAceptar_Click", cuadro, EventArgs.Empty)
+
+        Dim cable As MClases_Genericas_NL.CConductorNL = MConfiguracionEjecutable.General.GetListadoConductoresEnLinea().Cast(Of MClases_Genericas_NL.CConductorNL)().Single()
+        Assert.Equal("LA-110", cable.GetNombre())
+        Assert.Equal(4310, cable.GetCargaDeRotura(), 6)
+        Assert.Equal(0.0000178, cable.GetHilosExt_CoefDilTerm(), 10)
+    End Sub
+
+    <Fact>
     Public Sub CatalogoDeAisladoresGuardaAltasCambiosYBajas()
         Dim ventana As New FEditarAisladores()
         ventana.ActualizarAisladores()
@@ -81,6 +106,37 @@ Partial Public Class CatalogoTests
         Assert.Equal(3, leidos.Count)
         Assert.Equal(22.0, leidos.Single(Function(f) f.Denominación.StartsWith("Cadena U120BS"))._Peso__kg_, 6)
         Assert.Equal(3.5, leidos.Single(Function(f) f.Denominación.StartsWith("Polimérico"))._Peso__kg_, 6)
+    End Sub
+
+    <Fact>
+    Public Sub AisladorDeLaLineaSeEligeDelCatalogo()
+        MConfiguracionEjecutable.General.GetListadoAisladoresEnLinea().Clear()
+        Dim cuadro As New FSeleccionarAisladores()
+        PulsarAlAbrir("BAceptar", Sub(seleccion)
+                                      Dim disponibles As DataGridView = Campo(seleccion, "DGVAisladoresDisponibles")
+                                      disponibles.CurrentCell = disponibles.Rows.Cast(Of DataGridViewRow)().First(Function(f) CStr(f.Cells(0).Value).Contains("4 elementos")).Cells(0)
+                                      Llamar(seleccion, "BAnadirCond_Click", seleccion, EventArgs.Empty)
+                                  End Sub)
+        Assert.Equal(DialogResult.OK, cuadro.ShowDialog())
+
+        Dim aislador As CAislador = MConfiguracionEjecutable.General.GetListadoAisladoresEnLinea().Single()
+        Assert.Equal("Cadena U70BS (4 elementos)", aislador.GetDenominacion())
+        Assert.Equal(0.7, aislador.GetLongitud(), 6)
+        Assert.Equal(16.0, aislador.GetPeso(), 6)
+    End Sub
+
+    <Fact>
+    Public Sub AlAbrirUnProyectoSeAnyadenAlCatalogoSusAisladoresQueNoEstan()
+        Dim aislador As New CAislador("Cadena del proyecto")
+        aislador.SetLongitud(0.9) : aislador.SetPeso(14) : aislador.SetSuperficieExpuesta(0.05)
+        MConfiguracionEjecutable.General.GetListadoAisladoresEnLinea().Add(aislador)
+        Dim principal As New FControladorMDI()
+        PulsarAlAbrir("")
+        Llamar(principal, "ComprobarAisladoresEnLineaConSGBD")
+
+        Dim leido = New DBMS_Evravel_DataSetTableAdapters.AisladoresTableAdapter().GetData().Single(Function(f) f.Denominación = "Cadena del proyecto")
+        Assert.Equal(0.9, leido._Longitud__m_, 6)
+        Assert.Equal(4, New DBMS_Evravel_DataSetTableAdapters.AisladoresTableAdapter().GetData().Count)
     End Sub
 
     <Fact>
@@ -121,14 +177,28 @@ Partial Public Class CatalogoTests
     End Sub
 
     <Fact>
+    Public Sub CableNLConElNombreDeOtroDelCatalogoNoSeAnyade()
+        Dim ventana As New FEditarConductores_NL()
+        Llamar(ventana, "ActualizarConductores")
+        PulsarAlAbrir("BAceptar", Sub(cuadro)
+                                      cuadro.Controls.Find("TBNombre", True)(0).Text = " la-56 "
+                                      cuadro.Controls.Find("TBTipo", True)(0).Text = "ACSR"
+                                  End Sub)
+        Llamar(ventana, "BAnyadir_Click", ventana, EventArgs.Empty)
+        Assert.Equal(3, New DBMS_Evravel_NL_DataSetTableAdapters.Conductores_NLTableAdapter().GetData().Count)
+    End Sub
+
+    <Fact>
     Public Sub SeEligeElApoyoMasLigeroQueAguantaLosEsfuerzos()
         Assert.True(CBool(Llamar(Modulo("MSGBDElegirApoyos"), "CargarSGBDEnMemoria")))
         Dim apoyo As CApoyo = ApoyoCalculado(transversal:=200)
-        Dim hay As Boolean = False
-        Dim texto As String = MConfiguracionEjecutable.General.ElegirApoyo(apoyo, 0, 0, {"C"}, "", hay)
+        MConfiguracionEjecutable.General.GetListadoApoyos().Add(apoyo)
+        Dim cuadro As New FElegirApoyos()
+        PulsarAlAbrir("BAceptar", Sub(eleccion) Llamar(eleccion, "BInsertarTodasSeries_Click", eleccion, EventArgs.Empty))
+        Assert.Equal(DialogResult.OK, cuadro.ShowDialog())
 
-        Assert.True(hay, texto)
-        Assert.Contains("O.K.", texto)
+        Assert.True(cuadro.GetHayAlgunApoyoParaElegir(), cuadro.GetResumen())
+        Assert.Contains("O.K.", cuadro.GetResumen())
         Assert.Equal("C-2000-12-TR15", apoyo.GetDenominacionApoyoSeleccionado())
     End Sub
 

@@ -115,8 +115,9 @@ Public Class ParametrosDeCalculoNLTests
                                                                   f.Pulsar("BAgregarNuevoClima")
                                                                   Dim dgv = f.Buscar(Of DataGridView)("DGVClima")
                                                                   Dim valores() As String = {"Viento 120", "50", "45", "60", "40", "0", "0", "0", "900", "0", "-5"}
+                                                                  Dim fila = dgv.CurrentRow.Index
                                                                   For i As Integer = 0 To valores.Length - 1
-                                                                      dgv.CurrentRow.Cells(i).Value = valores(i)
+                                                                      dgv.Escribir(fila, i, valores(i))
                                                                   Next
                                                                   f.Pulsar("BAceptar")
                                                               End Sub)
@@ -127,15 +128,94 @@ Public Class ParametrosDeCalculoNLTests
     End Sub
 
     <Fact>
-    Public Sub Climas_UnClimaIncompletoSeRechazaConSuMensaje()
+    Public Sub Climas_UnClimaSinDescripcionSeRechazaConSuMensaje()
         Dim u = Abrir(Of FCondicionesClima_NL)("BCondicionesClimaNL", Sub(f)
                                                                           f.Pulsar("BAgregarNuevoClima")
-                                                                          f.Buscar(Of DataGridView)("DGVClima").CurrentRow.Cells(0).Value = "Hielo"
                                                                           f.Pulsar("BAceptar")
                                                                           f.Pulsar("BCancelar")
                                                                       End Sub)
-        Assert.Single(u.Mensajes)
-        Assert.StartsWith("Dato incompleto: El campo '", u.Mensajes(0))
-        Assert.DoesNotContain(Parametros.GetCondicionesClimasNL.GetListadoClimas()(0), Function(c) c.GetDescripcion = "Hielo")
+        Assert.Equal({"Dato incompleto: El campo 'Descripción' ha de contener algún valor."}, u.Mensajes)
+        Assert.Empty(Parametros.GetCondicionesClimasNL.GetListadoClimas()(0))
+    End Sub
+
+    ''' <summary>A climate of the first zone, as the climates dialog leaves it.</summary>
+    Private Sub AgregarClima(descripcion As String)
+        Dim clima As New CCondicionClimaNL()
+        clima.SetDescripcion(descripcion)
+        Parametros.GetCondicionesClimasNL.GetListadoClimas()(0).Add(clima)
+    End Sub
+
+    <Fact>
+    Public Sub AnguloDeDesvioEnPlanta()
+        AgregarClima("Viento medio")
+        Abrir(Of FAnguloDesvioPlanta_NL)("BAnguloDesvioPlanta", Sub(f)
+                                                                    f.Buscar(Of ComboBox)("CBCondClima").SelectedIndex = 0
+                                                                    f.Buscar(Of ComboBox)("CBCondCable").SelectedIndex = ETipoCondicionesCable.DESPUES_DE_CARGA
+                                                                    f.Pulsar("BAceptar")
+                                                                End Sub)
+        With Parametros.GetCondAnguloDesvioPlantaNL()(0)
+            Assert.Same(Parametros.GetCondicionesClimasNL.GetListadoClimas()(0)(0), .GetCondicionDeClima)
+            Assert.Equal(ETipoCondicionesCable.DESPUES_DE_CARGA, .GetCondicionCable)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub FlechaMaxima()
+        AgregarClima("Calor")
+        Abrir(Of FCondicionesFlecha_NL)("BCondFlechaMax", Sub(f)
+                                                              Dim dgv = f.Buscar(Of DataGridView)("DGVCondFlecha")
+                                                              dgv.Escribir(1, 1, "Calor")
+                                                              dgv.Escribir(1, 2, "Despues de fluencia")
+                                                              f.Pulsar("BAceptar")
+                                                          End Sub)
+        With Parametros.GetCondicionesFlechaMaximaNL()(0).GetCondicionesFlecha()(1)
+            Assert.Equal("Calor", .GetCondicionDeClima.GetDescripcion)
+            Assert.Equal(ETipoCondicionesCable.DESPUES_DE_FLUENCIA, .GetCondicionCable)
+        End With
+        Assert.Null(Parametros.GetCondicionesFlechaMinimaNL()(0).GetCondicionesFlecha()(1).GetCondicionDeClima)
+    End Sub
+
+    <Fact>
+    Public Sub TablaDeTendidosPlanos()
+        AgregarClima("Frío")
+        Abrir(Of FCondicionesTablaTendidosPlanos_NL)("BCondTablaTendPlanos", Sub(f)
+                                                                                 Dim dgv = f.Buscar(Of DataGridView)("DGVTablaTendidos")
+                                                                                 dgv.Escribir(4, 0, "Frío")
+                                                                                 dgv.Escribir(4, 1, "Inicial")
+                                                                                 f.Pulsar("BAceptar")
+                                                                             End Sub)
+        Assert.Equal("Frío", Parametros.GetCondicionesTablaTendidosPlanosNL()(0).GetCondicionesFlecha()(4).GetCondicionDeClima.GetDescripcion)
+    End Sub
+
+    <Fact>
+    Public Sub ContraPeso()
+        Abrir(Of FCondicionesContraPeso)("BContraPeso", Sub(f)
+                                                            f.Buscar(Of TextBox)("TBPeso").Text = "35"
+                                                            f.Pulsar("BAceptar")
+                                                        End Sub)
+        Assert.Equal(35.0, Parametros.GetCondicionesContraPeso.GetPeso)
+    End Sub
+
+    <Fact>
+    Public Sub TiposYFuncionesDeApoyos_UnTipoNuevoQuedaEnLaLista()
+        Abrir(Of FTiposYFuncionesApoyos_NL)("BTiposDeApoyosNL", Sub(f)
+                                                                    f.Pulsar("BAgregarNuevoTipoDeApoyo")
+                                                                    Dim dgv = f.Buscar(Of DataGridView)("DGVTiposApoyos")
+                                                                    dgv.Escribir(1, 0, "Amarre fin")
+                                                                    f.Pulsar("BAceptar")
+                                                                End Sub)
+        Assert.Equal({"Tipo 1", "Amarre fin"}, Parametros.GetTiposYFuncionesApoyosNL.Select(Function(t) t.GetDenominacion()))
+    End Sub
+
+    <Fact>
+    Public Sub TiposYFuncionesDeApoyos_UnNombreRepetidoSeRechaza()
+        Dim u = Abrir(Of FTiposYFuncionesApoyos_NL)("BTiposDeApoyosNL", Sub(f)
+                                                                            f.Pulsar("BAgregarNuevoTipoDeApoyo")
+                                                                            f.Buscar(Of DataGridView)("DGVTiposApoyos").Escribir(1, 0, "tipo 1 ")
+                                                                            f.Pulsar("BAceptar")
+                                                                            f.Pulsar("BCancelar")
+                                                                        End Sub)
+        Assert.Equal({"Denominación duplicada: El campo 'denominación' ha de ser único. Valor 'Tipo 1' duplicado."}, u.Mensajes)
+        Assert.Single(Parametros.GetTiposYFuncionesApoyosNL)
     End Sub
 End Class

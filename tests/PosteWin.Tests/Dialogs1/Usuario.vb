@@ -25,18 +25,29 @@ Friend Class Usuario
         Dim cultura = Thread.CurrentThread.CurrentCulture
         Thread.CurrentThread.CurrentCulture = New CultureInfo("es-ES")
         AddHandler reloj.Tick, AddressOf Paso
+        AddHandler Application.ThreadException, AddressOf Fallar
         reloj.Start()
         Dim resultado As DialogResult
         Try
             resultado = mostrar()
         Finally
             reloj.Stop()
+            RemoveHandler Application.ThreadException, AddressOf Fallar
             Thread.CurrentThread.CurrentCulture = cultura
         End Try
         If fallo IsNot Nothing Then Throw New Exception("Un paso falló", fallo)
         Assert.True(pasos.Count = 0, "Pasos sin ejecutar: " & pasos.Count & " " & String.Join(" | ", Mensajes))
         Return resultado
     End Function
+
+    ''' <summary>An exception that reaches the window loop ends the run: the open dialogs are closed.</summary>
+    Private Sub Fallar(sender As Object, e As ThreadExceptionEventArgs)
+        If fallo Is Nothing Then fallo = e.Exception
+        pasos.Clear()
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(v) v.Visible).Reverse().ToList()
+            f.Close()
+        Next
+    End Sub
 
     Private Sub Paso(sender As Object, e As EventArgs)
         esperas += 1
@@ -47,24 +58,21 @@ Friend Class Usuario
             Mensajes.Add(caja.Text & ": " & If(texto Is Nothing, "", CStr(texto.GetValue(caja))))
             caja.DialogResult = RespuestaMensajes
         ElseIf esperas > 250 Then
-            ' About ten seconds with nothing to do: the last dialog is closed so the test fails
+            ' About ten seconds with nothing to do: the dialogs are closed so the test fails
             ' instead of hanging.
-            If abiertas.Count > 0 Then abiertas.Last().Close()
+            Fallar(Me, New ThreadExceptionEventArgs(New TimeoutException("Sin pasos posibles en: " & String.Join(", ", abiertas.Select(Function(f) f.Name)))))
         ElseIf pasos.Count > 0 Then
             Dim siguiente = pasos.Peek()
-            Dim destino = abiertas.LastOrDefault(Function(f) f.GetType() Is siguiente.Key)
-            If destino IsNot Nothing Then
+            ' Only the dialog on top takes input, as with a real user.
+            Dim destino = abiertas.LastOrDefault()
+            If destino IsNot Nothing AndAlso destino.GetType() Is siguiente.Key Then
                 pasos.Dequeue()
                 esperas = 0
                 destino.BeginInvoke(New Action(Sub()
                                                    Try
                                                        siguiente.Value.Invoke(destino)
                                                    Catch ex As Exception
-                                                       fallo = ex
-                                                       pasos.Clear()
-                                                       For Each f In abiertas.AsEnumerable().Reverse()
-                                                           f.Close()
-                                                       Next
+                                                       Fallar(Me, New ThreadExceptionEventArgs(ex))
                                                    End Try
                                                End Sub))
             End If
@@ -86,6 +94,20 @@ Friend Module Controles
         caja.Focus()
         caja.Text = valor
         f.SelectNextControl(caja, True, True, True, True)
+    End Sub
+
+    ''' <summary>Types a value into a grid cell through its editor, as a user does, and ends the edit.</summary>
+    <Runtime.CompilerServices.Extension()>
+    Public Sub Escribir(dgv As DataGridView, fila As Integer, columna As Integer, valor As String)
+        dgv.CurrentCell = dgv.Rows(fila).Cells(columna)
+        dgv.BeginEdit(True)
+        If dgv.EditingControl IsNot Nothing Then
+            dgv.EditingControl.Text = valor
+            dgv.NotifyCurrentCellDirty(True)
+        Else
+            dgv.CurrentCell.Value = valor
+        End If
+        dgv.EndEdit()
     End Sub
 
     ''' <summary>Clicks a button, or a tool strip button, of that name.</summary>

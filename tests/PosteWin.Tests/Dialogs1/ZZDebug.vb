@@ -7,23 +7,39 @@ Public Class ZZDebug
         MConfiguracionEjecutable.General = New CGeneralNL()
         MConfiguracionEjecutable.General.SetParametrosDeCalculo(New CParametrosDeCalculoNL(True))
         Dim info As New List(Of String)
-        Dim u = New Usuario().Luego(Of FZonas_NL)(Sub(f)
-                                                      Dim dgv = f.Buscar(Of DataGridView)("DGVZonas")
-                                                      info.Add("antes " & dgv.Rows.Count & " cur " & If(dgv.CurrentRow Is Nothing, -9, dgv.CurrentRow.Index) & " val0 [" & Convert.ToString(dgv.Rows(0).Cells(0).Value) & "] edit " & dgv.IsCurrentCellInEditMode & " ctl [" & If(dgv.EditingControl Is Nothing, "-", dgv.EditingControl.Text) & "] addrows " & dgv.AllowUserToAddRows)
-                                                      Dim bs = CType(dgv.DataSource, BindingSource)
-                                                      Dim dt = CType(bs.DataSource, DataSet).Tables(0)
-                                                      info.Add("tabla [" & Convert.ToString(dt.Rows(0)(0)) & "] filas " & dt.Rows.Count & " bs " & bs.Count & " dbi " & If(dgv.Rows(0).DataBoundItem Is Nothing, "null", dgv.Rows(0).DataBoundItem.GetType().Name))
-                                                      dgv.EndEdit()
-                                                      info.Add("tras EndEdit val0 [" & Convert.ToString(dgv.Rows(0).Cells(0).Value) & "]")
-                                                      Dim it = f.Controls.Find("Navegador", True)(0)
-                                                      Dim b = CType(it, ToolStrip).Items("BAgregarNuevaZona")
-                                                      info.Add("item " & (b IsNot Nothing) & " en " & b.Enabled & " av " & b.Available & " vis " & b.Visible)
-                                                      f.Pulsar("BAgregarNuevaZona")
-                                                      info.Add("despues " & dgv.Rows.Count)
-                                                      f.Pulsar("BAceptar")
-                                                  End Sub)
-        u.Ejecutar(Function() New FZonas_NL().ShowDialog(MConfiguracionEjecutable.General.GetParametrosDeCalculo, New List(Of Integer)))
-        Console.WriteLine(String.Join(vbLf, info) & vbLf & String.Join(vbLf, u.Mensajes))
-        Assert.True(False, String.Join(" / ", info) & " // " & String.Join(" | ", u.Mensajes))
+        For vez = 1 To 2
+            Anotar(info, "abiertas " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(x) x.Name & ":" & x.Visible)))
+            Dim u = New Usuario().Luego(Of FParametrosDeCalculoNL)(Sub(f)
+                                                                       Anotar(info, "padre")
+                                                                       f.Pulsar("BTiposDeApoyosNL")
+                                                                       Anotar(info, "padre tras pulsar")
+                                                                   End Sub).Luego(Of FTiposYFuncionesApoyos_NL)(Sub(f)
+                                                                          Anotar(info, "shown rows " & f.Buscar(Of DataGridView)("DGVTiposApoyos").Rows.Count)
+                                                                          If vez = 1 Then
+                                                                              f.Pulsar("BAgregarNuevoTipoDeApoyo")
+                                                                              f.Buscar(Of DataGridView)("DGVTiposApoyos").Escribir(1, 0, "tipo 1 ")
+                                                                              f.Pulsar("BAceptar")
+                                                                          End If
+                                                                          f.Pulsar("BCancelar")
+                                                                          Anotar(info, "hijo cerrado " & f.Visible)
+                                                                      End Sub).Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCancelar"))
+            Dim t As New Timer With {.Interval = 2000}
+            AddHandler t.Tick, Sub() Anotar(info, "tick " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(x) x.Name & ":" & x.Visible)))
+            t.Start()
+            Try
+                u.Ejecutar(Function() New FParametrosDeCalculoNL().ShowDialog(200))
+            Catch ex As Exception
+                Anotar(info, ex.GetBaseException().Message)
+            End Try
+            t.Stop()
+            Anotar(info, "tras " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(x) x.Name & ":" & x.Visible)) & " msgs " & String.Join("|", u.Mensajes))
+        Next
+        Assert.True(False, String.Join(" / ", info))
     End Sub
 End Class
+Module ZZ
+    Sub Anotar(info As List(Of String), s As String)
+        info.Add(s)
+        IO.File.AppendAllText("/tmp/d1info.txt", s & vbLf)
+    End Sub
+End Module

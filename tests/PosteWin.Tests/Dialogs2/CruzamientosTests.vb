@@ -11,6 +11,7 @@ Namespace Dialogs2
         Public Sub UnCruzamientoAgregadoYEditadoQuedaEnLaLinea()
             Dim general As CGeneral = CrearLineaTresApoyos()
             general.SetConfiguracionGeneral(New CConfiguracionGeneral())
+            Ejecutar(Ejecutar(Ventana("FPlanos"), "GetPlanta"), "RecalcularVar") ' la longitud del trazado en planta
             Dim lista As Form = Ventana("FEditarCruzamientos")
             Dim editor As Form = Ventana("FEditarCruzamiento")
             Ejecutar(Ventana("FControladorMDI"), "BCruzamientos_Click", Nothing, EventArgs.Empty)
@@ -29,6 +30,8 @@ Namespace Dialogs2
                                   Pulsar(editor, "BAceptar")
                               End Sub)
             Dim tabla = CType(Ctl(lista, "DGVCruzamientos"), DataGridView)
+            ' La ventana principal no se muestra en las pruebas: la tabla se enlaza a sus datos al pedirle el contexto.
+            tabla.BindingContext = lista.BindingContext
             tabla.CurrentCell = tabla.Rows(0).Cells(1)
             Ejecutar(lista, "PropiedadesCruzamiento_Click", Nothing, EventArgs.Empty)
             Ejecutar(lista, "BAceptar_Click", Nothing, EventArgs.Empty)

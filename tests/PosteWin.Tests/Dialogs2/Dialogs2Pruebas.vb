@@ -27,30 +27,33 @@ Friend Module Dialogs2Pruebas
     End Function
 
     ''' <summary>
-    ''' Hace lo que haría el usuario la próxima vez que se muestre el formulario (una sola vez) y lo cierra si sigue
-    ''' abierto; cualquier otra ventana que quede abierta (un mensaje) se cierra y se anota en mensajes.
+    ''' Hace lo que haría el usuario la próxima vez que se muestre el formulario (una sola vez, ya en su bucle de
+    ''' mensajes) y lo cierra si sigue abierto; un mensaje que quede abierto se cierra y se anota en mensajes.
     ''' </summary>
     Friend Sub AlMostrar(f As Form, accion As Action, Optional mensajes As List(Of String) = Nothing)
         Dim manejador As EventHandler = Nothing
         manejador = Sub()
-                        RemoveHandler f.Shown, manejador
+                        If Not f.Visible Then Exit Sub
+                        RemoveHandler f.VisibleChanged, manejador
                         Dim abiertas = Application.OpenForms.Cast(Of Form).ToList()
                         Dim t As New Timer With {.Interval = 500}
                         AddHandler t.Tick, Sub()
-                                               For Each otra In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso Not abiertas.Contains(x)).ToList()
-                                                   If mensajes IsNot Nothing Then mensajes.Add(otra.Text & ": " & String.Join(" ", otra.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                               For Each otra In Application.OpenForms.Cast(Of Form).Where(Function(x) Not abiertas.Contains(x)).ToList()
+                                                   If mensajes IsNot Nothing Then mensajes.Add(String.Join(" ", otra.Controls.Cast(Of Control).Select(Function(c) c.Text)))
                                                    otra.Close()
                                                Next
                                            End Sub
-                        t.Start()
-                        Try
-                            accion()
-                        Finally
-                            t.Stop()
-                            If f.Visible Then f.Close()
-                        End Try
+                        f.BeginInvoke(Sub()
+                                          t.Start()
+                                          Try
+                                              accion()
+                                          Finally
+                                              t.Stop()
+                                              If f.Visible Then f.Close()
+                                          End Try
+                                      End Sub)
                     End Sub
-        AddHandler f.Shown, manejador
+        AddHandler f.VisibleChanged, manejador
     End Sub
 
     Friend Sub Pulsar(f As Form, boton As String)

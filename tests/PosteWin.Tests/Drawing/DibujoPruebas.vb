@@ -82,20 +82,38 @@ Friend Module DibujoPruebas
         File.WriteAllLines(ruta, {"[AIPP]", "[USUARIO]", "1000|1000", "[PERFIL]", "3", "1000|500", "1120|505", "1200|498",
                                   "[CAPAS]", "2", "Traza|7|Continuous|0", "Textos|3|Continuous|0", "[USUARIO]", "Traza|0|0|0",
                                   "[PLANTA]", "[LWPOLYLINE]", "3|Traza|Continuous|False|7", "0|0", "120|0", "189.282|40"}.Concat(planta).Concat({"[APOYOS]"}))
-        Dim capas As Form = Formulario("FCapasCruzamientos")
-        Dim aceptar As EventHandler = Sub(s, e) capas.DialogResult = DialogResult.OK
-        AddHandler capas.Shown, aceptar
         Dim mdi As Form = Formulario("FControladorMDI")
         Using lector As New StreamReader(ruta)
-            Try
-                If Not CBool(Llamar(mdi, "EsFicheroCorrectoAIPP", lector)) Then Return False
-                MConfiguracionEjecutable.General.Resetear(False)
-                Return planos.CargarPlanoAIPP(lector)
-            Finally
-                RemoveHandler capas.Shown, aceptar
-            End Try
+            If Not CBool(Llamar(mdi, "EsFicheroCorrectoAIPP", lector)) Then Return False
+            MConfiguracionEjecutable.General.Resetear(False)
+            Return CBool(ConDialogoAceptado("FCapasCruzamientos", Function() planos.CargarPlanoAIPP(lector)))
         End Using
     End Function
+    ''' <summary>Hace algo que abre diálogos del programa (el nombrado y mensajes) y los acepta tal como se abren.</summary>
+    Friend Function ConDialogoAceptado(nombre As String, accion As Func(Of Object)) As Object
+        Dim dialogo As Form = Formulario(nombre)
+        Using reloj As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler reloj.Tick, Sub()
+                                       For Each abierto As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                           If abierto.Visible AndAlso abierto.Modal AndAlso (abierto Is dialogo OrElse abierto.GetType().Name = "MessageBoxForm") Then abierto.DialogResult = DialogResult.OK
+                                       Next
+                                   End Sub
+            reloj.Start()
+            Return accion()
+        End Using
+    End Function
+    ''' <summary>Arrastra con el botón izquierdo desde (x1, z1) hasta (x2, z2) del dibujo, en diez pasos.</summary>
+    Friend Sub Arrastrar(gui As AxVecad, x1 As Double, z1 As Double, x2 As Double, z2 As Double)
+        Dim control As Control = gui.Controls(0)
+        Dim a As System.Drawing.PointF = CType(Llamar(control, "ToWin", x1, z1), System.Drawing.PointF)
+        Dim b As System.Drawing.PointF = CType(Llamar(control, "ToWin", x2, z2), System.Drawing.PointF)
+        Llamar(control, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, CInt(a.X), CInt(a.Y), 0))
+        Llamar(control, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, CInt(a.X), CInt(a.Y), 0))
+        For paso As Integer = 1 To 10
+            Llamar(control, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, CInt(a.X + (b.X - a.X) * paso / 10), CInt(a.Y + (b.Y - a.Y) * paso / 10), 0))
+        Next
+        Llamar(control, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, CInt(b.X), CInt(b.Y), 0))
+    End Sub
 End Module
 
 End Namespace

@@ -178,6 +178,59 @@ Public Class PlanosTests
         Assert.Equal(CInt(Llamar(texto, "GetColor")), gui.EntityGetColor(texto.GetID))
     End Sub
 
+    <Fact>
+    Public Sub InsertarCatenariasConVanosConstantes()
+        Dim planos As FPlanos = AbrirPlanos()
+        IntroducirPuntos(planos)
+        Dim gui As AxVecad = planos.GetPerfilGUI()
+        planos.ZoomTodo(gui)
+        Dim primero As CApoyo = MConfiguracionEjecutable.General.GetListadoApoyos(0)
+        Dim apoyos As Integer = MConfiguracionEjecutable.General.GetListadoApoyos.Count
+        Llamar(planos, "BInsertarCatenariasVanoConstante_Click", planos, EventArgs.Empty)
+        ' Un clic en el tramo y otro en el apoyo del que parten las catenarias; el vano propuesto se acepta.
+        Clic(gui, 60, 110 * 4)
+        Dim cima As CPunto = primero.GetEntidadApoyo.GetListaPuntos(1)
+        ConDialogoAceptado("FDistanciaVano", Function()
+                                                  Clic(gui, cima.GetX, cima.GetZ * 4)
+                                                  Return Nothing
+                                              End Function)
+        Assert.True(MConfiguracionEjecutable.General.GetListadoApoyos.Count > apoyos)
+        Dim catenaria As CCatenaria = primero.GetCatenariaDER(-2)
+        Assert.NotNull(catenaria)
+        Assert.NotEqual(0, gui.EntityGetType(catenaria.GetIDGUI))
+
+        ' Eliminar catenaria: un clic sobre ella (aceptando los apoyos que se proponen quitar con ella) la quita del apoyo y del dibujo.
+        Dim x, z, y As Double
+        gui.PlineGetVer(catenaria.GetIDGUI, gui.PlineGetNumVers(catenaria.GetIDGUI) \ 2, x, z, y)
+        Llamar(planos, "BBorrarCatenaria_Click", planos, EventArgs.Empty)
+        ConDialogoAceptado("FSeleccionarApoyosAEliminar", Function()
+                                                              Clic(gui, x, z)
+                                                              Return Nothing
+                                                          End Function)
+        Assert.Null(primero.GetCatenariaDER(-2))
+        Assert.Equal(0, gui.EntityGetType(catenaria.GetIDGUI))
+    End Sub
+
+    <Fact>
+    Public Sub MoverApoyoArrastrandoloEnElPerfil()
+        Dim planos As FPlanos = AbrirPlanos()
+        IntroducirPuntos(planos)
+        Dim gui As AxVecad = planos.GetPerfilGUI()
+        planos.ZoomTodo(gui)
+        planos.CambiarModoTrabajo(EModoTrabajo.InsertarApoyo)
+        Clic(gui, 60, 110 * 4)
+        Dim apoyo As CApoyo = MConfiguracionEjecutable.General.GetListadoApoyos.OrderBy(Function(a) Math.Abs(a.GetPrimerNodo.GetX - 60)).First()
+
+        ' Mover sin cambio de altura: el apoyo sigue al ratón en horizontal.
+        Llamar(planos, "BMoverApoyoSinCambioDeAltura_Click", planos, EventArgs.Empty)
+        Dim cima As CPunto = apoyo.GetEntidadApoyo.GetListaPuntos(1)
+        Arrastrar(gui, cima.GetX, cima.GetZ * 4, cima.GetX + 20, cima.GetZ * 4)
+        Assert.InRange(apoyo.GetPrimerNodo.GetX, 79.0, 81.0)
+        Dim x, z, y As Double
+        gui.PlineGetVer(apoyo.GetEntidadApoyo.GetID, 0, x, z, y)
+        Assert.Equal(apoyo.GetPrimerNodo.GetX, x, 6)
+    End Sub
+
 End Class
 
 End Namespace

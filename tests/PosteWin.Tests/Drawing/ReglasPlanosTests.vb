@@ -1,0 +1,68 @@
+Imports System.Drawing
+Imports System.Windows.Forms
+Imports AxVECAD_OCXLib
+Imports PosteWin_v4._0.MClases_Genericas
+Imports Xunit
+
+Namespace Drawing
+
+''' <summary>Reglas en las que se apoyan los trabajos de la ventana de planos.</summary>
+<Collection("Planos")>
+Public Class ReglasPlanosTests
+
+    <Fact>
+    Public Sub NoSeInsertaApoyoBajoElTerrenoNiFueraDelTrazado()
+        Dim planos As FPlanos = AbrirPlanos()
+        IntroducirPuntos(planos)
+        Dim gui As AxVecad = planos.GetPerfilGUI()
+        planos.ZoomTodo(gui)
+        Dim apoyos As Integer = MConfiguracionEjecutable.General.GetListadoApoyos.Count
+        planos.CambiarModoTrabajo(EModoTrabajo.InsertarApoyo)
+        ' En x = 60 el terreno está a 102,5 m.
+        Clic(gui, 60, 101 * 4)
+        Clic(gui, 230, 110 * 4)
+        Assert.Equal(apoyos, MConfiguracionEjecutable.General.GetListadoApoyos.Count)
+        Clic(gui, 60, 104 * 4)
+        Assert.Equal(apoyos + 1, MConfiguracionEjecutable.General.GetListadoApoyos.Count)
+    End Sub
+
+    <Fact>
+    Public Sub DuranteLosCalculosLaVentanaDePlanosQuedaDeshabilitada()
+        Dim planos As FPlanos = AbrirPlanos()
+        Dim mdi As Form = Formulario("FControladorMDI")
+        Dim barra As ToolStrip = CType(Campo(planos, "_BarraHerramientasPlanos"), ToolStrip)
+        Dim panel As Panel = CType(Campo(planos, "_PanelImagenActivoPerfil"), Panel)
+        Try
+            Llamar(mdi, "HabilitarBotonesEnOperacionCalculos", False)
+            Assert.False(planos.Enabled)
+            Assert.False(barra.Enabled)
+            Assert.Equal(Color.FromArgb(119, 136, 153).ToArgb(), panel.BackColor.ToArgb())
+        Finally
+            Llamar(mdi, "HabilitarBotonesEnOperacionCalculos", True)
+        End Try
+        Assert.True(barra.Enabled)
+        Assert.Equal(Color.FromArgb(155, 155, 235).ToArgb(), panel.BackColor.ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub ConSnapAPuntoFinalLaDistanciaSeMideEntreVertices()
+        Dim planos As FPlanos = AbrirPlanos()
+        IntroducirPuntos(planos)
+        Dim gui As AxVecad = planos.GetPerfilGUI()
+        planos.ZoomTodo(gui)
+        Try
+            Llamar(planos, "BSnapToEndPoint_Click", planos, EventArgs.Empty)
+            gui.PutDistScale(1)
+            Llamar(planos, "BMedirDistancia_Click", planos, EventArgs.Empty)
+            ' Clics junto a los puntos del terreno (0, 100) y (120, 105), dibujados con la cota a cuatro veces.
+            Clic(gui, 0.5, 401)
+            Clic(gui, 119.5, 419)
+            Assert.Equal(Math.Sqrt(120 * 120 + 5 * 5) / Math.Sqrt(120 * 120 + 20 * 20), gui.GetDistScale(), 9)
+        Finally
+            Llamar(planos, "BSnapToNone_Click", planos, EventArgs.Empty)
+        End Try
+    End Sub
+
+End Class
+
+End Namespace
