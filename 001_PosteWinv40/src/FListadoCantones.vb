@@ -127,13 +127,13 @@ Public Class FListadoCantones
         If MConfiguracionEjecutable.General.ObtenerCondicionesConductoresEnLinea().Count > 0 Then
 
             For Each condicionEnLista In MConfiguracionEjecutable.General.GetListadoConductoresEnLinea
-                LBConductores.Items.Add(condicionEnLista.GetNombreConReferencia & " (" & condicionEnLista.GetNumCables & ")")
                 ' Load clears colores before Shown calls this, so the keys restart at 0 each time
-                ' the dialog opens.
+                ' the dialog opens. The colour goes in first: Mono draws the item as soon as it is added.
                 colores.Add(colores.Count,
                         If(condicionEnLista.GetIndexFuncionCable = ENUM_FUNCIONES_CABLE_COMP.CONDUCTOR,
                             MConfiguracion.COLOR_CONDUCTOR_TEXTO_LISTADO_CANTONES,
                             MConfiguracion.COLOR_HILOTIERRA_TEXTO_LISTADO_CANTONES))
+                LBConductores.Items.Add(condicionEnLista.GetNombreConReferencia & " (" & condicionEnLista.GetNumCables & ")")
             Next
         Else
             ' With no conductors there is nothing to edit, so the availability column and the five

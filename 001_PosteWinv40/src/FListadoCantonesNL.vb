@@ -289,6 +289,9 @@ Public Class FListadoCantonesNL
         ' Columns are recreated here, so sorting, colors, read-only state, headers, widths and
         ' combos below must be applied again on every page change.
         Me.BSCantones.ResetBindings(True)
+        ' Mono's grid does not follow a change of the BindingSource's table: it is bound again.
+        Me.DGVCantones.DataSource = Nothing
+        Me.DGVCantones.DataSource = Me.BSCantones
 
         Me.DeshabilitarOrdenacionColumnasDGV()
 
@@ -488,6 +491,8 @@ Public Class FListadoCantonesNL
         RemoveHandler LBConductores.SelectedIndexChanged, AddressOf LBConductores_SelectedIndexChanged
 
         FormFade(Me, "out")
+        ' Under Mono the grid would go on reading the emptied source; it is bound again on the next page load.
+        Me.DGVCantones.DataSource = Nothing
         Me.BSCantones.DataMember = Nothing
         VaciarDataSet()
 

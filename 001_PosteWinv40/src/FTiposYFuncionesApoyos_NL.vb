@@ -94,10 +94,6 @@ Public Class FTiposYFuncionesApoyos_NL
         'Se eliminan los eventos de la tabla de Apoyos.
         EliminarEventosEnDGV()
 
-        ' Mono keeps the grid's current cell after closing and fails on it when the form is shown
-        ' again.
-        DGVTiposApoyos.CurrentCell = Nothing
-
     End Sub
 
     ''' <summary>

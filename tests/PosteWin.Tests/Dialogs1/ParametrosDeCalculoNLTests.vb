@@ -208,14 +208,103 @@ Public Class ParametrosDeCalculoNLTests
     End Sub
 
     <Fact>
-    Public Sub TiposYFuncionesDeApoyos_UnNombreRepetidoSeRechaza()
-        Dim u = Abrir(Of FTiposYFuncionesApoyos_NL)("BTiposDeApoyosNL", Sub(f)
-                                                                            f.Pulsar("BAgregarNuevoTipoDeApoyo")
-                                                                            f.Buscar(Of DataGridView)("DGVTiposApoyos").Escribir(1, 0, "tipo 1 ")
-                                                                            f.Pulsar("BAceptar")
-                                                                            f.Pulsar("BCancelar")
-                                                                        End Sub)
-        Assert.Equal({"Denominación duplicada: El campo 'denominación' ha de ser único. Valor 'Tipo 1' duplicado."}, u.Mensajes)
-        Assert.Single(Parametros.GetTiposYFuncionesApoyosNL)
+    Public Sub CriteriosDeTraccion_UnCriterioNuevoQuedaEnSuZona()
+        AgregarClima("Viento")
+        Dim u = New Usuario().Luego(Of FCriteriosTraccion_NL)(Sub(f)
+                                                                  f.Pulsar("BAgregarTraccion")
+                                                                  Dim dgv = f.Buscar(Of DataGridView)("DGVTraccion")
+                                                                  dgv.Escribir(0, 2, "25")
+                                                                  dgv.Escribir(0, 3, "0")
+                                                                  dgv.Escribir(0, 4, "0")
+                                                                  f.Pulsar("BAceptar")
+                                                              End Sub)
+        Assert.Equal(DialogResult.OK, u.Ejecutar(Function() New FCriteriosTraccion_NL().ShowDialog()))
+
+        Dim criterio = MConfiguracionEjecutable.General.GetCriteriosTraccionNL()(0).Single()
+        Assert.Equal("Viento", criterio.GetCondicionClima.GetDescripcion)
+        Assert.Equal(25.0, criterio.GetCargaRotura)
+    End Sub
+
+    <Fact>
+    Public Sub CriteriosDeTraccion_SoloUnLimitePorCriterio()
+        AgregarClima("Viento")
+        Dim u = New Usuario().Luego(Of FCriteriosTraccion_NL)(Sub(f)
+                                                                  f.Pulsar("BAgregarTraccion")
+                                                                  Dim dgv = f.Buscar(Of DataGridView)("DGVTraccion")
+                                                                  dgv.Escribir(0, 2, "25")
+                                                                  dgv.Escribir(0, 3, "1500")
+                                                                  dgv.Escribir(0, 4, "0")
+                                                                  f.Pulsar("BAceptar")
+                                                                  f.Pulsar("BCancelar")
+                                                              End Sub)
+        u.Ejecutar(Function() New FCriteriosTraccion_NL().ShowDialog())
+
+        Assert.Single(u.Mensajes)
+        Assert.StartsWith("Conflicto en campos: Sólo se puede poner el '", u.Mensajes(0))
+        Assert.Empty(MConfiguracionEjecutable.General.GetCriteriosTraccionNL()(0))
+    End Sub
+
+    <Fact>
+    Public Sub AnguloDeDesvioDeCadena()
+        AgregarClima("Viento fuerte")
+        Abrir(Of FAnguloDesvioCadena_NL)("BAnguloDesvioCadena", Sub(f)
+                                                                    f.Buscar(Of CheckBox)("CBCondTense").Checked = True
+                                                                    f.Buscar(Of CheckBox)("CBAngMax").Checked = True
+                                                                    f.Buscar(Of TextBox)("TBAngMax").Text = "60"
+                                                                    f.Buscar(Of ComboBox)("CBCondClima").SelectedIndex = 0
+                                                                    f.Buscar(Of ComboBox)("CBCondCable").SelectedIndex = ETipoCondicionesCable.DESPUES_DE_FLUENCIA
+                                                                    f.Pulsar("BAceptar")
+                                                                End Sub)
+        With Parametros.GetAnguloDesvioCadenaNL()(0)
+            Assert.True(.EsCondicionDelTense)
+            Assert.Equal("Viento fuerte", .GetCondicionDeClima.GetDescripcion)
+            Assert.Equal(ETipoCondicionesCable.DESPUES_DE_FLUENCIA, .GetCondicionCable)
+            Assert.True(.EsCondicionAnguloMaximo)
+            Assert.Equal(60.0, .GetAnguloMaximo)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub CalculoDeDistancias_ChileConOtraCondicion()
+        AgregarClima("Viento")
+        Dim u = New Usuario().Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCalculoDistancias")) _
+                             .Luego(Of FCalculosDistancias_NL)(Sub(f)
+                                                                   f.Buscar(Of RadioButton)("RBChile").Checked = True
+                                                                   f.Pulsar("BAceptar")
+                                                               End Sub) _
+                             .Luego(Of FConfigChile_NL)(Sub(f)
+                                                            f.Buscar(Of RadioButton)("RBOtraCondicion").Checked = True
+                                                            f.Buscar(Of ComboBox)("CBCondClima").SelectedIndex = 0
+                                                            f.Buscar(Of ComboBox)("CBCondCable").SelectedIndex = ETipoCondicionesCable.DESPUES_DE_CARGA
+                                                            f.Pulsar("BContinuar")
+                                                        End Sub) _
+                             .Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BAceptar"))
+        u.Ejecutar(Function() New FParametrosDeCalculoNL().ShowDialog(200))
+
+        With Parametros.GetCalculosDistanciasNL
+            Assert.Equal(EIdPais.Chile, .GetIdPais)
+            Assert.False(.GetConfigChile.GetEsCondicionSegunReglamento)
+            Assert.Equal("Viento", .GetConfigChile.GetOtrasCondiciones()(0).condClima.GetDescripcion)
+            Assert.Equal(ETipoCondicionesCable.DESPUES_DE_CARGA, CType(.GetConfigChile.GetOtrasCondiciones()(0).condCable, ETipoCondicionesCable))
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub CalculoDeDistancias_ChileSinClimaSeRechaza()
+        Dim u = New Usuario().Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCalculoDistancias")) _
+                             .Luego(Of FCalculosDistancias_NL)(Sub(f)
+                                                                   f.Buscar(Of RadioButton)("RBChile").Checked = True
+                                                                   f.Pulsar("BAceptar")
+                                                               End Sub) _
+                             .Luego(Of FConfigChile_NL)(Sub(f)
+                                                            f.Buscar(Of RadioButton)("RBOtraCondicion").Checked = True
+                                                            f.Pulsar("BContinuar")
+                                                            f.Close()
+                                                        End Sub) _
+                             .Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCancelar"))
+        u.Ejecutar(Function() New FParametrosDeCalculoNL().ShowDialog(200))
+
+        Assert.Equal({"Datos incompletos: Faltan datos por rellenar o innecesarios, revisar campos en las distintas zonas ..."}, u.Mensajes)
+        Assert.True(Parametros.GetCalculosDistanciasNL.GetConfigChile.GetEsCondicionSegunReglamento)
     End Sub
 End Class

@@ -45,6 +45,35 @@ Namespace Dialogs2
         End Sub
 
         <Fact>
+        Public Sub UnaCarreteraGuardaSuBordeYSuAnchura()
+            CrearLineaTresApoyos().SetConfiguracionGeneral(New CConfiguracionGeneral())
+            Ejecutar(Ejecutar(Ventana("FPlanos"), "GetPlanta"), "RecalcularVar")
+            Dim lista As Form = Ventana("FEditarCruzamientos")
+            Dim editor As Form = Ventana("FEditarCruzamiento")
+            Ejecutar(lista, "Show", 250.0)
+            AlMostrar(editor, Sub()
+                                  CType(Ctl(editor, "CBTiposCruzamiento"), ComboBox).SelectedIndex = TiposCruzamiento.VIALES_AUTOPISTA
+                                  Ctl(editor, "TBDenominacion").Text = "Carretera 1"
+                                  Ctl(editor, "TBDistMinHor").Text = "7"
+                                  Ctl(editor, "TBdistMinVert").Text = "6"
+                                  Dim borde1 = CType(Ctl(editor, "DSBorder1"), DataSet).Tables(0)
+                                  borde1.Rows.Add("120", "-10")
+                                  borde1.Rows.Add("120", "10")
+                                  Ejecutar(editor, "CalcularDistanciaAlPuntoOrigenYAngulo", Ctl(editor, "DGVBorder1"))
+                                  CType(Ctl(editor, "CBAnchuraCarretera"), CheckBox).Checked = True
+                                  Ctl(editor, "TBAnchuraCarretera").Text = "8"
+                                  Pulsar(editor, "BAceptar")
+                              End Sub)
+            Ejecutar(lista, "AgregarNuevoCruzamiento", Nothing, EventArgs.Empty)
+            Ejecutar(lista, "BAceptar_Click", Nothing, EventArgs.Empty)
+            Dim carretera As Object = MConfiguracionEjecutable.General.GetListadoCruzamientos(0)
+            Assert.Equal(120.0, carretera.GetDistanciaPuntoOrigen)
+            Assert.Equal(8.0, carretera.GetAnchuraCruz)
+            Assert.Equal(2, carretera.GetEntidadBorder1.GetListaPuntos.Count)
+            Assert.Equal(2, carretera.GetEntidadBorder2.GetListaPuntos.Count)
+        End Sub
+
+        <Fact>
         Public Sub UnBordeDeUnSoloNodoNoDejaAceptar()
             CrearLineaTresApoyos().SetConfiguracionGeneral(New CConfiguracionGeneral())
             Dim editor As Form = Ventana("FEditarCruzamiento")

@@ -71,6 +71,8 @@ Namespace Dialogs2
             general.GetDatosGenerales.SetDistMinApoyos(120)
             Ejecutar(VentanaPrincipal(), "CalcularLinea", False)
             Dim comprobaciones As Form = Ventana("FComprobacionesCalculoLinea")
+            ' Se carga al mostrarse en la ventana principal, que las pruebas no muestran.
+            If Not comprobaciones.Visible Then Ejecutar(comprobaciones, "Cargar")
             Dim texto As String = Ctl(comprobaciones, "RTBComprobaciones").Text
             Console.WriteLine(texto)
             Assert.Contains("Apoyo 1 == > ADVERTENCIA", texto)

@@ -1,0 +1,63 @@
+Imports System.Windows.Forms
+Imports PosteWin_v4._0.MClases_Genericas_NL
+Imports Xunit
+
+Namespace Dialogs2
+
+    ''' <summary>Ventanas del modo NL: listado de cantones, gráfica del cable y flechas de las catenarias.</summary>
+    Public Class NLTests
+
+        <Fact>
+        Public Sub ElListadoDeCantonesNLMuestraElCantonCalculado()
+            Dim general As CGeneralNL = CrearLineaTresApoyosNL()
+            general.SetConfiguracionGeneral(New PosteWin_v4._0.MClases_Genericas.CConfiguracionGeneral())
+            Ejecutar(VentanaPrincipal(), "CalcularLineaNL", False)
+            Dim f As Form = Ventana("FListadoCantonesNL")
+            Dim filas As New List(Of String)
+            AlMostrar(f, Sub()
+                             For Each fila As DataGridViewRow In CType(Ctl(f, "DGVCantones"), DataGridView).Rows
+                                 filas.Add(Convert.ToString(fila.Cells(0).Value))
+                             Next
+                         End Sub)
+            Ejecutar(VentanaPrincipal(), "BListadoCantonesNL_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(general.GetListadoCantonesNL.Count, filas.Count)
+            Assert.Equal("1", filas(0))
+        End Sub
+
+        <Fact>
+        Public Sub LaGraficaDelCableSumaLasTensionesExteriorEInterior()
+            Dim f As Form = Ventana("FGraficaCable_NL")
+            Dim series As New List(Of Object)
+            AlMostrar(f, Sub() series.AddRange(Ctl(f, "CGrafica").Series))
+            Dim a() As Double = {0, 50, 0, 0, 0}, b() As Double = {10, 0, 0, 0, 0}, c() As Double = {0, 40, 0, 0, 0}, d() As Double = {5, 0, 0, 0, 0}
+            Ejecutar(f, "ShowDialog", "LA-56", 100.0, a, b, c, d)
+            ' De 0 a 0,6 % de alargamiento, de 0,01 en 0,01: 61 puntos; la tensión es sección × polinomio.
+            Assert.Equal(61, series(0).Points.Count)
+            Assert.Equal(0.5, series(0).Points(50).XValue, 6)
+            Assert.Equal(2500.0, series(0).Points(50).YValues(0), 6)
+            Assert.Equal(1000.0, series(1).Points(50).YValues(0), 6)
+            Assert.Equal(2000.0, series(2).Points(50).YValues(0), 6)
+            Assert.Equal(3500.0, series(4).Points(50).YValues(0), 6)
+        End Sub
+
+        <Fact>
+        Public Sub LasFlechasElegidasQuedanEnLosParametros()
+            Dim general As CGeneralNL = CrearLineaTresApoyosNL()
+            general.SetConfiguracionGeneral(New PosteWin_v4._0.MClases_Genericas.CConfiguracionGeneral())
+            Dim f As Form = Ventana("FVisualizarFlechasCatenarias_NL")
+            AlMostrar(f, Sub()
+                             CType(Ctl(f, "CBFlechaMaxima"), CheckBox).Checked = False
+                             CType(Ctl(f, "CBCondClimaFlechaMaxima"), ComboBox).Text = "TMAX"
+                             CType(Ctl(f, "CBCondCableFlechaMaxima"), ComboBox).SelectedIndex = 1
+                             Pulsar(f, "BAceptar")
+                         End Sub)
+            Ejecutar(VentanaPrincipal(), "BVisualizarCondFlechasCatenariasNL_Click", Nothing, EventArgs.Empty)
+            Dim flechas As CVisualizacionFlechasCatenariasNL = general.GetParametrosDeCalculo.GetVisualizacionFlechasCatenariasNL(0)
+            Assert.False(flechas.GetSelFlechaMaxima)
+            Assert.Equal("TMAX", flechas.GetCondicionClimaFlechaMax.GetDescripcion)
+            Assert.Equal(CType(1, ETipoCondicionesCable), flechas.GetCondicionCableFlechaMax)
+        End Sub
+
+    End Class
+
+End Namespace
