@@ -334,7 +334,8 @@ Public Class FCondicionesClimaFluenciaYCarga_NL
 
     End Sub
 
-    Private Sub CBCasosClimaFluenciaLenta_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBCasosClimaFluenciaLenta.TextChanged
+    ' Mono raises no TextChanged when a DropDownList combo's selection changes, hence SelectedIndexChanged too.
+    Private Sub CBCasosClimaFluenciaLenta_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBCasosClimaFluenciaLenta.TextChanged, CBCasosClimaFluenciaLenta.SelectedIndexChanged
 
         Me.climasParaFluenciaLenta(Me.posZonaActual) = Me.CBCasosClimaFluenciaLenta.Text
 

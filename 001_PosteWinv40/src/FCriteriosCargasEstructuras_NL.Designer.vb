@@ -1006,8 +1006,8 @@ Partial Class FCriteriosCargasEstructuras_NL
         '
         'BSCargasEstructuras
         '
-        Me.BSCargasEstructuras.DataMember = "CargasEstructuras"
         Me.BSCargasEstructuras.DataSource = Me.DSCargasEstructuras
+        Me.BSCargasEstructuras.DataMember = "CargasEstructuras"
         '
         'DSCargasEstructuras
         '

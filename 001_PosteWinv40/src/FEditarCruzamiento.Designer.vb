@@ -755,6 +755,7 @@ Partial Class FEditarCruzamiento
         Me.NavegadorBorder1.AddNewItem = Nothing
         Me.NavegadorBorder1.BindingSource = Me.BSNodos1
         Me.NavegadorBorder1.CountItem = Me.LNumeroNodosBorder1
+        Me.NavegadorBorder1.CountItemFormat = "de {0}"
         Me.NavegadorBorder1.DeleteItem = Nothing
         Me.NavegadorBorder1.Dock = System.Windows.Forms.DockStyle.None
         Me.NavegadorBorder1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BIrAPrimeroBorder1, Me.BRetrocederBorder1, Me.BindingNavigatorSeparator, Me.BIrANodoBorder1, Me.LNumeroNodosBorder1, Me.BindingNavigatorSeparator1, Me.BAvanzarBorder1, Me.BIrAUltimoBorder1, Me.BindingNavigatorSeparator2, Me.BAgregarNodoBorder1, Me.BInsertarNodoBorder1, Me.BEliminarNodoBorder1, Me.ToolStripSeparator1})
@@ -833,6 +834,7 @@ Partial Class FEditarCruzamiento
         Me.NavegadorBorder2.AddNewItem = Nothing
         Me.NavegadorBorder2.BindingSource = Me.BSNodos2
         Me.NavegadorBorder2.CountItem = Me.LNumeroNodosBorder2
+        Me.NavegadorBorder2.CountItemFormat = "de {0}"
         Me.NavegadorBorder2.DeleteItem = Nothing
         Me.NavegadorBorder2.Dock = System.Windows.Forms.DockStyle.None
         Me.NavegadorBorder2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BIrAPrimeroBorder2, Me.BRetrocederBorder2, Me.ToolStripSeparator2, Me.BIrANodoBorder2, Me.LNumeroNodosBorder2, Me.ToolStripSeparator3, Me.BAvanzarBorder2, Me.BIrAUltimoBorder2, Me.ToolStripSeparator4, Me.BAgregarNodoBorder2, Me.BInsertarNodoBorder2, Me.BEliminarNodoBorder2, Me.ToolStripSeparator5})

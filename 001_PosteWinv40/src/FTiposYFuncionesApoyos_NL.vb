@@ -94,6 +94,10 @@ Public Class FTiposYFuncionesApoyos_NL
         'Se eliminan los eventos de la tabla de Apoyos.
         EliminarEventosEnDGV()
 
+        ' Mono leaves the grid's last row edit open after closing, and the grid then shows no rows
+        ' when the form is loaded again.
+        BindingSourceApoyos.EndEdit()
+
     End Sub
 
     ''' <summary>

@@ -798,6 +798,7 @@ Partial Public Module MClases_Genericas
         SeleccionarLineaEnPlanta = 14
         SeleccionarDistanciaEnPerfil = 15
         SeleccionarCruzamientoACopiar = 16
+        ' Nombres que usa la ventana de planos para los mismos modos.
         BorrarApoyo = EliminarApoyo
         BorrarCatenaria = EliminarCatenaria
         InsertarCatenariasConVanosConstantes = InsertarCatenariaVanoConstante
@@ -821,6 +822,7 @@ Partial Public Module MClases_Genericas
         AbrirConCancelacion = 0
         AbrirSinCancelacion = 1
         NoAbrir = 2
+        ' Nombres que usa la ventana del SIG.
         AbrirNormal = AbrirSinCancelacion
         AbrirSinDialogo = NoAbrir
     End Enum
@@ -846,6 +848,7 @@ Partial Public Module MClases_Genericas
         CREAR_SHAPE = 6
         ELIMINAR_SHAPE = 7
         IDENTITY = 8
+        ' Nombres que usa la ventana del SIG; FINALIZANDO_AGREGAR_SUPERFICIE no lo pone ningún botón.
         FINALIZANDO_AGREGAR_SUPERFICIE = 9
         MOVE_PAN = PAN
         QUERY_MODE = IDENTITY

@@ -14,6 +14,7 @@ Partial Public Module MClases_Genericas_NL
         Mejico
         Colombia
         Guatemala
+        ' Otros nombres con que el código llama a los mismos países.
         ESPANA = Espania
         España = Espania
         Perú = Peru
@@ -28,6 +29,7 @@ Partial Public Module MClases_Genericas_NL
         INICIAL
         DESPUES_DE_FLUENCIA
         DESPUES_DE_CARGA
+        ' Sin condición de cable (-1); los demás, otros nombres de las tres condiciones.
         NO_DEFINIDO = -1
         CABLE_NUEVO = INICIAL
         DESPUES_FLUENCIA = DESPUES_DE_FLUENCIA
@@ -42,6 +44,7 @@ Partial Public Module MClases_Genericas_NL
         HILOS_TIERRA
         CABLE_ESPECIFICO_EN_LINEA
         VACIO
+        ' Nombres que usan los ajustes de cargas: cable de guarda u OPGW son hilos de tierra o todos, uno concreto es el cable específico.
         CONDUCTOR = CONDUCTORES
         GUARDA = HILOS_TIERRA
         HILO_DE_TIERRA = HILOS_TIERRA
@@ -65,6 +68,7 @@ Partial Public Module MClases_Genericas_NL
         PERPENDICULAR_VANO_ANTERIOR
         PERPENDICULAR_VANO_POSTERIOR
         PERPENDICULAR_VANO_DERIVACION
+        ' Nombres que usa el cálculo de cargas para las mismas direcciones (en el orden de DIRECCIONES_DEL_VIENTO_CRITERIOS_CARGAS).
         PERPENDICULAR_A_LA_CATENARIA = PERPENDICULAR_A_TODO
         HIP_AMBAS_ZONAS_SIN_ANGULO_DESVIO = PERPENDICULAR_A_TODO
         SIGUE_LA_CATENARIA_A_PARTIR_DEL_PUNTO = BISETRIZ
@@ -80,6 +84,7 @@ Partial Public Module MClases_Genericas_NL
         AGREGAR_CARGA_VERTICAL
         AGREGAR_CARGA_LONGITUDINAL
         AGREGAR_CARGA_TRANSVERSAL
+        ' Nombres que usa el cálculo de cargas para los mismos tipos de ajuste.
         PORCENTAGE_TRACCION_VERT = AGREGAR_CARGA_VERTICAL
         IAS_T_Vertical = AGREGAR_CARGA_VERTICAL
         PORCENTAGE_TRACCION_LONG = AGREGAR_CARGA_LONGITUDINAL
@@ -95,6 +100,7 @@ Partial Public Module MClases_Genericas_NL
         VANO_MAS_TENSADO
         VANO_MENOS_TENSADO
         VANO_DERIVACION
+        ' Nombres que usa el cálculo de cargas para los mismos vanos (en el orden de SE_APLICA_A_CRITERIOS_CARGAS).
         ANTERIOR = VANO_ANTERIOR
         TENSE_ANTERIOR = VANO_ANTERIOR
         PESO_ANTERIOR = VANO_ANTERIOR
@@ -145,6 +151,7 @@ Partial Public Module MClases_Genericas_NL
         VANO_ANTERIOR
         VANO_POSTERIOR
         VANO_DERIVACION
+        ' Nombres que usa el cálculo de roturas para los mismos vanos.
         MAYOR_ANTERIOR = VANO_ANTERIOR
         MAYOR_POSTERIOR = VANO_POSTERIOR
         MAYOR_DERIVACION = VANO_DERIVACION

@@ -307,4 +307,47 @@ Public Class ParametrosDeCalculoNLTests
         Assert.Equal({"Datos incompletos: Faltan datos por rellenar o innecesarios, revisar campos en las distintas zonas ..."}, u.Mensajes)
         Assert.True(Parametros.GetCalculosDistanciasNL.GetConfigChile.GetEsCondicionSegunReglamento)
     End Sub
+
+    <Fact>
+    Public Sub ClimasParaFluenciaYCarga()
+        AgregarClima("Viento")
+        Abrir(Of FCondicionesClimaFluenciaYCarga_NL)("BCondicionesDeClimaParaFluenciaYCargaNL", Sub(f)
+                                                                                                    f.Buscar(Of ComboBox)("CBCasosClimaFluenciaLenta").SelectedIndex = 1
+                                                                                                    f.Buscar(Of DataGridView)("DGVCondClimaDespuesCarga").Escribir(0, 0, "Viento")
+                                                                                                    f.Pulsar("BAceptar")
+                                                                                                End Sub)
+        With Parametros.GetCondicionesClimaFluenciaCargaNL()(0)
+            Assert.Equal("Viento", .GetClimaParaFluenciaLenta.GetDescripcion)
+            Assert.Equal("Viento", .GetClimasParaDespuesDeCarga()(0).GetDescripcion)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub CriteriosDeCargasSobreEstructuras_UnaCargaNuevaQuedaEnSuZona()
+        AgregarClima("Viento")
+        Dim u = Abrir(Of FCriteriosCargasEstructuras_NL)("BCriteriosCargasSobreEstructuras", Sub(f)
+                                                                                                 f.Pulsar("BInsertarCargaEstructura")
+                                                                                                 Dim dgv = f.Buscar(Of DataGridView)("DGVCargasEstructuras")
+                                                                                                 dgv.Escribir(0, 0, "Viento transversal")
+                                                                                                 ' The support types it applies to, as the selection window writes them.
+                                                                                                 dgv.Rows(0).Cells(10).Value = "Tipo 1"
+                                                                                                 f.Pulsar("BAceptar")
+                                                                                             End Sub)
+        Dim carga = Parametros.GetCargasSobreEstructurasNL()(0).Single()
+        Assert.Equal("Viento transversal", carga.GetDescripcion)
+        Assert.Equal("Viento", carga.GetCondicionClima.GetDescripcion)
+        Assert.Same(Parametros.GetTiposYFuncionesApoyosNL()(0), carga.GetListadoTiposTorreAplicados.Single())
+    End Sub
+
+    <Fact>
+    Public Sub TiposYFuncionesDeApoyos_UnNombreRepetidoSeRechaza()
+        Dim u = Abrir(Of FTiposYFuncionesApoyos_NL)("BTiposDeApoyosNL", Sub(f)
+                                                                            f.Pulsar("BAgregarNuevoTipoDeApoyo")
+                                                                            f.Buscar(Of DataGridView)("DGVTiposApoyos").Escribir(1, 0, "tipo 1 ")
+                                                                            f.Pulsar("BAceptar")
+                                                                            f.Pulsar("BCancelar")
+                                                                        End Sub)
+        Assert.Equal({"Denominación duplicada: El campo 'denominación' ha de ser único. Valor 'Tipo 1' duplicado."}, u.Mensajes)
+        Assert.Single(Parametros.GetTiposYFuncionesApoyosNL)
+    End Sub
 End Class

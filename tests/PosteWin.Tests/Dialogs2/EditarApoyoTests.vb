@@ -8,12 +8,13 @@ Namespace Dialogs2
     Public Class EditarApoyoTests
 
         <Fact>
-        Public Sub EditarUnApoyoDejaSuAlturaYFuncionEnLaLinea()
+        Public Sub EditarUnApoyoDejaSuAlturaFuncionYArmadoEnLaLinea()
             Dim general As CGeneral = CrearLineaTresApoyos()
             general.SetConfiguracionGeneral(New CConfiguracionGeneral())
             Dim editor As Form = Ventana("FEditarApoyo")
             AlMostrar(editor, Sub()
                                   CType(Ctl(editor, "CBFuncion"), ComboBox).Text = "Amarre"
+                                  CType(Ctl(editor, "CBArmado"), ComboBox).SelectedIndex = 3
                                   Ctl(editor, "TBAlturaUtil").Text = "20"
                                   Pulsar(editor, "BAceptar")
                               End Sub)
@@ -21,6 +22,7 @@ Namespace Dialogs2
             Ejecutar(Ventana("FPlanos"), "ActualizarApoyosTrasEditarlos", Ejecutar(editor, "GetListadoApoyosModificados"))
             Assert.Equal(20.0, general.GetListadoApoyos(1).GetAltura)
             Assert.Equal(1, general.GetListadoApoyos(1).GetIndexFuncion)
+            Assert.Equal(3, general.GetListadoApoyos(1).GetIndexArmado)
         End Sub
 
         <Fact>

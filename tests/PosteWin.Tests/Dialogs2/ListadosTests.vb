@@ -5,7 +5,7 @@ Imports Xunit
 
 Namespace Dialogs2
 
-    ''' <summary>Listados de vanos, apoyos y cantones, coordenadas de los apoyos y comprobaciones tras calcular la línea.</summary>
+    ''' <summary>Tras calcular la línea: listados de vanos, apoyos y cantones, coordenadas de los apoyos, comprobaciones y flechas de las catenarias.</summary>
     Public Class ListadosTests
 
         Private Function LineaCalculada() As CGeneral
@@ -81,6 +81,22 @@ Namespace Dialogs2
             Assert.Contains("No se respeta la distancia mínima con los apoyos laterales.", texto)
             Assert.Contains("EXISTEN ADVERTENCIAS.", texto)
             comprobaciones.Close()
+        End Sub
+
+        <Fact>
+        Public Sub LaFlechaMaximaElegidaQuedaEnLosParametros()
+            Dim general As CGeneral = LineaCalculada()
+            Dim f As Form = Ventana("FVisualizarFlechasCatenarias")
+            AlMostrar(f, Sub()
+                             CType(Ctl(f, "CBFlechaMaxima"), CheckBox).Checked = False
+                             Ctl(f, "TBCondTempFlechaMaxima").Text = "60"
+                             Ctl(f, "TBCondHieloFlechaMaxima").Text = "0"
+                             Pulsar(f, "BAceptar")
+                         End Sub)
+            Ejecutar(VentanaPrincipal(), "BVisualizaciónFlechasCatenarias_Click", Nothing, EventArgs.Empty)
+            Dim flechas As CVisualizacionFlechasCatenarias = general.GetParametrosDeCalculo.GetVisualizacionFlechasCatenarias
+            Assert.False(flechas.GetSelFlechaMaxima)
+            Assert.Equal(60.0, CDbl(flechas.GetCatTempFlechaMax))
         End Sub
 
     End Class

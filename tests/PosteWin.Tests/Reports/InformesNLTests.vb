@@ -13,6 +13,8 @@ Namespace Reports
 
         Private Shared Function LineaNLCalculada() As CGeneralNL
             Globalization.CultureInfo.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+            ' The viewers write their pages into the "www" folder beside the running program (here the test host).
+            IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "www"))
             Dim general As CGeneralNL = CrearLineaTresApoyosNL()
             general.SetConfiguracionGeneral(New CConfiguracionGeneral())
             Invocar(VentanaPrincipal(), "CalcularLineaNL", False)
