@@ -281,6 +281,9 @@ Public Class FCondicionesClimaFluenciaYCarga_NL
         ' This runs for both Accept and Cancel, so the per-zone tables are rebuilt on every
         ' ShowDialog.
         FormFade(CType(Me, Form), "out")
+        ' Mono keeps the grid's current cell across the rows dropped below and fails on it when
+        ' the form is shown again.
+        Me.DGVCondClimaDespuesCarga.CurrentCell = Nothing
         EliminarDataSetInnecesarios()
 
     End Sub

@@ -174,6 +174,9 @@ Public Class FCondicionesFlecha_NL
     Private Sub CerrandoFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         FormFade(Me, "out")
         RemoveHandler DGVCondFlecha.RowValidating, AddressOf DGVCondFlecha_Row_Validating
+        ' Mono keeps the grid's current cell across the rows dropped below and fails on it when
+        ' the form is shown again.
+        DGVCondFlecha.CurrentCell = Nothing
         EliminarDataSetInnecesarios()
     End Sub
     Private Sub DGVCondFlecha_Row_Validating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs)

@@ -129,6 +129,9 @@ Public Class FCondicionesTablaTendidosPlanos_NL
         RemoveHandler TCControlZonas.SelectedIndexChanged, AddressOf TCControlZonas_SelectedIndexChanged
 
 
+        ' Mono keeps the grid's current cell across the rows dropped below and fails on it when
+        ' the form is shown again.
+        DGVTablaTendidos.CurrentCell = Nothing
         EliminarDataSetInnecesarios()
     End Sub
 

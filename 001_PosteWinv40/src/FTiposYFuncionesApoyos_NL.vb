@@ -76,6 +76,10 @@ Public Class FTiposYFuncionesApoyos_NL
     ''' </summary>
     Private Sub Cargar()
 
+        ' Mono keeps the grid's current cell from the last showing, and Shown would select a row
+        ' through it before the grid has its rows again.
+        DGVTiposApoyos.CurrentCell = Nothing
+
         'Se carga las denominaciones de los apoyos.
         RellenarTablaApoyos()
 
@@ -93,10 +97,6 @@ Public Class FTiposYFuncionesApoyos_NL
 
         'Se eliminan los eventos de la tabla de Apoyos.
         EliminarEventosEnDGV()
-
-        ' Mono leaves the grid's last row edit open after closing, and the grid then shows no rows
-        ' when the form is loaded again.
-        BindingSourceApoyos.EndEdit()
 
     End Sub
 

@@ -49,6 +49,9 @@ Public Class FZonas_NL
 #Region "Métodos Privados"
 
     Private Sub Cargar()
+        ' Mono keeps the grid's current cell from the last showing and fails on it once the rows
+        ' below are refilled.
+        DGVZonas.CurrentCell = Nothing
         RellenarTablaZonas()
         VerificarBotones()
         ' Handlers are attached only after the table is filled, so preloading rows neither moves

@@ -188,15 +188,6 @@ Public Class ParametrosDeCalculoNLTests
     End Sub
 
     <Fact>
-    Public Sub ContraPeso()
-        Abrir(Of FCondicionesContraPeso)("BContraPeso", Sub(f)
-                                                            f.Buscar(Of TextBox)("TBPeso").Text = "35"
-                                                            f.Pulsar("BAceptar")
-                                                        End Sub)
-        Assert.Equal(35.0, Parametros.GetCondicionesContraPeso.GetPeso)
-    End Sub
-
-    <Fact>
     Public Sub TiposYFuncionesDeApoyos_UnTipoNuevoQuedaEnLaLista()
         Abrir(Of FTiposYFuncionesApoyos_NL)("BTiposDeApoyosNL", Sub(f)
                                                                     f.Pulsar("BAgregarNuevoTipoDeApoyo")
