@@ -282,8 +282,11 @@ Public Class FCondicionesClimaFluenciaYCarga_NL
         ' ShowDialog.
         FormFade(CType(Me, Form), "out")
         ' Mono keeps the grid's current cell across the rows dropped below and fails on it when
-        ' the form is shown again.
+        ' the form is shown again. Unbinding, as at the first showing, keeps the rows refilled on the
+        ' next showing out of the grid until the combo column has its items: otherwise the grid
+        ' opens a combo editor on them, and Mono fails on it when the items are refilled.
         Me.DGVCondClimaDespuesCarga.CurrentCell = Nothing
+        Me.BindingSourceClimaDespuesDeCarga.DataMember = Nothing
         EliminarDataSetInnecesarios()
 
     End Sub

@@ -150,8 +150,8 @@ Partial Public Class FGenerarPlanosEnTramos
             ' text, then "S.N." when the safety index is 0 and "S.R." for any other value.
             Me.PlanoGUI.AddMText(If(Not MConfiguracionEjecutable.General.EsModoNL, .GetTextFuncion & " - " & If(.GetIndexSeguridad = 0, "S.N.", "S.R."), MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetTiposYFuncionesApoyosNL(.GetIndexTipoYFuncionApoyoNL()).GetDenominacion), 0, .GetPrimerNodo.GetX() + desplazamientoX, puntoBase.GetY() - 60 - 1.3, 0, 7, 0)
             Me.PlanoGUI.AddMText(.GetTextArmado, 0, .GetPrimerNodo.GetX() + desplazamientoX, puntoBase.GetY() - 65 - 1.3, 0, 7, 0)
-            ' Index 0 prints AMARRE, and every other index prints SUSPENSION.
-            Me.PlanoGUI.AddMText(If(.GetIndexFuncion = 0, MConfiguracion.FUNCIONES_APOYOS(FUNCION_APOYO.AMARRE), MConfiguracion.FUNCIONES_APOYOS(FUNCION_APOYO.SUSPENSION)), 0, .GetPrimerNodo.GetX() + desplazamientoX, puntoBase.GetY() - 90 - 1.3, 0, 7, 0)
+            ' Index 0 prints SUSPENSION, and every other index prints AMARRE.
+            Me.PlanoGUI.AddMText(If(.GetIndexFuncion = 0, MConfiguracion.FUNCIONES_APOYOS(FUNCION_APOYO.SUSPENSION), MConfiguracion.FUNCIONES_APOYOS(FUNCION_APOYO.AMARRE)), 0, .GetPrimerNodo.GetX() + desplazamientoX, puntoBase.GetY() - 90 - 1.3, 0, 7, 0)
 
 
             ' Vertical divider for this pole, from Y-130 down to Y-145.

@@ -139,6 +139,8 @@ Partial Public Module MClases_Genericas
         Inherits CCruzMadre
 
         Private anchuraCruzEnTrazado As Double
+        Private anchuraCruz As Double
+        Private chequeoAnchura As Boolean
         Private esCubiertaAccesible As Boolean
         Private alturaMaximaBajoLaLinea As Double
 
@@ -161,6 +163,22 @@ Partial Public Module MClases_Genericas
 
         Public Sub SetAnchuraCruzEnTrazado(anchuraCruzEnTrazado As Double)
             Me.anchuraCruzEnTrazado = anchuraCruzEnTrazado
+        End Sub
+
+        Public Function GetAnchuraCruz() As Double
+            Return Me.anchuraCruz
+        End Function
+
+        Public Sub SetAnchuraCruz(ByVal anchuraCruz As Double)
+            Me.anchuraCruz = anchuraCruz
+        End Sub
+
+        Public Function GetChequeoAnchura() As Boolean
+            Return chequeoAnchura
+        End Function
+
+        Public Sub SetChequeoAnchura(ByVal chequeoAnchura As Boolean)
+            Me.chequeoAnchura = chequeoAnchura
         End Sub
 
         ''' <summary>
@@ -202,6 +220,8 @@ Partial Public Module MClases_Genericas
             Call ClonarPropiedadesBase(clon)
 
             CType(clon, CEdificio).anchuraCruzEnTrazado = Me.anchuraCruzEnTrazado
+            CType(clon, CEdificio).anchuraCruz = Me.anchuraCruz
+            CType(clon, CEdificio).chequeoAnchura = Me.chequeoAnchura
             CType(clon, CEdificio).esCubiertaAccesible = Me.esCubiertaAccesible
             CType(clon, CEdificio).alturaMaximaBajoLaLinea = Me.alturaMaximaBajoLaLinea
 

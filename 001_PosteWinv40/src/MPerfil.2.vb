@@ -130,7 +130,8 @@ Partial Module MPerfil
             Dim catenaria As CCatenaria
             Dim tokens3() As String, i As Integer, j As Integer
             Dim apoyoTmp As CApoyo
-            Dim textaux As String = archivo.ReadLine
+            ' CargarEntidadesDesdeAIPP (MPlanta.7) ends the plan on the "[APOYOS]" line and has read it.
+            Dim textaux As String = "[APOYOS]"
             Dim textaux2 As String
             Dim puntoTopoTmp As CPuntoTopografico
             Dim consistenciaPerfil As Boolean
@@ -250,8 +251,7 @@ Partial Module MPerfil
                 End If
             End If
             RenumerarPuntosTopograficos()
-            ' Returns False when the header is not [APOYOS] or the count is 0. The header line is
-            ' consumed either way and profile points are still renumbered.
+            ' Returns False when the count is 0 or missing. Profile points are still renumbered.
             Return (numeroApoyos > 0)
         End Function
 

@@ -46,6 +46,51 @@ Friend Module CorePruebas
         Return FormularioPrograma("FControladorMDI")
     End Function
 
+    ''' <summary>
+    ''' Copia la carpeta Config entregada con el programa en una carpeta de la prueba y apunta a ella las bases de datos
+    ''' (|DataDirectory|) y la configuración (parámetros de cálculo por defecto), para que las pruebas no cambien las entregadas.
+    ''' </summary>
+    Friend Sub PrepararConfiguracion()
+        Dim origen As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Config")
+        Dim destino As String = Path.Combine(DirectorioCore, "Config_" & Guid.NewGuid().ToString("N"))
+        For Each fichero As String In Directory.GetFiles(origen, "*", SearchOption.AllDirectories)
+            Dim copia As String = Path.Combine(destino, fichero.Substring(origen.Length + 1))
+            Directory.CreateDirectory(Path.GetDirectoryName(copia))
+            File.Copy(fichero, copia)
+        Next
+        AppDomain.CurrentDomain.SetData("DataDirectory", destino)
+        GetType(CGeneral).Assembly.GetType("PosteWin_v4._0.MRestaurarGuardarConfiguraciones").GetField("directorioConfiguracion", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, destino & Path.DirectorySeparatorChar)
+    End Sub
+
+    ''' <summary>
+    ''' Hace accion; cuando en ella se abre un cuadro de fichero, el usuario escribe fichero (si no es Nothing) y pulsa
+    ''' Abrir/Guardar. Cualquier otro cuadro modal (un mensaje) se cancela para que la prueba no se quede esperando; devuelve sus títulos.
+    ''' </summary>
+    Friend Function ConCuadroDeFichero(fichero As String, accion As Action) As List(Of String)
+        Dim otros As New List(Of String)
+        Dim elegido As Boolean = False
+        If fichero IsNot Nothing Then Directory.CreateDirectory(Path.GetDirectoryName(fichero))
+        Using reloj As New Timer With {.Interval = 100}
+            AddHandler reloj.Tick, Sub()
+                                       Dim cuadro As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                       If cuadro Is Nothing OrElse cuadro.DialogResult <> DialogResult.None Then Return
+                                       Dim nombre As ComboBox = cuadro.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList)
+                                       If nombre IsNot Nothing AndAlso fichero IsNot Nothing AndAlso Not elegido Then
+                                           elegido = True
+                                           nombre.Text = fichero
+                                           cuadro.BeginInvoke(New Action(AddressOf CType(cuadro.AcceptButton, Button).PerformClick))
+                                       Else
+                                           otros.Add(cuadro.GetType().Name & ": " & cuadro.Text)
+                                           cuadro.DialogResult = DialogResult.Cancel
+                                       End If
+                                   End Sub
+            reloj.Start()
+            accion()
+        End Using
+        If fichero IsNot Nothing AndAlso Not elegido Then otros.Add("no se abrió el cuadro de fichero")
+        Return otros
+    End Function
+
     ''' <summary>Un proyecto nuevo con los parámetros de cálculo por defecto.</summary>
     Friend Function NuevoGeneral() As CGeneral
         MConfiguracionEjecutable.General = New CGeneral()

@@ -341,4 +341,28 @@ Public Class ParametrosDeCalculoNLTests
         Assert.Equal({"Denominación duplicada: El campo 'denominación' ha de ser único. Valor 'Tipo 1' duplicado."}, u.Mensajes)
         Assert.Single(Parametros.GetTiposYFuncionesApoyosNL)
     End Sub
+
+    <Fact>
+    Public Sub TablasPorZonas_SeAbrenDosVecesEnUnaSesion()
+        AgregarClima("Viento")
+        Dim fluencia = Sub(f As FCondicionesClimaFluenciaYCarga_NL)
+                           f.Buscar(Of DataGridView)("DGVCondClimaDespuesCarga").Escribir(0, 0, "Viento")
+                           f.Pulsar("BAceptar")
+                       End Sub
+        Dim tendidos = Sub(f As FCondicionesTablaTendidosPlanos_NL)
+                           Dim dgv = f.Buscar(Of DataGridView)("DGVTablaTendidos")
+                           dgv.Escribir(4, 0, "Viento")
+                           dgv.Escribir(4, 1, "Inicial")
+                           f.Pulsar("BAceptar")
+                       End Sub
+        Dim u = New Usuario().Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCondicionesDeClimaParaFluenciaYCargaNL")).Luego(fluencia) _
+                             .Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCondicionesDeClimaParaFluenciaYCargaNL")).Luego(fluencia) _
+                             .Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCondTablaTendPlanos")).Luego(tendidos) _
+                             .Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCondTablaTendPlanos")).Luego(tendidos) _
+                             .Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BAceptar"))
+        Assert.Equal(DialogResult.OK, u.Ejecutar(Function() New FParametrosDeCalculoNL().ShowDialog(200)))
+
+        Assert.Equal("Viento", Parametros.GetCondicionesClimaFluenciaCargaNL()(0).GetClimasParaDespuesDeCarga()(0).GetDescripcion)
+        Assert.Equal("Viento", Parametros.GetCondicionesTablaTendidosPlanosNL()(0).GetCondicionesFlecha()(4).GetCondicionDeClima.GetDescripcion)
+    End Sub
 End Class

@@ -22,6 +22,8 @@ Friend Class Usuario
     End Function
 
     Public Function Ejecutar(mostrar As Func(Of DialogResult)) As DialogResult
+        ' The program saves its settings into the Config folder shipped beside it (here, beside the test host).
+        IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "Config"))
         Dim cultura = Thread.CurrentThread.CurrentCulture
         Thread.CurrentThread.CurrentCulture = New CultureInfo("es-ES")
         AddHandler reloj.Tick, AddressOf Paso

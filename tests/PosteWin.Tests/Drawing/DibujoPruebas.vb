@@ -74,14 +74,15 @@ Friend Module DibujoPruebas
     End Sub
     ''' <summary>
     ''' Importa un plano .aipp como el botón Importar planos: un perfil de tres puntos (0, 120 y 200 m), la traza de la
-    ''' planta con un giro de 30° y las entidades de planta dadas; la ventana de equivalencias de capas se acepta tal cual.
+    ''' planta con un giro de 30° y las entidades de planta dadas, y los apoyos dados ("x|altura", x en el dibujo: 1000 es el
+    ''' origen); la ventana de equivalencias de capas se acepta tal cual.
     ''' </summary>
-    Friend Function ImportarAIPP(planos As FPlanos, ParamArray planta() As String) As Boolean
+    Friend Function ImportarAIPP(planos As FPlanos, apoyos As String(), ParamArray planta() As String) As Boolean
         Directory.CreateDirectory(Directorio)
         Dim ruta As String = Path.Combine(Directorio, "importar.aipp")
         File.WriteAllLines(ruta, {"[AIPP]", "[USUARIO]", "1000|1000", "[PERFIL]", "3", "1000|500", "1120|505", "1200|498",
                                   "[CAPAS]", "2", "Traza|7|Continuous|0", "Textos|3|Continuous|0", "[USUARIO]", "Traza|0|0|0",
-                                  "[PLANTA]", "[LWPOLYLINE]", "3|Traza|Continuous|False|7", "0|0", "120|0", "189.282|40"}.Concat(planta).Concat({"[APOYOS]"}))
+                                  "[PLANTA]", "[LWPOLYLINE]", "3|Traza|Continuous|False|7", "0|0", "120|0", "189.282|40"}.Concat(planta).Concat({"[APOYOS]", CStr(apoyos.Length)}).Concat(apoyos))
         Dim mdi As Form = Formulario("FControladorMDI")
         Using lector As New StreamReader(ruta)
             If Not CBool(Llamar(mdi, "EsFicheroCorrectoAIPP", lector)) Then Return False
@@ -92,16 +93,27 @@ Friend Module DibujoPruebas
     ''' <summary>Hace algo que abre diálogos del programa (el nombrado y mensajes) y los acepta tal como se abren.</summary>
     Friend Function ConDialogoAceptado(nombre As String, accion As Func(Of Object)) As Object
         Dim dialogo As Form = Formulario(nombre)
+        Return ConDialogos(Sub(abierto) If abierto Is dialogo OrElse abierto.GetType().Name = "MessageBoxForm" Then abierto.DialogResult = DialogResult.OK, accion)
+    End Function
+    ''' <summary>Hace algo que abre diálogos modales y da cada uno, cuando ya se ve, a responder.</summary>
+    Friend Function ConDialogos(responder As Action(Of Form), accion As Func(Of Object)) As Object
         Using reloj As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler reloj.Tick, Sub()
                                        For Each abierto As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                           If abierto.Visible AndAlso abierto.Modal AndAlso (abierto Is dialogo OrElse abierto.GetType().Name = "MessageBoxForm") Then abierto.DialogResult = DialogResult.OK
+                                           If abierto.Visible AndAlso abierto.Modal Then responder(abierto)
                                        Next
                                    End Sub
             reloj.Start()
             Return accion()
         End Using
     End Function
+    ''' <summary>Un doble clic del ratón en el punto (x, z) del dibujo de un control de CAD.</summary>
+    Friend Sub DobleClic(gui As AxVecad, x As Double, z As Double)
+        Clic(gui, x, z)
+        Dim control As Control = gui.Controls(0)
+        Dim p As System.Drawing.PointF = CType(Llamar(control, "ToWin", x, z), System.Drawing.PointF)
+        Llamar(control, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, CInt(p.X), CInt(p.Y), 0))
+    End Sub
     ''' <summary>Arrastra con el botón izquierdo desde (x1, z1) hasta (x2, z2) del dibujo, en diez pasos.</summary>
     Friend Sub Arrastrar(gui As AxVecad, x1 As Double, z1 As Double, x2 As Double, z2 As Double)
         Dim control As Control = gui.Controls(0)

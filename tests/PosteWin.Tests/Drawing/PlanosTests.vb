@@ -125,12 +125,18 @@ Public Class PlanosTests
     <Fact>
     Public Sub ImportarPlanoAIPPDibujaPerfilYPlanta()
         Dim planos As FPlanos = AbrirPlanos()
-        Assert.True(ImportarAIPP(planos))
+        ' Un apoyo de 18 m en el origen y uno de 16 m a 60 m, donde el perfil no tiene punto.
+        Assert.True(ImportarAIPP(planos, {"1000|18", "1060|16"}))
 
-        Assert.Equal({0.0, 120.0, 200.0}, MConfiguracionEjecutable.General.GetTrazadoPerfil.Select(Function(p) p.GetCoordenadas.GetX).ToArray())
-        Assert.Equal(EModoEntradaDatos.MODO_CAD_SIN_APOYOS, MConfiguracionEjecutable.General.GetModoEntradaDatos)
+        Assert.Equal({0.0, 60.0, 120.0, 200.0}, MConfiguracionEjecutable.General.GetTrazadoPerfil.Select(Function(p) p.GetCoordenadas.GetX).ToArray())
+        Assert.Equal(EModoEntradaDatos.MODO_CAD_CON_APOYOS, MConfiguracionEjecutable.General.GetModoEntradaDatos)
+        Dim apoyos As IList(Of CApoyo) = MConfiguracionEjecutable.General.GetListadoApoyos
+        Assert.Equal({0.0, 60.0, 120.0, 200.0}, apoyos.Select(Function(a) Math.Round(a.GetDistanciaOrigen, 6)).ToArray())
+        Assert.Equal(18.0, apoyos(0).GetAltura, 6)
+        Assert.Equal(16.0, apoyos(1).GetAltura, 6)
+        Assert.Same(apoyos(0).GetCatenariaDER(0), apoyos(1).GetCatenariaIZQ(0))
         Dim gui As AxVecad = planos.GetPerfilGUI()
-        Assert.Equal(5, gui.PlineGetNumVers(CInt(Campo(Perfil(planos), "TrazaID"))))
+        Assert.Equal(6, gui.PlineGetNumVers(CInt(Campo(Perfil(planos), "TrazaID"))))
         ' La traza de la planta está dibujada con sus tres vértices.
         Dim traza As Integer = CType(Llamar(Llamar(planos, "GetPlanta"), "GetTrazadoPlanta"), IList)(0).GetID()
         Assert.Equal(3, CType(Llamar(planos, "GetPlantaGUI"), AxVecad).PlineGetNumVers(traza))
@@ -159,7 +165,7 @@ Public Class PlanosTests
     <Fact>
     Public Sub HerramientasDePlantaInviertenTextosYCambianColores()
         Dim planos As FPlanos = AbrirPlanos()
-        Assert.True(ImportarAIPP(planos, "[TEXT]", "Textos|Continuous|3", "Río", "50|10|2|0|0|0|0|3"))
+        Assert.True(ImportarAIPP(planos, {}, "[TEXT]", "Textos|Continuous|3", "Río", "50|10|2|0|0|0|0|3"))
         Dim texto As CEntidadBase = MConfiguracionEjecutable.General.GetListadoCapasPlanta("Textos")(0)
         Dim gui As AxVecad = CType(Llamar(planos, "GetPlantaGUI"), AxVecad)
         Dim angulo As Double = gui.TextGetAngle(texto.GetID)
@@ -209,6 +215,192 @@ Public Class PlanosTests
                                                           End Function)
         Assert.Null(primero.GetCatenariaDER(-2))
         Assert.Equal(0, gui.EntityGetType(catenaria.GetIDGUI))
+    End Sub
+
+    <Fact>
+    Public Sub InsertarCatenariaModoManual()
+        Dim planos As FPlanos = AbrirPlanos()
+        IntroducirPuntos(planos)
+        Dim gui As AxVecad = planos.GetPerfilGUI()
+        planos.ZoomTodo(gui)
+        Dim primero As CApoyo = MConfiguracionEjecutable.General.GetListadoApoyos(0)
+        Dim segundo As CApoyo = MConfiguracionEjecutable.General.GetListadoApoyos(1)
+        Llamar(planos, "BInsertarCatenariasModoA_Click", planos, EventArgs.Empty)
+        ' Un clic en el tramo, otro en el apoyo del que parte y otro donde se deja el vértice de la catenaria; se
+        ' responde Sí a cerrar el tramo en el apoyo siguiente.
+        Clic(gui, 60, 110 * 4)
+        Dim cima As CPunto = primero.GetEntidadApoyo.GetListaPuntos(1)
+        Clic(gui, cima.GetX, cima.GetZ * 4)
+        Dim pregunta As String = Nothing
+        ConDialogos(Sub(abierto)
+                        pregunta = CStr(Campo(abierto, "msgbox_text"))
+                        abierto.DialogResult = DialogResult.Yes
+                    End Sub, Function()
+                                 Clic(gui, 60, 115 * 4)
+                                 Return Nothing
+                             End Function)
+
+        Dim catenaria As CCatenaria = primero.GetCatenariaDER(-2)
+        Assert.NotNull(catenaria)
+        Assert.Same(catenaria, segundo.GetCatenariaIZQ(-2))
+        Assert.NotEqual(0, gui.EntityGetType(catenaria.GetIDGUI))
+        ' Los dos apoyos quedan a la altura de la catenaria: la que proponía la pregunta para el de cierre.
+        Assert.Contains(String.Format("{0:0.00} m.", segundo.GetAltura), pregunta)
+    End Sub
+
+    <Fact>
+    Public Sub InsertarCatenariaModoTangente()
+        Dim planos As FPlanos = AbrirPlanos()
+        IntroducirPuntos(planos)
+        Dim gui As AxVecad = planos.GetPerfilGUI()
+        planos.ZoomTodo(gui)
+        Dim primero As CApoyo = MConfiguracionEjecutable.General.GetListadoApoyos(0)
+        Dim apoyos As Integer = MConfiguracionEjecutable.General.GetListadoApoyos.Count
+        Llamar(planos, "BInsertarCatenariasModoB_Click", planos, EventArgs.Empty)
+        Clic(gui, 60, 110 * 4)
+        Dim cima As CPunto = primero.GetEntidadApoyo.GetListaPuntos(1)
+        Clic(gui, cima.GetX, cima.GetZ * 4)
+        ' Un clic a 15 m sobre el terreno (102,5 m en x = 60) pone allí un apoyo de 15 m con la catenaria tangente; al
+        ' soltar se responde Sí a cerrar el tramo en el apoyo siguiente.
+        ConDialogos(Sub(abierto) abierto.DialogResult = DialogResult.Yes, Function()
+                                                                               Clic(gui, 60, 117.5 * 4)
+                                                                               Return Nothing
+                                                                           End Function)
+
+        Dim apoyosLinea As List(Of CApoyo) = MConfiguracionEjecutable.General.GetListadoApoyos
+        Assert.Equal(apoyos + 1, apoyosLinea.Count)
+        Dim nuevo As CApoyo = apoyosLinea(1)
+        Assert.InRange(nuevo.GetPrimerNodo.GetX, 59.0, 61.0)
+        Assert.InRange(nuevo.GetAltura, 14.5, 15.5)
+        Assert.NotNull(primero.GetCatenariaDER(-2))
+        Assert.Same(primero.GetCatenariaDER(-2), nuevo.GetCatenariaIZQ(-2))
+        Assert.NotNull(nuevo.GetCatenariaDER(-2))
+        Assert.Same(nuevo.GetCatenariaDER(-2), apoyosLinea(2).GetCatenariaIZQ(-2))
+    End Sub
+
+    <Fact>
+    Public Sub InsertarCatenariasConApoyosDeAlturaConstante()
+        Dim planos As FPlanos = AbrirPlanos()
+        ' Un primer tramo llano de 600 m, que no salva una sola catenaria.
+        Llamar(Perfil(planos), "CargarTrazadoModUsuario", TablaPuntos({"P1", 0, 0, 100, "A", "Medio"}, {"P2", 600, 30, 100, "A", "Medio"}, {"P3", 100, 0, 100, "A", "Medio"}))
+        Dim gui As AxVecad = planos.GetPerfilGUI()
+        planos.ZoomTodo(gui)
+        Dim primero As CApoyo = MConfiguracionEjecutable.General.GetListadoApoyos(0)
+        Dim angulo As CApoyo = MConfiguracionEjecutable.General.GetListadoApoyos(1)
+        Llamar(planos, "BInsertarCatenariasAlturaConstante_Click", planos, EventArgs.Empty)
+        Clic(gui, 60, 110 * 4)
+        Dim cima As CPunto = primero.GetEntidadApoyo.GetListaPuntos(1)
+        ' El diálogo de altura se responde con 20 m y su botón Aceptar.
+        Dim altura As Form = Formulario("FAlturaApoyo")
+        ConDialogos(Sub(abierto)
+                        If abierto Is altura Then
+                            abierto.Controls.Find("TBAlturaApoyos", True)(0).Text = "20"
+                            CType(abierto.Controls.Find("BAceptar", True)(0), Button).PerformClick()
+                        End If
+                    End Sub, Function()
+                                 Clic(gui, cima.GetX, cima.GetZ * 4)
+                                 Return Nothing
+                             End Function)
+
+        ' Entre el primer apoyo y el de ángulo quedan apoyos de 20 m, con las catenarias encadenadas de uno a otro.
+        Dim apoyos As List(Of CApoyo) = MConfiguracionEjecutable.General.GetListadoApoyos
+        Dim medio As List(Of CApoyo) = apoyos.Skip(1).TakeWhile(Function(a) a IsNot angulo).ToList()
+        Assert.NotEmpty(medio)
+        Assert.All(medio, Sub(a) Assert.Equal(20.0, a.GetAltura, 6))
+        For i As Integer = 0 To medio.Count
+            Assert.NotNull(apoyos(i).GetCatenariaDER(-2))
+            Assert.Same(apoyos(i).GetCatenariaDER(-2), apoyos(i + 1).GetCatenariaIZQ(-2))
+            Assert.NotEqual(0, gui.EntityGetType(apoyos(i).GetCatenariaDER(-2).GetIDGUI))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DobleClicEnUnApoyoLoEdita()
+        Dim planos As FPlanos = AbrirPlanos()
+        IntroducirPuntos(planos)
+        Dim gui As AxVecad = planos.GetPerfilGUI()
+        planos.ZoomTodo(gui)
+        planos.CambiarModoTrabajo(EModoTrabajo.Ninguno)
+        Dim apoyo As CApoyo = MConfiguracionEjecutable.General.GetListadoApoyos(1)
+        Dim cima As CPunto = apoyo.GetEntidadApoyo.GetListaPuntos(1)
+        ' La ficha del apoyo se abre con él y se acepta con 20 m de altura útil.
+        Dim editor As Form = Formulario("FEditarApoyo")
+        Dim denominacion As String = Nothing
+        ConDialogos(Sub(abierto)
+                        If abierto Is editor Then
+                            denominacion = abierto.Controls.Find("TBDenominacion", True)(0).Text
+                            abierto.Controls.Find("TBAlturaUtil", True)(0).Text = "20"
+                            CType(abierto.Controls.Find("BAceptar", True)(0), Button).PerformClick()
+                        End If
+                    End Sub, Function()
+                                 DobleClic(gui, cima.GetX, cima.GetZ * 4)
+                                 Return Nothing
+                             End Function)
+
+        Assert.Equal(apoyo.GetDenominacion, denominacion)
+        Assert.Equal(20.0, MConfiguracionEjecutable.General.GetListadoApoyos(1).GetAltura, 6)
+    End Sub
+
+    <Fact>
+    Public Sub BorrarReplanteoPreguntaYQuitaLosApoyosDeAlineacion()
+        Dim planos As FPlanos = AbrirPlanos()
+        IntroducirPuntos(planos)
+        Dim gui As AxVecad = planos.GetPerfilGUI()
+        planos.ZoomTodo(gui)
+        Dim apoyos As Integer = MConfiguracionEjecutable.General.GetListadoApoyos.Count
+        planos.CambiarModoTrabajo(EModoTrabajo.InsertarApoyo)
+        Clic(gui, 60, 110 * 4)
+        Assert.Equal(apoyos + 1, MConfiguracionEjecutable.General.GetListadoApoyos.Count)
+
+        ' Si se responde No, el replanteo queda.
+        ConDialogos(Sub(abierto) abierto.DialogResult = DialogResult.No, Function() Llamar(planos, "BBorrarReplanteo_Click", planos, EventArgs.Empty))
+        Assert.Equal(apoyos + 1, MConfiguracionEjecutable.General.GetListadoApoyos.Count)
+        ' Si se responde Sí, quedan solo los apoyos de principio, fin y ángulo.
+        ConDialogos(Sub(abierto) abierto.DialogResult = DialogResult.Yes, Function() Llamar(planos, "BBorrarReplanteo_Click", planos, EventArgs.Empty))
+        Assert.Equal({0.0, 120.0, 200.0}, MConfiguracionEjecutable.General.GetListadoApoyos.Select(Function(a) a.GetPrimerNodo.GetX).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub CargarPlanoSIGPoneApoyosEnLosExtremosYEnLosAngulos()
+        Dim planos As FPlanos = AbrirPlanos()
+        ' El trazado que deja la ventana SIG: el perfil (distancia, cota y giro) y la traza en planta.
+        Dim sig As Form = Formulario("FSIG")
+        Dim puntos As New List(Of CPuntoTopografico) From {New CPuntoTopografico("1", New CPunto(0, 0, 100), 0), New CPuntoTopografico("2", New CPunto(120, 0, 105), 30), New CPuntoTopografico("3", New CPunto(200, 0, 98), 0)}
+        Dim traza As New List(Of CPunto) From {New CPunto(1000, 2000, 0), New CPunto(1120, 2000, 0), New CPunto(1189.282, 2040, 0)}
+        sig.GetType().GetField("listaPuntosPerfil", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(sig, puntos)
+        sig.GetType().GetField("listaPuntosPlanta", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(sig, traza)
+
+        planos.CargarPlanoSIG()
+        Assert.Equal(EModoEntradaDatos.MODO_SIG, MConfiguracionEjecutable.General.GetModoEntradaDatos)
+        Assert.Equal({0.0, 120.0, 200.0}, MConfiguracionEjecutable.General.GetListadoApoyos.Select(Function(a) a.GetPrimerNodo.GetX).ToArray())
+        Assert.Equal(5, planos.GetPerfilGUI().PlineGetNumVers(CInt(Campo(Perfil(planos), "TrazaID"))))
+        Dim id As Integer = CType(Llamar(Llamar(planos, "GetPlanta"), "GetTrazadoPlanta"), IList)(0).GetID()
+        Assert.Equal(3, CType(Llamar(planos, "GetPlantaGUI"), AxVecad).PlineGetNumVers(id))
+    End Sub
+
+    <Fact>
+    Public Sub VistaPreviaPerfilSIGDibujaLosCruzamientosYAvisaDeLosQueNoCaben()
+        AbrirPlanos()
+        Dim vista As Form = Formulario("FVistaPreviaPerfilSIG")
+        Dim puntos As New List(Of CPuntoTopografico) From {New CPuntoTopografico("1", New CPunto(1000, 0, 100), 0), New CPuntoTopografico("2", New CPunto(1120, 0, 105), 30), New CPuntoTopografico("3", New CPunto(1200, 0, 98), 0)}
+        ' Una línea a 60 m del origen y otra con distancia negativa, que no se puede dibujar.
+        Dim cruces As New List(Of CCruzMadre) From {New CLineaElectrica(1, 1, "L1", 60), New CLineaElectrica(2, 1, "L2", -5)}
+        Dim aviso As String = Nothing
+        Dim resultado As Object = ConDialogos(Sub(abierto)
+                                                  If abierto.GetType().Name = "MessageBoxForm" Then aviso = CStr(Campo(abierto, "msgbox_text"))
+                                                  abierto.DialogResult = DialogResult.OK
+                                              End Sub, Function() Llamar(vista, "ShowDialog", puntos, cruces, 1000.0))
+
+        Assert.Equal(DialogResult.OK, CType(resultado, DialogResult))
+        Assert.Contains("cruzamientos", aviso)
+        ' La zona de la línea se dibuja sobre el terreno a 60 m (x = 1060, cota 102,5 m dibujada a cuatro veces).
+        Dim gui As AxVecad = CType(Campo(vista, "_perfilGUI"), AxVecad)
+        Dim zona As CPolilinea = cruces(0).GetEntidadPolilineaPerfil
+        Dim x, z, y As Double
+        gui.PlineGetVer(zona.GetID, 0, x, z, y)
+        Assert.Equal(1060.0, x, 6)
+        Assert.Equal(102.5 * 4, z, 6)
+        Assert.Null(cruces(1).GetEntidadPolilineaPerfil)
     End Sub
 
     <Fact>

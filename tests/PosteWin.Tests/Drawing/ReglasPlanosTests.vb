@@ -63,6 +63,31 @@ Public Class ReglasPlanosTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub LaGuitarraEnTramosRotulaSuspensionParaLaFuncionCeroYAmarreParaLasDemas()
+        Dim planos As FPlanos = AbrirPlanos()
+        IntroducirPuntos(planos)
+        Dim generar As Form = Formulario("FGenerarPlanosEnTramos")
+        Try
+            Llamar(generar, "Show", False, False, 100.0)
+            Dim apoyos As IList(Of CApoyo) = MConfiguracionEjecutable.General.GetListadoApoyos
+            apoyos(0).SetIndexFuncion(0)
+            apoyos(1).SetIndexFuncion(2)
+            For i As Integer = 0 To 1
+                Llamar(generar, "DibujarDatosApoyoEnGuitarra", i, New CPunto(0, -1000, 0), 0.0, False, 0.0)
+            Next
+            Dim ruta As String = IO.Path.Combine(Directorio, "guitarra.dwg")
+            IO.Directory.CreateDirectory(Directorio)
+            Assert.NotEqual(0, CType(Campo(generar, "_PlanoGUI"), AxVecad).FileSaveAs(ruta))
+            ' La fila de la función está 91,3 por debajo de la base de la guitarra.
+            Dim fila As String() = IO.File.ReadAllLines(ruta).Where(Function(l) l.StartsWith("ENTITY") AndAlso l.EndsWith(",-1091.3,0")).Select(Function(l) l.Split(CChar(vbTab))).
+                OrderBy(Function(c) CDbl(c.Last.Split(","c)(0))).Select(Function(c) c(c.Length - 2)).ToArray()
+            Assert.Equal({"Suspensión", "Amarre"}, fila)
+        Finally
+            generar.Close()
+        End Try
+    End Sub
+
 End Class
 
 End Namespace

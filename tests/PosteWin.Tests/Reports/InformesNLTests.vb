@@ -19,10 +19,6 @@ Namespace Reports
             general.SetConfiguracionGeneral(New CConfiguracionGeneral())
             Invocar(VentanaPrincipal(), "CalcularLineaNL", False)
             Assert.True(general.GetCalculosRealizados)
-            ' The poles get the assembly whose picture is "Montaje0".
-            For Each apoyo As CApoyo In general.GetListadoApoyos
-                apoyo.SetIndexArmado(1)
-            Next
             Return general
         End Function
 

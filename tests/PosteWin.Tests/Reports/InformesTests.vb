@@ -9,7 +9,7 @@ Namespace Reports
     ''' The reports of the "Generar informes" menus, shown by their viewers as the main window shows
     ''' them, from the project that MConfiguracionEjecutable.General holds.
     ''' </summary>
-    Public Class InformesTests
+    Partial Public Class InformesTests
 
         Private Shared Function Buscar(Of T As Control)(visor As Form, nombre As String) As T
             Return CType(visor.Controls.Find(nombre, True)(0), T)
@@ -97,10 +97,6 @@ Namespace Reports
         <Fact>
         Public Sub Apoyos_MuestraLosDatosDeCadaApoyoYSusCables()
             Dim general As CGeneral = LineaCalculada()
-            ' The poles get the assembly whose picture is "Montaje0".
-            For Each apoyo As CApoyo In general.GetListadoApoyos
-                apoyo.SetIndexArmado(1)
-            Next
 
             Using visor As New FVisorInformeApoyos()
                 visor.Show()

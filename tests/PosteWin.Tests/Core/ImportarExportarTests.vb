@@ -1,0 +1,102 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports PosteWin_v4._0.MClases_Genericas
+Imports Xunit
+
+''' <summary>Importar y exportar parámetros de cálculo, conductores y aisladores; guardar como; abrir el proyecto dado al arrancar.</summary>
+Public Class ImportarExportarTests
+
+    <Fact>
+    Public Sub ParametrosExportadosSeImportanEnElProyectoYComoPorDefecto()
+        PrepararConfiguracion()
+        Dim general As CGeneral = NuevoGeneral()
+        general.GetParametrosDeCalculo.SetVelocidadViento(140)
+        Dim fichero As String = Path.Combine(DirectorioCore, "Parametros", "viento140.aipdc")
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() InvocarModulo("MRestaurarGuardarConfiguraciones", "ExportarParametrosDeCalculo")))
+
+        general.SetParametrosDeCalculo(New CParametrosDeCalculo())
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() InvocarModulo("MRestaurarGuardarConfiguraciones", "ImportarParametrosDeCalculo")))
+        Assert.Equal(140.0, general.GetParametrosDeCalculo.GetVelocidadViento)
+
+        general.SetParametrosDeCalculo(New CParametrosDeCalculo())
+        InvocarModulo("MRestaurarGuardarConfiguraciones", "CargarParametrosDeCalculo")
+        Assert.Equal(140.0, general.GetParametrosDeCalculo.GetVelocidadViento)
+    End Sub
+
+    <Fact>
+    Public Sub ConductoresExportadosSeImportanEnLugarDelCatalogo()
+        PrepararConfiguracion()
+        NuevoGeneral()
+        Dim adaptador As New DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter()
+        Dim antes = adaptador.GetData().Select(Function(f) f.Nombre & "/" & f._Carga_de_rotura__daN_).ToArray()
+        Dim fichero As String = Path.Combine(DirectorioCore, "Conductores", "catalogo.aic")
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() InvocarModulo("MRestaurarGuardarConfiguraciones", "ExportarConductores")))
+        adaptador.EliminarTodasLasTuplasConductores()
+        adaptador.Insert("LA-280", "", "Aluminio", 281.1, 7700, 0.977, 21.8, 8450, 18.9, 0.1194, 2800, 15, 2800, 2800, 15, 15, 2800, 2800, 15, 15)
+
+        Dim importado As Boolean = False
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() importado = CBool(InvocarModulo("MRestaurarGuardarConfiguraciones", "ImportarConductores"))))
+        Assert.True(importado)
+        Assert.NotEmpty(antes)
+        Assert.Equal(antes, adaptador.GetData().Select(Function(f) f.Nombre & "/" & f._Carga_de_rotura__daN_).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub AisladoresExportadosSeImportanEnLugarDelCatalogo()
+        PrepararConfiguracion()
+        NuevoGeneral()
+        Dim adaptador As New DBMS_Evravel_DataSetTableAdapters.AisladoresTableAdapter()
+        adaptador.Insert("U70BS", 1.0, 0.1, 5)
+        Dim antes = adaptador.GetData().Select(Function(f) f.Denominación & "/" & f._Peso__kg_).ToArray()
+        Dim fichero As String = Path.Combine(DirectorioCore, "Aisladores", "catalogo.aia")
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() InvocarModulo("MRestaurarGuardarConfiguraciones", "ExportarAisladores")))
+        adaptador.EliminarTodasLasTuplasAisladores()
+
+        Dim importado As Boolean = False
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() importado = CBool(InvocarModulo("MRestaurarGuardarConfiguraciones", "ImportarAisladores"))))
+        Assert.True(importado)
+        Assert.Contains("U70BS/5", antes)
+        Assert.Equal(antes, adaptador.GetData().Select(Function(f) f.Denominación & "/" & f._Peso__kg_).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub GuardarComoGuardaEnUnDirectorioConElNombreElegido()
+        Dim ventana As Form = VentanaPrincipal()
+        Dim general As CGeneral = CrearLineaTresApoyos()
+        general.SetDirectorioProyecto(Path.Combine(DirectorioCore, "Linea5"))
+        Dim fichero As String = Path.Combine(DirectorioCore, "Otra", "Linea6.plp")
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() Invocar(ventana, "BGuardarComo_Click", ventana, EventArgs.Empty)))
+
+        Dim dir As String = Path.Combine(DirectorioCore, "Otra", "Linea6")
+        Assert.True(File.Exists(Path.Combine(dir, "Linea6.plp")))
+        Assert.Equal(dir, general.GetDirectorioProyecto)
+        Assert.Contains("Linea6", ventana.Text)
+        NuevoGeneral()
+        InvocarModulo("MRestaurarGuardarConfiguraciones", "CargarProyecto", dir)
+        Assert.Equal(3, MConfiguracionEjecutable.General.GetListadoApoyos.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ElProyectoDadoAlArrancarSeAbreConSusParametros()
+        PrepararConfiguracion()
+        Dim ventana As Form = VentanaPrincipal()
+        Dim general As CGeneral = CrearLineaTresApoyos()
+        general.GetParametrosDeCalculo.SetVelocidadViento(140)
+        Dim dir As String = Path.Combine(DirectorioCore, "Linea7")
+        InvocarModulo("MRestaurarGuardarConfiguraciones", "GuardarProyecto", dir, False)
+        NuevoGeneral()
+
+        ' Lo que Load guarda del primer argumento (el fichero del proyecto): su directorio. La ventana lo abre al mostrarse.
+        ventana.GetType().GetField("pathProyectoAbrir", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(ventana, Path.GetDirectoryName(Path.Combine(dir, "Linea7.plp")))
+        Dim mensajes As List(Of String) = ConCuadroDeFichero(Nothing, Sub() Invocar(ventana, "FControladorMDI_Shown", ventana, EventArgs.Empty))
+
+        Assert.Equal("", String.Join(";", mensajes))
+        Dim abierto As CGeneral = MConfiguracionEjecutable.General
+        Assert.Equal(dir, abierto.GetDirectorioProyecto)
+        Assert.Equal({"1", "2", "3"}, abierto.GetListadoApoyos.Select(Function(a) a.GetDenominacion).ToArray())
+        Assert.Equal(140.0, abierto.GetParametrosDeCalculo.GetVelocidadViento)
+        Assert.Contains("Linea7", ventana.Text)
+    End Sub
+
+End Class
