@@ -178,6 +178,9 @@ Public Class FCondicionesClimaFluenciaYCarga_NL
 
         ' Desactiva el binding
         Me.BindingSourceClimaDespuesDeCarga.DataMember = Nothing
+        ' Mono opens the combo editor again whenever the rows are reset, and fails on it when the
+        ' items change: the edit is ended first.
+        Me.DGVCondClimaDespuesCarga.EndEdit()
 
         Dim cbRennovar As DataGridViewComboBoxColumn = DirectCast(Me.DGVCondClimaDespuesCarga.Columns(0), DataGridViewComboBoxColumn)
 
@@ -282,11 +285,8 @@ Public Class FCondicionesClimaFluenciaYCarga_NL
         ' ShowDialog.
         FormFade(CType(Me, Form), "out")
         ' Mono keeps the grid's current cell across the rows dropped below and fails on it when
-        ' the form is shown again. Unbinding, as at the first showing, keeps the rows refilled on the
-        ' next showing out of the grid until the combo column has its items: otherwise the grid
-        ' opens a combo editor on them, and Mono fails on it when the items are refilled.
+        ' the form is shown again.
         Me.DGVCondClimaDespuesCarga.CurrentCell = Nothing
-        Me.BindingSourceClimaDespuesDeCarga.DataMember = Nothing
         EliminarDataSetInnecesarios()
 
     End Sub

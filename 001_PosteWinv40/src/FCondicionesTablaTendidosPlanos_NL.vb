@@ -130,11 +130,8 @@ Public Class FCondicionesTablaTendidosPlanos_NL
 
 
         ' Mono keeps the grid's current cell across the rows dropped below and fails on it when
-        ' the form is shown again. Unbinding, as at the first showing, keeps the rows refilled on the
-        ' next showing out of the grid until the combo column has its items: otherwise the grid
-        ' opens a combo editor on them, and Mono fails on it when the items are refilled.
+        ' the form is shown again.
         DGVTablaTendidos.CurrentCell = Nothing
-        BindingSourceTendidosPlanos.DataMember = Nothing
         EliminarDataSetInnecesarios()
     End Sub
 
@@ -152,6 +149,9 @@ Public Class FCondicionesTablaTendidosPlanos_NL
     Private Sub RellenarComboBoxDinamico()
         Dim colCombo As DataGridViewComboBoxColumn
         colCombo = DGVTablaTendidos.Columns(0)
+        ' Mono opens the combo editor again whenever the rows are reset, and fails on it when the
+        ' items change: the edit is ended first.
+        DGVTablaTendidos.EndEdit()
         colCombo.Items.Clear()
         'Antes de este procedimiento ya se ha rellenado el combo de condiciones de cable
         colCombo.Items.Add("")

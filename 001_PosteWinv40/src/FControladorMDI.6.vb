@@ -410,16 +410,16 @@ Partial Public Class FControladorMDI
     Private Sub FControladorMDI_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Me.Refresh()
         Me.Enabled = MConnect.Login()
-        ' The database path is set before any pending project is opened.
+        ' The database path and the saved configuration are set before any pending project is
+        ' opened, so the opened project keeps its own calculation parameters.
         Me.EstablecerRutaBaseDatos()
+        MRestaurarGuardarConfiguraciones.ComprobarYEstablecerConfiguracion()
         If (Not String.IsNullOrEmpty(pathProyectoAbrir)) Then
             Me.AbrirProyecto(pathProyectoAbrir)
             ' The path is cleared so the project is opened only once.
             pathProyectoAbrir = ""
         End If
-        ' The saved configuration and button states are applied after any project load, so they
-        ' reflect the opened project.
-        MRestaurarGuardarConfiguraciones.ComprobarYEstablecerConfiguracion()
+        ' The button states are applied after any project load, so they reflect the opened project.
         ComprobarHabilitacionBotonesMenuApp()
 
     End Sub

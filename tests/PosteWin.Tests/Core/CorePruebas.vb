@@ -63,22 +63,20 @@ Friend Module CorePruebas
     End Sub
 
     ''' <summary>
-    ''' Hace accion; cuando en ella se abre un cuadro de fichero, el usuario escribe fichero (si no es Nothing) y pulsa
-    ''' Abrir/Guardar. Cualquier otro cuadro modal (un mensaje) se cancela para que la prueba no se quede esperando; devuelve sus títulos.
+    ''' Hace accion; cuando en ella se abre el primer cuadro modal, el usuario hace en él alAbrir (si no es Nothing).
+    ''' Cualquier otro cuadro modal (un mensaje), o el primero si sigue abierto, se cancela para que la prueba no se
+    ''' quede esperando; devuelve sus títulos.
     ''' </summary>
-    Friend Function ConCuadroDeFichero(fichero As String, accion As Action) As List(Of String)
+    Friend Function ConCuadro(alAbrir As Action(Of Form), accion As Action) As List(Of String)
         Dim otros As New List(Of String)
-        Dim elegido As Boolean = False
-        If fichero IsNot Nothing Then Directory.CreateDirectory(Path.GetDirectoryName(fichero))
+        Dim atendido As Boolean = alAbrir Is Nothing
         Using reloj As New Timer With {.Interval = 100}
             AddHandler reloj.Tick, Sub()
                                        Dim cuadro As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                        If cuadro Is Nothing OrElse cuadro.DialogResult <> DialogResult.None Then Return
-                                       Dim nombre As ComboBox = cuadro.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList)
-                                       If nombre IsNot Nothing AndAlso fichero IsNot Nothing AndAlso Not elegido Then
-                                           elegido = True
-                                           nombre.Text = fichero
-                                           cuadro.BeginInvoke(New Action(AddressOf CType(cuadro.AcceptButton, Button).PerformClick))
+                                       If Not atendido Then
+                                           atendido = True
+                                           cuadro.BeginInvoke(New Action(Sub() alAbrir(cuadro)))
                                        Else
                                            otros.Add(cuadro.GetType().Name & ": " & cuadro.Text)
                                            cuadro.DialogResult = DialogResult.Cancel
@@ -87,8 +85,17 @@ Friend Module CorePruebas
             reloj.Start()
             accion()
         End Using
-        If fichero IsNot Nothing AndAlso Not elegido Then otros.Add("no se abrió el cuadro de fichero")
+        If Not atendido Then otros.Add("no se abrió el cuadro")
         Return otros
+    End Function
+
+    ''' <summary>Hace accion; en el cuadro de fichero que se abre en ella el usuario escribe fichero y pulsa Abrir/Guardar.</summary>
+    Friend Function ConCuadroDeFichero(fichero As String, accion As Action) As List(Of String)
+        Directory.CreateDirectory(Path.GetDirectoryName(fichero))
+        Return ConCuadro(Sub(cuadro)
+                             cuadro.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = fichero
+                             CType(cuadro.AcceptButton, Button).PerformClick()
+                         End Sub, accion)
     End Function
 
     ''' <summary>Un proyecto nuevo con los parámetros de cálculo por defecto.</summary>

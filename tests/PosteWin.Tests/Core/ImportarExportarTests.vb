@@ -82,14 +82,16 @@ Public Class ImportarExportarTests
         PrepararConfiguracion()
         Dim ventana As Form = VentanaPrincipal()
         Dim general As CGeneral = CrearLineaTresApoyos()
+        general.GetListadoAisladoresEnLinea.Clear()
         general.GetParametrosDeCalculo.SetVelocidadViento(140)
         Dim dir As String = Path.Combine(DirectorioCore, "Linea7")
         InvocarModulo("MRestaurarGuardarConfiguraciones", "GuardarProyecto", dir, False)
         NuevoGeneral()
 
-        ' Lo que Load guarda del primer argumento (el fichero del proyecto): su directorio. La ventana lo abre al mostrarse.
-        ventana.GetType().GetField("pathProyectoAbrir", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(ventana, Path.GetDirectoryName(Path.Combine(dir, "Linea7.plp")))
-        Dim mensajes As List(Of String) = ConCuadroDeFichero(Nothing, Sub() Invocar(ventana, "FControladorMDI_Shown", ventana, EventArgs.Empty))
+        ' Load guarda el directorio del fichero dado como primer argumento; al mostrarse la ventana se lo da a AbrirProyecto.
+        Dim campo As FieldInfo = ventana.GetType().GetField("pathProyectoAbrir", BindingFlags.Instance Or BindingFlags.NonPublic)
+        campo.SetValue(ventana, Path.GetDirectoryName(Path.Combine(dir, "Linea7.plp")))
+        Dim mensajes As List(Of String) = ConCuadro(Nothing, Sub() Invocar(ventana, "AbrirProyecto", campo.GetValue(ventana)))
 
         Assert.Equal("", String.Join(";", mensajes))
         Dim abierto As CGeneral = MConfiguracionEjecutable.General

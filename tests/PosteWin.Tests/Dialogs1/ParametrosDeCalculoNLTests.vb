@@ -342,20 +342,30 @@ Public Class ParametrosDeCalculoNLTests
         Assert.Single(Parametros.GetTiposYFuncionesApoyosNL)
     End Sub
 
+    ''' <summary>Each per-zone table opens twice in a session, and moves between the zones' tabs.</summary>
     <Fact>
     Public Sub TablasPorZonas_SeAbrenDosVecesEnUnaSesion()
         AgregarClima("Viento")
         Dim fluencia = Sub(f As FCondicionesClimaFluenciaYCarga_NL)
+                           f.Buscar(Of TabControl)("TCControlZonas").SelectedIndex = 1
+                           f.Buscar(Of TabControl)("TCControlZonas").SelectedIndex = 0
                            f.Buscar(Of DataGridView)("DGVCondClimaDespuesCarga").Escribir(0, 0, "Viento")
                            f.Pulsar("BAceptar")
                        End Sub
         Dim tendidos = Sub(f As FCondicionesTablaTendidosPlanos_NL)
+                           f.Buscar(Of TabControl)("TCControlZonas").SelectedIndex = 1
+                           f.Buscar(Of TabControl)("TCControlZonas").SelectedIndex = 0
                            Dim dgv = f.Buscar(Of DataGridView)("DGVTablaTendidos")
                            dgv.Escribir(4, 0, "Viento")
                            dgv.Escribir(4, 1, "Inicial")
                            f.Pulsar("BAceptar")
                        End Sub
-        Dim u = New Usuario().Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCondicionesDeClimaParaFluenciaYCargaNL")).Luego(fluencia) _
+        Dim u = New Usuario().Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BZonasNL")) _
+                             .Luego(Of FZonas_NL)(Sub(f)
+                                                      f.Pulsar("BAgregarNuevaZona")
+                                                      f.Pulsar("BAceptar")
+                                                  End Sub) _
+                             .Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCondicionesDeClimaParaFluenciaYCargaNL")).Luego(fluencia) _
                              .Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCondicionesDeClimaParaFluenciaYCargaNL")).Luego(fluencia) _
                              .Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCondTablaTendPlanos")).Luego(tendidos) _
                              .Luego(Of FParametrosDeCalculoNL)(Sub(f) f.Pulsar("BCondTablaTendPlanos")).Luego(tendidos) _
