@@ -47,7 +47,9 @@ Partial Public Class FPlanos
         ' &H83 is WM_NCCALCSIZE. Once the first load has scaled the form, every non-client size
         ' recalculation forces the window back to maximized. esPrimeraVez stays True until
         ' EscalarFormulario has run, so that first scaling is not overridden.
-        If m.Msg = &H83 And Not esPrimeraVez Then
+        ' Under Mono, forcing a maximised MDI child here makes its MDI manager reset the bounds, and the two
+        ' keep answering each other, so the message loop (DoEvents) never returns: there it stays as it is.
+        If m.Msg = &H83 And Not esPrimeraVez And Type.GetType("Mono.Runtime") Is Nothing Then
             Me.WindowState = FormWindowState.Maximized
         End If
         MyBase.WndProc(m)

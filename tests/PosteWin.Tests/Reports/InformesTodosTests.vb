@@ -59,12 +59,11 @@ Namespace Reports
             Return errores
         End Function
 
-        ' Skipped: under Mono, once the main window is shown, FPlanos (its maximized MDI child) keeps laying itself out
-        ' (WM_WINDOWPOSCHANGED -> MdiWindowManager.FormSizeChangedHandler -> ToolStripContainer layout -> again), so
-        ' Application.DoEvents in the main window's AsignarProgresoBarraProgreso never returns and CalcularLinea never
-        ' ends. Putting FPlanos in Normal state, Dock None or skipping its WM_NCCALCSIZE re-maximize did not stop it;
-        ' hiding FPlanos did. Without the main window shown its status-bar progress is hidden and InformeCargado counts nothing.
-        <Fact(Skip:="FPlanos relayout loop under Mono blocks DoEvents once the main window is shown")>
+        ' Skipped: under Mono, calculating the line from the shown main window still never ends (FPlanos no longer
+        ' keeps being maximised; what remains looks like the progress window shown from a second thread, Mono's timer
+        ' failing with "Key cannot be null"). Without the main window shown its status-bar progress is hidden and
+        ' InformeCargado counts nothing.
+        <Fact(Skip:="Calculating the line from the shown main window does not end under Mono yet")>
         Public Sub Todos_AbreCadaInformeYCierraElProgresoAlCargarseElUltimo()
             ConfiguracionJuntoAlPrograma()
             Dim principal As Form = FormularioPrograma("FControladorMDI")
