@@ -13,8 +13,14 @@ for dir in tests/PosteWin.Tests/*/; do
   filter=$(for c in $classes; do printf 'FullyQualifiedName~.%s.|' "$c"; done); filter=${filter%|}
   log=$(mktemp)
   echo "== $(basename "$dir")"
-  timeout 1200 xvfb-run -a dotnet test "$proj" --no-restore --filter "$filter" --blame-hang-timeout 5m "$@" 2>&1 | tee "$log" | grep -vE ' warning |^\s*$'
-  [ "${PIPESTATUS[0]}" -eq 0 ] || rc=1
+  for try in 1 2; do
+    timeout 1200 xvfb-run -a dotnet test "$proj" --no-restore --filter "$filter" --blame-hang-timeout 5m "$@" 2>&1 | tee "$log" | grep -vE ' warning |^\s*$'
+    status=${PIPESTATUS[0]}
+    # Mono's test host now and then dies under WinForms with no test failing: such a run (only) is run once more.
+    grep -q 'Test Run Aborted' "$log" && [ $try -eq 1 ] && { echo "(test host crashed: running $(basename "$dir") once more)"; continue; }
+    break
+  done
+  [ "$status" -eq 0 ] || rc=1
   p=$(grep -oE 'Passed: +[0-9]+' "$log" | tail -1 | grep -oE '[0-9]+'); f=$(grep -oE 'Failed: +[0-9]+' "$log" | tail -1 | grep -oE '[0-9]+')
   passed=$((passed + ${p:-0})); failed=$((failed + ${f:-0}))
   rm -f "$log"
