@@ -91,9 +91,9 @@ Partial Public Class FSIG
                         b.SetEntidadBorder1(Nothing)
                 End Select
             Else 'Eje-lineal
-                ' For layers that are not line shapefiles, both borders get their own copies of
-                ' the same nodes. The origin distance and the width along the route are not
-                ' touched here.
+                ' For layers that are not line shapefiles, the borders get their own copies of
+                ' the same nodes (the second only for crossings with two borders). The origin
+                ' distance and the width along the route are not touched here.
                 If (b.GetTipoCruzamiento() <> 9) Then
                     perfil0Planta = New CPolilinea("[LWPOLYLINE]")
                     perfil0Planta.SetTipoLinea("Continuous")
@@ -112,7 +112,7 @@ Partial Public Class FSIG
                     For Each punto1 As CPunto In listaDatosCruzamientosSIG(i).listaNodos
                         perfil1Planta.InsertarPunto(New CPunto(punto1.GetX, punto1.GetY, punto1.GetZ))
                     Next
-                    b.SetEntidadBorder2(perfil1Planta)
+                    If TypeOf b Is CCarretera Then b.SetEntidadBorder2(perfil1Planta)
                 End If
             End If
         Next

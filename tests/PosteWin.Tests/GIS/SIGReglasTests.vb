@@ -33,20 +33,31 @@ Public Class SIGReglasTests
         Assert.False(CBool(Llamar(sig, "ComprobarCotasValidas")))
     End Sub
 
-    <Fact>
-    Public Sub PoligonoCruzadoDaSuAnchuraEnElTrazado()
+    ''' <summary>Cruza con el trazado un recinto de 40 m de ancho, tomado como cruzamiento del tipo dado.</summary>
+    Private Function CruzarRecinto(numero As Integer, tipo As Integer) As Object
         AbrirPlanos()
         Dim sig As FSIG = NuevoSIG()
-        CargarCapa(sig, CrearGrid("mdt13"))
-        CargarCapa(sig, CrearShapefile("recinto13", SHP_POLYGON, 1200, 2200, 1240, 2200, 1240, 2300, 1200, 2300, 1200, 2200))
-        sig.GetShapesFilesTmp({FUNCION_SHAPEFILE.USUARIO})(0).tipoCruzamiento = 9
+        CargarCapa(sig, CrearGrid("mdt" & numero))
+        CargarCapa(sig, CrearShapefile("recinto" & numero, SHP_POLYGON, 1200, 2200, 1240, 2200, 1240, 2300, 1200, 2300, 1200, 2200))
+        sig.GetShapesFilesTmp({FUNCION_SHAPEFILE.USUARIO})(0).tipoCruzamiento = tipo
         Trazar(sig, 1105, 2255, 1305, 2255)
         Llamar(sig, "ObtenerCoordenadasPerfil")
         Llamar(sig, "ComprobarCotasValidas")
         Llamar(sig, "CrearCruzamientos")
-        Dim cruce As Object = sig.GetListaCruzamiemtos().Single()
+        Return sig.GetListaCruzamiemtos().Single()
+    End Function
+
+    <Fact>
+    Public Sub PoligonoCruzadoDaSuAnchuraEnElTrazado()
+        Dim cruce As Object = CruzarRecinto(13, 9)
         Assert.Equal(95, cruce.GetDistanciaPuntoOrigen(), 6)
         Assert.Equal(40, cruce.GetAnchuraCruzEnTrazado(), 6)
+    End Sub
+
+    <Fact>
+    Public Sub PoligonoCruzadoComoLineaElectricaTomaUnSoloBorde()
+        Dim cruce As CLineaElectrica = CruzarRecinto(15, 0)
+        Assert.Equal(5, CType(cruce.GetEntidadBorder1(), CPolilinea).GetListaPuntos().Count)
     End Sub
 
     <Fact>
