@@ -61,6 +61,27 @@ Public Class ParametrosDeCalculoTests
     End Sub
 
     <Fact>
+    Public Sub RLAT_MarcarloCargaLosParametrosDelArticulo30YDesmarcarloLosQuita()
+        ' Article 30: without the 4th hypothesis (broken conductor) for the first two hypotheses of each zone,
+        ' with a mechanical safety coefficient of 3.
+        For Each marcar In {True, False}
+            Dim u = New Usuario().Luego(Of FParametrosDeCalculo)(Sub(f)
+                                                                     f.Buscar(Of CheckBox)("CBRLAT").Checked = marcar
+                                                                     f.Pulsar("BAceptar")
+                                                                 End Sub)
+            Assert.Equal(DialogResult.OK, u.Ejecutar(Function() New FParametrosDeCalculo().ShowDialog(200)))
+
+            Assert.Equal(marcar, Parametros.GetAplicarRLAT)
+            Assert.Equal(If(marcar, 3.0, 2.5), Parametros.GetCondicionesLimitanteTense.GetCoeficienteSeguridadMecanica)
+            With Parametros.GetcondicionesHipotesis
+                For Each zona In {.GetListaHipotesisZonaA(), .GetListaHipotesisZonaB(), .GetListaHipotesisZonaC(), .GetListaHipotesisZonaU()}
+                    Assert.Equal({Not marcar, Not marcar}, {zona(0).GetCondicion4H.GetActivo, zona(1).GetCondicion4H.GetActivo})
+                Next
+            End With
+        Next
+    End Sub
+
+    <Fact>
     Public Sub CancelarDejaLosParametrosComoEstaban()
         Dim previa = Parametros.GetVelocidadViento
         Dim u = New Usuario().Luego(Of FParametrosDeCalculo)(Sub(f)

@@ -22,8 +22,11 @@ Friend Class Usuario
     End Function
 
     Public Function Ejecutar(mostrar As Func(Of DialogResult)) As DialogResult
-        ' The program saves its settings into the Config folder shipped beside it (here, beside the test host).
+        ' The program saves its settings into the Config folder shipped beside it (here, beside the test host),
+        ' and reads the shipped article-30 parameters from there.
         IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "Config"))
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Config", "Parámetros de cálculo articulo 30.dat"),
+                     IO.Path.Combine(Application.StartupPath, "Config", "Parámetros de cálculo articulo 30.dat"), True)
         Dim cultura = Thread.CurrentThread.CurrentCulture
         Thread.CurrentThread.CurrentCulture = New CultureInfo("es-ES")
         AddHandler reloj.Tick, AddressOf Paso
