@@ -208,8 +208,8 @@ Partial Class FCondicionesClimaFluenciaYCarga_NL
         '
         'BindingSourceClimaDespuesDeCarga
         '
-        Me.BindingSourceClimaDespuesDeCarga.DataMember = "Table"
         Me.BindingSourceClimaDespuesDeCarga.DataSource = Me.DSClimaDespuesDeCarga
+        Me.BindingSourceClimaDespuesDeCarga.DataMember = "Table"
         '
         'DSClimaDespuesDeCarga
         '

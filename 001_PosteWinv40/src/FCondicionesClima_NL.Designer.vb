@@ -207,8 +207,8 @@ Partial Class FCondicionesClima_NL
         '
         'BindingSourceClima
         '
-        Me.BindingSourceClima.DataMember = "Clima"
         Me.BindingSourceClima.DataSource = Me.DSClima
+        Me.BindingSourceClima.DataMember = "Clima"
         '
         'PanelBotones
         '

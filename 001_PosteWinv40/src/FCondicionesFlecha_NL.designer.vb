@@ -193,8 +193,8 @@ Partial Class FCondicionesFlecha_NL
         '
         'BindingSourceFlechas
         '
-        Me.BindingSourceFlechas.DataMember = "Table1"
         Me.BindingSourceFlechas.DataSource = Me.DSFlechas
+        Me.BindingSourceFlechas.DataMember = "Table1"
         '
         'DSFlechas
         '

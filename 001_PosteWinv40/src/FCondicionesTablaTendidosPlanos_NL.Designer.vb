@@ -181,8 +181,8 @@ Partial Class FCondicionesTablaTendidosPlanos_NL
         '
         'BindingSourceTendidosPlanos
         '
-        Me.BindingSourceTendidosPlanos.DataMember = "Table1"
         Me.BindingSourceTendidosPlanos.DataSource = Me.DSTendidosPlanos
+        Me.BindingSourceTendidosPlanos.DataMember = "Table1"
         '
         'DSTendidosPlanos
         '

@@ -109,8 +109,8 @@ Partial Class FCoordenadasTrazadoSIG
         '
         'BSCoordenadas
         '
-        Me.BSCoordenadas.DataMember = "TablaCoordenadas"
         Me.BSCoordenadas.DataSource = Me.DSCoordenadas
+        Me.BSCoordenadas.DataMember = "TablaCoordenadas"
         Me.BSCoordenadas.Sort = ""
         '
         'DSCoordenadas

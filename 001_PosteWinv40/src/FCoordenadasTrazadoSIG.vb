@@ -8,8 +8,6 @@ Public Class FCoordenadasTrazadoSIG
 
         ' This call is required by the designer.
         InitializeComponent()
-        ' Mono pierde el DataMember que el diseñador asigna antes de que exista la tabla
-        BSCoordenadas.DataMember = "TablaCoordenadas"
         Me.SetStyle(ControlStyles.DoubleBuffer Or ControlStyles.AllPaintingInWmPaint, True)
         Me.SetStyle(ControlStyles.UserPaint, True)
         ' Add any initialization after the InitializeComponent() call.

@@ -267,8 +267,8 @@ Partial Class FCriteriosTraccion_NL
         '
         'BindingSourceTraccion
         '
-        Me.BindingSourceTraccion.DataMember = "Traccion"
         Me.BindingSourceTraccion.DataSource = Me.DSTraccion
+        Me.BindingSourceTraccion.DataMember = "Traccion"
         '
         'DSTraccion
         '

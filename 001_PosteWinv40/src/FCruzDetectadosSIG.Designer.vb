@@ -125,8 +125,8 @@ Partial Class FCruzDetectadosSIG
     '
     'BSCruzamientos
     '
-    Me.BSCruzamientos.DataMember = "TablaCruzamientos"
     Me.BSCruzamientos.DataSource = Me.DSCruzamientos
+    Me.BSCruzamientos.DataMember = "TablaCruzamientos"
     Me.BSCruzamientos.Sort = ""
     '
     'DSCruzamientos

@@ -23,8 +23,6 @@ Public Class FCruzDetectadosSIG
 
     ' Llamada necesaria para el diseñador.
     InitializeComponent()
-    ' Mono pierde el DataMember que el diseñador asigna antes de que exista la tabla
-    BSCruzamientos.DataMember = "TablaCruzamientos"
 
     ' Add any initialization after the InitializeComponent() call.
     Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or _

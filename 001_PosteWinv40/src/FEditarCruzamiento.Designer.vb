@@ -707,8 +707,8 @@ Partial Class FEditarCruzamiento
         Me.TablaNodos1.TableName = "TablaNodos1"
         Me.DSBorder1.DataSetName = "DSBorder1"
         Me.DSBorder1.Tables.AddRange(New System.Data.DataTable() {Me.TablaNodos1})
-        Me.BSNodos1.DataMember = "TablaNodos1"
         Me.BSNodos1.DataSource = Me.DSBorder1
+        Me.BSNodos1.DataMember = "TablaNodos1"
         Me.XDataGridViewTextBoxColumn.DataPropertyName = "X"
         Me.XDataGridViewTextBoxColumn.HeaderText = "X"
         Me.XDataGridViewTextBoxColumn.Name = "XDataGridViewTextBoxColumn"
@@ -786,8 +786,8 @@ Partial Class FEditarCruzamiento
         Me.TablaNodos2.TableName = "TablaNodos2"
         Me.DSBorder2.DataSetName = "DSBorder2"
         Me.DSBorder2.Tables.AddRange(New System.Data.DataTable() {Me.TablaNodos2})
-        Me.BSNodos2.DataMember = "TablaNodos2"
         Me.BSNodos2.DataSource = Me.DSBorder2
+        Me.BSNodos2.DataMember = "TablaNodos2"
         Me.XDataGridViewTextBoxColumn2.DataPropertyName = "X"
         Me.XDataGridViewTextBoxColumn2.HeaderText = "X"
         Me.XDataGridViewTextBoxColumn2.Name = "XDataGridViewTextBoxColumn2"

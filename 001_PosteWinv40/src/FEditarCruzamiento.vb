@@ -86,9 +86,6 @@ Partial Public Class FEditarCruzamiento
 
     Public Sub New()
         InitializeComponent()
-        ' Mono drops a DataMember set before its table exists (the tables join the DataSets at EndInit), so it is set again.
-        BSNodos1.DataMember = "TablaNodos1"
-        BSNodos2.DataMember = "TablaNodos2"
         ' Painting happens only in WM_PAINT and into a back buffer, so the dialog does not flicker
         ' when redrawn. UserPaint is set next because AllPaintingInWmPaint has effect only
         ' together with it.

@@ -107,8 +107,8 @@ Partial Class FEditarCruzamientos
         '
         'BSCruzamientos
         '
-        Me.BSCruzamientos.DataMember = "TablaCruzamientos"
         Me.BSCruzamientos.DataSource = Me.DSCruzamientos
+        Me.BSCruzamientos.DataMember = "TablaCruzamientos"
         Me.BSCruzamientos.Sort = ""
         '
         'DSCruzamientos

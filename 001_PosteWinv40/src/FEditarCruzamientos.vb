@@ -20,8 +20,6 @@ Public Class FEditarCruzamientos
 
     Public Sub New()
         InitializeComponent()
-        ' Mono drops a DataMember set before its table exists (the designer's order), so it is set again.
-        Me.BSCruzamientos.DataMember = "TablaCruzamientos"
         Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.DoubleBuffer, True)
         Me.SetStyle(ControlStyles.UserPaint, True)
     End Sub

@@ -196,8 +196,8 @@ Partial Class FEditarPuntosTopograficos
         'BSPuntosTopograficos
         '
         Me.BSPuntosTopograficos.AllowNew = True
-        Me.BSPuntosTopograficos.DataMember = "TablaPuntosTopograficos"
         Me.BSPuntosTopograficos.DataSource = Me.DSPuntosTopograficos
+        Me.BSPuntosTopograficos.DataMember = "TablaPuntosTopograficos"
         '
         'DSPuntosTopograficos
         '

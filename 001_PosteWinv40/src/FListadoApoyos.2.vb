@@ -16,8 +16,6 @@ Partial Public Class FListadoApoyos
 
     Public Sub New()
         InitializeComponent()
-        ' Mono drops a DataMember set before its table exists (the designer's order), so it is set again.
-        Me.TablaApoyosBindingSource.DataMember = "TablaApoyos"
 
         ' inicializar un doble buffer al crear el objeto
         Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.DoubleBuffer, True)

@@ -368,8 +368,8 @@ Partial Class FListadoApoyos
         '
         'TablaApoyosBindingSource
         '
-        Me.TablaApoyosBindingSource.DataMember = "TablaApoyos"
         Me.TablaApoyosBindingSource.DataSource = Me.DSApoyos
+        Me.TablaApoyosBindingSource.DataMember = "TablaApoyos"
         '
         'DSApoyos
         '

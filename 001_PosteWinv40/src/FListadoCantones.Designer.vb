@@ -283,8 +283,8 @@ Partial Class FListadoCantones
         'BSCantones
         '
         Me.BSCantones.AllowNew = False
-        Me.BSCantones.DataMember = "TablaCantones"
         Me.BSCantones.DataSource = Me.DSCantones
+        Me.BSCantones.DataMember = "TablaCantones"
         '
         'DSCantones
         '

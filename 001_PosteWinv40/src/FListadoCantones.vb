@@ -21,8 +21,6 @@ Public Class FListadoCantones
 
         ' Llamada necesaria para el Diseñador de Windows Forms.
         InitializeComponent()
-        ' Mono drops a DataMember set before its table exists (the designer's order), so it is set again.
-        Me.BSCantones.DataMember = "TablaCantones"
 
         ' Double buffering cuts flicker while the maximized form and the grid repaint.
         Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.DoubleBuffer, True)

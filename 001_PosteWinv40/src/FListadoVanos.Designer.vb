@@ -201,8 +201,8 @@ Partial Class FListadoVanos
         'BSVanos
         '
         Me.BSVanos.AllowNew = True
-        Me.BSVanos.DataMember = "TablaVanos"
         Me.BSVanos.DataSource = Me.DSVanos
+        Me.BSVanos.DataMember = "TablaVanos"
         '
         'DSVanos
         '

@@ -51,8 +51,6 @@ Public Class FListadoVanos
 
     Public Sub New()
         InitializeComponent()
-        ' Mono drops a DataMember set before its table exists (the designer's order), so it is set again.
-        Me.BSVanos.DataMember = "TablaVanos"
         ' Double buffering reduces flicker while the grid repaints.
         Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.DoubleBuffer, True)
         Me.SetStyle(ControlStyles.UserPaint, True)

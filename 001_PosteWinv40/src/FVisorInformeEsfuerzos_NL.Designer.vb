@@ -82,8 +82,8 @@ Partial Class FVisorInformeEsfuerzos_NL
         '
         'bindingSource
         '
-        Me.bindingSource.DataMember = "Table1"
         Me.bindingSource.DataSource = Me.dataSet
+        Me.bindingSource.DataMember = "Table1"
         '
         'dataSet
         '

@@ -88,9 +88,6 @@ Public Class FVisorInformeEsfuerzos_NL
 
         'añade esa fila al dataTable.
         Dim dt As Data.DataTable = dataSet.Tables(0)
-        ' Mono's BindingSource drops the DataMember that the designer sets before the table is in
-        ' the data set, so the navigator is pointed at the table here.
-        bindingSource.DataMember = dt.TableName
         ' Rows are cleared first so that showing the form again does not add duplicates.
         dt.Rows.Clear()
 
