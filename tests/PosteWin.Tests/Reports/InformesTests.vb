@@ -27,13 +27,25 @@ Namespace Reports
         ''' The small line of the core's tests, calculated from the main window, with the general
         ''' settings the program's start leaves and a maximum tension condition in zone A.
         ''' </summary>
-        Private Shared Function LineaCalculada() As CGeneral
+        Private Shared Function LineaCalculada(Optional editar As Action(Of CGeneral) = Nothing) As CGeneral
             Dim general As CGeneral = CrearLineaTresApoyos()
             general.SetConfiguracionGeneral(New CConfiguracionGeneral())
+            If editar IsNot Nothing Then editar(general)
             general.GetParametrosDeCalculo().GetCondicionesTraccionMaxima().GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA()(0) = New CCondicionTraccionOFlechasOTendidoOAngDesvCad(-5, 0, 0)
             Invocar(VentanaPrincipal(), "CalcularLinea", False)
             Assert.True(general.GetCalculosRealizados)
             Return general
+        End Function
+
+        ''' <summary>The main window as the program's start shows it: the reports open as its children.</summary>
+        Private Shared Function VentanaPrincipalMostrada() As Form
+            ConfiguracionJuntoAlPrograma()
+            Dim principal As Form = VentanaPrincipal()
+            Assert.Empty(ConCuadro(Nothing, Sub()
+                                                principal.Show()
+                                                Application.DoEvents()
+                                            End Sub))
+            Return principal
         End Function
 
         ''' <summary>The lines of a multi-line report cell.</summary>
@@ -111,6 +123,96 @@ Namespace Reports
                 Next
                 Assert.Equal("Suspensión", Lineas(filas(3)(1))(2))
             End Using
+        End Sub
+
+        <Fact>
+        Public Sub ApoyosEspeciales_MuestraLosCablesYEsfuerzosDelApoyoEspecial()
+            ' The user makes the middle pole special in its editor, as FPlanos opens it on a double click.
+            Dim general As CGeneral = LineaCalculada(
+                Sub(g)
+                    Dim editor As Form = FormularioPrograma("FEditarApoyo")
+                    Assert.Empty(ConCuadro(Sub(f)
+                                               f.Controls.Find("CBFuncion", True)(0).Text = "Especial"
+                                               CType(f.Controls.Find("BAceptar", True)(0), Button).PerformClick()
+                                           End Sub, Sub() Invocar(editor, "ShowDialog", 1)))
+                    Invocar(FormularioPrograma("FPlanos"), "ActualizarApoyosTrasEditarlos", Invocar(editor, "GetListadoApoyosModificados"))
+                End Sub)
+            Dim especial As CApoyo = general.GetListadoApoyos(1)
+            Assert.True(especial.EsApoyoEspecial)
+
+            Dim principal As Form = VentanaPrincipalMostrada()
+            Dim visor As Form = FormularioPrograma("FVisorInformeApoyosEspeciales")
+            Try
+                Invocar(principal, "BGenerarInfApoyosEspeciales_Click", principal, EventArgs.Empty)
+                Dim datos As DataSet = CType(InformeMostrado(visor).DataSource, DataSet)
+
+                ' Each cable point holds the conductor of the span behind (A) and of the span ahead (P).
+                Dim niveles As DataRow() = datos.Tables("DTDatosApoyoEspNiveles").Rows.Cast(Of DataRow)().ToArray()
+                Assert.Equal({"C 1-A", "C 1-P", "C 2-A", "C 2-P", "C 3-A", "C 3-P"}, niveles.Select(Function(r) CStr(r("C3"))))
+                Assert.Equal({100.0, 150.0}, niveles.Take(2).Select(Function(r) CDbl(r("C5"))))
+                ' A first sheet with a row for each cable point (hypotheses 1 to 3 and the first breakage); the
+                ' six breakages add two sheets of a heading row and three cable rows.
+                Dim hipotesis As DataRowCollection = datos.Tables("DTDatosApoyoEspHipotesis").Rows
+                Assert.Equal(3 + 2 * 4, hipotesis.Count)
+                For k As Integer = 0 To 2
+                    Dim punto As CPuntoCable = especial.GetVectorPuntosCable(k)
+                    Dim esperados As IEnumerable(Of String) =
+                        {punto.GetEsfuerzos(0), punto.GetCamposApoyoEspecial.GetEsfuerzosRotura(0)}.SelectMany(
+                            Function(e) {e.GetEsfuerzoVertical, e.GetEsfuerzoLongitudinal, e.GetEsfuerzoTransversal}).Select(Function(v) CStr(Math.Round(v, 0)))
+                    Assert.Equal(esperados, {"C7", "C8", "C9", "C16", "C17", "C18"}.Select(Function(c) CStr(hipotesis(k)(c))))
+                Next
+            Finally
+                visor.Close()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub ImprimirNL_SinImpresoraElVisorDevuelveNadaYLaVentanaQuedaAbierta()
+            IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "www"))
+            CrearLineaTresApoyosNL().SetConfiguracionGeneral(New CConfiguracionGeneral())
+            Invocar(VentanaPrincipal(), "CalcularLineaNL", False)
+            Dim principal As Form = VentanaPrincipalMostrada()
+            Invocar(principal, "BGenerarInfTablaTendidos_Click", principal, EventArgs.Empty)
+            Dim imprimir As Form = FormularioPrograma("FImprimir")
+
+            ' The user puts every report on the list, prints and accepts the print dialog. Under Mono with no
+            ' printer installed printing throws: the viewer catches it and hands back no settings, so the
+            ' print window stays open with its cursor restored.
+            Dim errores As New List(Of String)
+            Dim dialogos As Integer = 0
+            Dim pulsado As Boolean = False
+            Dim quedaAbierta As Boolean = False
+            Using reloj As New Timer With {.Interval = 200}
+                AddHandler reloj.Tick, Sub()
+                                           Dim cuadro As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                           If cuadro Is Nothing OrElse cuadro.DialogResult <> DialogResult.None Then Return
+                                           If TypeOf cuadro.AcceptButton Is Button AndAlso cuadro IsNot imprimir Then
+                                               dialogos += 1
+                                               CType(cuadro.AcceptButton, Button).PerformClick()
+                                           ElseIf cuadro IsNot imprimir Then
+                                               errores.Add(cuadro.Text)
+                                               cuadro.DialogResult = DialogResult.Cancel
+                                           ElseIf Not pulsado Then
+                                               pulsado = True
+                                               cuadro.BeginInvoke(New Action(Sub()
+                                                                                 Try
+                                                                                     Buscar(Of Button)(imprimir, "BInsertarTodosInformes").PerformClick()
+                                                                                     Buscar(Of Button)(imprimir, "BImprimir").PerformClick()
+                                                                                     quedaAbierta = imprimir.DialogResult = DialogResult.None AndAlso imprimir.Cursor = Cursors.Default
+                                                                                 Catch ex As Exception
+                                                                                     errores.Add(ex.ToString())
+                                                                                 End Try
+                                                                                 imprimir.DialogResult = DialogResult.Cancel
+                                                                             End Sub))
+                                           End If
+                                       End Sub
+                reloj.Start()
+                Invocar(principal, "BBarraHImprimir_Click", principal, EventArgs.Empty)
+            End Using
+
+            Assert.Empty(errores)
+            Assert.Equal(1, dialogos)
+            Assert.True(quedaAbierta)
         End Sub
 
         <Fact>
