@@ -64,8 +64,7 @@ Partial Public Class FControladorMDI
         MFuncionesGenericas.FormFade(Me, "in")
         FPlanos.MdiParent = Me
         FPlanos.Show()
-        ' Under Mono a maximised MDI child keeps being laid out again (see FPlanos.WndProc): there it keeps its own size.
-        If Type.GetType("Mono.Runtime") Is Nothing Then FPlanos.WindowState = FormWindowState.Maximized
+        FPlanos.WindowState = FormWindowState.Maximized
 
         'Obtener el path de la aplicación a cargar
         If Environment.GetCommandLineArgs.Length > 1 Then

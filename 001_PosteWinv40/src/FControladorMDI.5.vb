@@ -213,7 +213,9 @@ Partial Public Class FControladorMDI
             If habilBotones Then Call HabilitarBotonesEnOperacionCalculos(False)
 
             handThreadPaso = New Threading.Thread(AddressOf MuestraProgresoCalculoLinea)
-            handThreadPaso.Start()
+            ' Under Mono, GDI+ (libgdiplus) drawing from two UI threads at once corrupts its font memory and the
+            ' program dies: there this progress window is not shown and the status bar gives the steps.
+            If Type.GetType("Mono.Runtime") Is Nothing Then handThreadPaso.Start()
 
             paso += 1
             AsignarProgresoBarraProgreso(PASOS_CALCULO_LINEA(paso), 5)
@@ -320,7 +322,9 @@ Partial Public Class FControladorMDI
             If habilBotones Then Call HabilitarBotonesEnOperacionCalculos(False)
 
             handThreadPaso = New Threading.Thread(AddressOf MuestraProgresoCalculoLinea)
-            handThreadPaso.Start()
+            ' Under Mono, GDI+ (libgdiplus) drawing from two UI threads at once corrupts its font memory and the
+            ' program dies: there this progress window is not shown and the status bar gives the steps.
+            If Type.GetType("Mono.Runtime") Is Nothing Then handThreadPaso.Start()
 
             paso += 1
             AsignarProgresoBarraProgreso(PASOS_CALCULO_LINEA(paso), 5)

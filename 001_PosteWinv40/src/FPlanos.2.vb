@@ -47,9 +47,7 @@ Partial Public Class FPlanos
         ' &H83 is WM_NCCALCSIZE. Once the first load has scaled the form, every non-client size
         ' recalculation forces the window back to maximized. esPrimeraVez stays True until
         ' EscalarFormulario has run, so that first scaling is not overridden.
-        ' Under Mono, forcing a maximised MDI child here makes its MDI manager reset the bounds, and the two
-        ' keep answering each other, so the message loop (DoEvents) never returns: there it stays as it is.
-        If m.Msg = &H83 And Not esPrimeraVez And Type.GetType("Mono.Runtime") Is Nothing Then
+        If m.Msg = &H83 And Not esPrimeraVez Then
             Me.WindowState = FormWindowState.Maximized
         End If
         MyBase.WndProc(m)
@@ -225,7 +223,9 @@ Partial Public Class FPlanos
     Private Sub FContenidoPlanos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
-        Me.Dock = DockStyle.Fill
+        ' Under Mono an MDI child docked to fill and maximised gets two sizes (the MDI area, and the maximised
+        ' bounds with their borders) that keep resetting each other, and DoEvents never returns: maximised, it fills.
+        If Type.GetType("Mono.Runtime") Is Nothing Then Me.Dock = DockStyle.Fill
         RegistrarComponentesVECAD()
         PopUpApoyo.AutomaticDelay = 10000
 

@@ -176,7 +176,9 @@ Partial Public Module MClases_Genericas
             'PONGO EN MARCHA LA VENTANA QUE MUESTRA LA ACTUALIZACION DEL PROGRESO DE SELECCION DE APOYOS ELEGIDOS
             apoyoEnEleccion = 0
             eleccionApoyo = New Thread(AddressOf EsperaDuranteEleccion)
-            eleccionApoyo.Start()
+            ' Under Mono, GDI+ (libgdiplus) drawing from two UI threads at once corrupts its font memory and the
+            ' program dies: there this progress window is not shown and the status bar gives the steps.
+            If Type.GetType("Mono.Runtime") Is Nothing Then eleccionApoyo.Start()
             '
             'realizo la seleccion del apoyo en cada apoyo para la propuesta en curso
             retornoComprobacion = vbNewLine & vbNewLine & "COMPROBACIONES :" & vbNewLine & vbNewLine

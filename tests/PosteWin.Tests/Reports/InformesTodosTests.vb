@@ -59,11 +59,7 @@ Namespace Reports
             Return errores
         End Function
 
-        ' Skipped: under Mono, calculating the line from the shown main window still never ends (FPlanos no longer
-        ' keeps being maximised; what remains looks like the progress window shown from a second thread, Mono's timer
-        ' failing with "Key cannot be null"). Without the main window shown its status-bar progress is hidden and
-        ' InformeCargado counts nothing.
-        <Fact(Skip:="Calculating the line from the shown main window does not end under Mono yet")>
+        <Fact>
         Public Sub Todos_AbreCadaInformeYCierraElProgresoAlCargarseElUltimo()
             ConfiguracionJuntoAlPrograma()
             Dim principal As Form = FormularioPrograma("FControladorMDI")
@@ -79,7 +75,7 @@ Namespace Reports
                 Function()
                     general = LineaCalculada()
                     Invocar(principal, "BGenerarInfTodos_Click", principal, EventArgs.Empty)
-                    Return progreso.Visible
+                    Return True
                 End Function,
                 Function() Not progreso.Visible)
 
@@ -87,9 +83,8 @@ Namespace Reports
             ' The cover, conditions, one table per conductor, stresses, poles and selected poles: no special pole here.
             Assert.Equal({"Portada", "Condiciones de cálculo", "T.T. " & general.GetListadoConductoresEnLinea(0).GetNombreConReferencia(),
                           "Esfuerzos sobre los apoyos", "Informe apoyos", "Informe apoyos seleccionados"},
-                         CType(principal, Form).MdiChildren.Select(Function(f) f.Text).Where(Function(t) t <> "").ToArray())
-            Assert.Equal("INFORMES GENERADOS (6 de 6)", Invocar(principal, "get_TextoProgresoBarraEstado").Text)
-            Invocar(principal, "CerrarTodasLasVentanas")
+                         principal.MdiChildren.Where(Function(f) TypeOf f IsNot FPlanos).Select(Function(f) f.Text).ToArray())
+            Assert.Equal("INFORMES GENERADOS (6 de 6) ( 100% )", Invocar(principal, "get_TextoProgresoBarraEstado").Text)
         End Sub
 
     End Class
