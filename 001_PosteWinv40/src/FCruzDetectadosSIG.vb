@@ -352,7 +352,7 @@ Public Class FCruzDetectadosSIG
         End If
 
         '08. Actualizamos la anchura en trazado.La forma de calcularla está fijada en el ejemplo de bordillo... tramo cortado
-        cruz.SetAnchuraCruzEnTrazado(distPuntoOrigenCruz2 - distPuntoOrigenCruz1)
+        cruz.SetAnchuraCruzEnTrazado(Math.Abs(distPuntoOrigenCruz2 - distPuntoOrigenCruz1))
 
         'actualizamos el estado de la anchura de los cruzamientos
         ComprobarAnchuraCruzamientos()

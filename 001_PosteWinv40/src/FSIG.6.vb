@@ -466,6 +466,9 @@ Partial Public Class FSIG
                     cambioGrids = 1
                     Do While (valorPerfil = -999 AndAlso cambioGrids < cTramos.GetGrids().Count)
                         grid = cTramos.GetGrids()(cambioGrids)
+                        Dim columnaOtro, filaOtro As Integer
+                        grid.ProjToCell(puntoPlantaAcomprobar.GetX, puntoPlantaAcomprobar.GetY, columnaOtro, filaOtro)
+                        valorPerfil = grid.Value(columnaOtro, filaOtro)
                         cambioGrids = cambioGrids + 1
                     Loop
                     puntoPlantaAcomprobar.SetZ(valorPerfil)

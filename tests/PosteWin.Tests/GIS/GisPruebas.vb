@@ -76,6 +76,18 @@ Friend Module GisPruebas
         Return CInt(Llamar(sig, "CargarCapa", ruta, Nothing, ETipoAperturaVentanaColorGridSIG.NoAbrir))
     End Function
 
+    ''' <summary>Dibuja el trazado con el ratón como el usuario: botón de insertar nodos, un clic en cada vértice y el botón derecho para acabar.</summary>
+    Friend Sub TrazarConElRaton(sig As FSIG, ParamArray xy() As Double)
+        Dim map As AxMapWinGIS.AxMap = Campo(sig, "_map")
+        Llamar(sig, "BInsertarNodoTrazado_Click", sig, EventArgs.Empty)
+        Dim x, y As Double
+        For i As Integer = 0 To xy.Length - 1 Step 2
+            map.ProjToPixel(xy(i), xy(i + 1), x, y)
+            Llamar(map, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, CInt(x), CInt(y), 0))
+        Next
+        Llamar(map, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, CInt(x), CInt(y), 0))
+    End Sub
+
     Friend Sub Trazar(sig As FSIG, ParamArray xy() As Double)
         Dim puntos As New List(Of CPunto)
         For i As Integer = 0 To xy.Length - 1 Step 2

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Windows.Forms
 Imports PosteWin_v4._0.MClases_Genericas
 Imports MapWinGIS.ShpfileType
 Imports Xunit
@@ -33,18 +34,23 @@ Public Class SIGReglasTests
         Assert.False(CBool(Llamar(sig, "ComprobarCotasValidas")))
     End Sub
 
-    ''' <summary>Cruza con el trazado un recinto de 40 m de ancho, tomado como cruzamiento del tipo dado.</summary>
-    Private Function CruzarRecinto(numero As Integer, tipo As Integer) As Object
+    ''' <summary>Cruza con el trazado la capa dada, tomada como cruzamiento del tipo dado.</summary>
+    Private Function CruzarCapa(numero As Integer, tipo As Integer, capa As String) As FSIG
         AbrirPlanos()
         Dim sig As FSIG = NuevoSIG()
         CargarCapa(sig, CrearGrid("mdt" & numero))
-        CargarCapa(sig, CrearShapefile("recinto" & numero, SHP_POLYGON, 1200, 2200, 1240, 2200, 1240, 2300, 1200, 2300, 1200, 2200))
+        CargarCapa(sig, capa)
         sig.GetShapesFilesTmp({FUNCION_SHAPEFILE.USUARIO})(0).tipoCruzamiento = tipo
         Trazar(sig, 1105, 2255, 1305, 2255)
         Llamar(sig, "ObtenerCoordenadasPerfil")
         Llamar(sig, "ComprobarCotasValidas")
         Llamar(sig, "CrearCruzamientos")
-        Return sig.GetListaCruzamiemtos().Single()
+        Return sig
+    End Function
+
+    ''' <summary>Cruza con el trazado un recinto de 40 m de ancho, tomado como cruzamiento del tipo dado.</summary>
+    Private Function CruzarRecinto(numero As Integer, tipo As Integer) As Object
+        Return CruzarCapa(numero, tipo, CrearShapefile("recinto" & numero, SHP_POLYGON, 1200, 2200, 1240, 2200, 1240, 2300, 1200, 2300, 1200, 2200)).GetListaCruzamiemtos().Single()
     End Function
 
     <Fact>
@@ -58,6 +64,41 @@ Public Class SIGReglasTests
     Public Sub PoligonoCruzadoComoLineaElectricaTomaUnSoloBorde()
         Dim cruce As CLineaElectrica = CruzarRecinto(15, 0)
         Assert.Equal(5, CType(cruce.GetEntidadBorder1(), CPolilinea).GetListaPuntos().Count)
+    End Sub
+
+    <Fact>
+    Public Sub AnchuraEditadaDeUnaCarreteraDibujadaHaciaElOrigenEsPositiva()
+        Dim sig As FSIG = CruzarCapa(16, 2, CrearShapefile("via16", SHP_POLYLINE, 1200, 2400, 1200, 2100))
+        Formulario("FCruzDetectadosSIG").Dispose()
+        Dim detectados As FCruzDetectadosSIG = Formulario("FCruzDetectadosSIG")
+        AlMostrar(detectados, Sub()
+                                  Dim tabla As DataGridView = Campo(detectados, "_DGVCruzamientos")
+                                  tabla.CurrentCell = tabla.Rows(0).Cells(3)
+                                  tabla.BeginEdit(True)
+                                  tabla.EditingControl.Text = "30"
+                                  Llamar(detectados, "CellDGV_KeyUp", tabla, EventArgs.Empty)
+                                  Llamar(detectados, "BAceptar_Click", detectados, EventArgs.Empty)
+                              End Sub)
+        detectados.ShowDialog(Campo(sig, "listaCruzamientos"), Campo(sig, "listaDatosCruzamientosSIG"), sig.GetListaPuntosPlanta())
+        Dim cruce As Object = detectados.GetListaCuzamientos().Single()
+        Assert.Equal(80, cruce.GetDistanciaPuntoOrigen(), 6)
+        Assert.Equal(30, cruce.GetAnchuraCruzEnTrazado(), 6)
+    End Sub
+
+    ''' <summary>Un grid de 5 m sobre el de 10 m, sin datos entre x = 1150 y x = 1200: ahí la cota es la del grid de 10 m.</summary>
+    <Fact>
+    Public Sub CotaSinDatoEnElGridMasFinoSeTomaDelOtroGrid()
+        AbrirPlanos()
+        Dim sig As FSIG = NuevoSIG()
+        CargarCapa(sig, CrearGrid("mdt17"))
+        Dim fino As String = Path.Combine(Directorio, "fino17.asc")
+        Dim fila As String = String.Join(" ", Enumerable.Range(0, 40).Select(Function(c) If(c >= 10 AndAlso c < 20, "-9999", "500")))
+        File.WriteAllLines(fino, {"ncols 40", "nrows 20", "xllcorner 1100", "yllcorner 2200", "cellsize 5", "NODATA_value -9999"}.Concat(Enumerable.Repeat(fila, 20)))
+        CargarCapa(sig, fino)
+        Trazar(sig, 1105, 2255, 1305, 2255)
+        Llamar(sig, "ObtenerCoordenadasPerfil")
+        Dim punto As CPuntoTopografico = sig.GetListaPuntosPerfil().First(Function(p) p.GetCoordenadas.GetX = 1175)
+        Assert.Equal(117, punto.GetCoordenadas.GetZ, 6)
     End Sub
 
     <Fact>

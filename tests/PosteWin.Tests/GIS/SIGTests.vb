@@ -11,20 +11,35 @@ Namespace GIS
 Public Class SIGTests
 
     <Fact>
-    Public Sub CapasDeArchivosZoomYCoordenadasDelCursor()
+    Public Sub CapasDeArchivosZoomPanYCoordenadasDelCursor()
         Dim sig As FSIG = NuevoSIG()
         Assert.True(CargarCapa(sig, CrearGrid("mdt1")) >= 0)
         Assert.True(CargarCapa(sig, CrearShapefile("via1", SHP_POLYLINE, 1100, 2050, 1100, 2450)) >= 0)
+        Dim foto As String = Path.Combine(Directorio, "foto1.png")
+        Using imagen As New System.Drawing.Bitmap(20, 20)
+            imagen.Save(foto, System.Drawing.Imaging.ImageFormat.Png)
+        End Using
+        File.WriteAllLines(Path.ChangeExtension(foto, "pgw"), {"5", "0", "0", "-5", "1102.5", "2497.5"})
+        Assert.True(CargarCapa(sig, foto) >= 0)
         Assert.Equal(1, sig.GetListadoGrids().Count)
+        Assert.Equal(1102.5, sig.GetImages().Single().XllCenter, 6)
         Dim map As AxMapWinGIS.AxMap = Campo(sig, "_map")
         Dim ext As MapWinGIS.Extents = map.Extents
         Assert.Equal(1000, ext.xMin, 6) : Assert.Equal(2500, ext.yMax, 6)
 
         Llamar(sig, "BZoomIn_Click", sig, EventArgs.Empty)
         Llamar(map, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, map.Width \ 2, map.Height \ 2, 0))
-        Assert.Equal(250, CType(map.Extents, MapWinGIS.Extents).xMax - CType(map.Extents, MapWinGIS.Extents).xMin, 6)
+        ext = map.Extents
+        Assert.Equal(250, ext.xMax - ext.xMin, 6)
 
-        Dim x, y As Double
+        Dim x, y, x0 As Double
+        Llamar(sig, "BPan_Click", sig, EventArgs.Empty)
+        Llamar(map, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 100, 100, 0))
+        Llamar(map, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 150, 100, 0))
+        map.PixelToProj(150, 100, x, y)
+        map.PixelToProj(100, 100, x0, y)
+        Assert.Equal(ext.xMin - (x - x0), CType(map.Extents, MapWinGIS.Extents).xMin, 6)
+
         map.PixelToProj(10, 10, x, y)
         Llamar(sig, "Map_MouseMoveEvent", map, New AxMapWinGIS._DMapEvents_MouseMoveEvent(0, 0, 10, 10))
         Dim cota As Integer = 100 + CInt(Math.Floor((x - 1000) / 10))
@@ -32,33 +47,42 @@ Public Class SIGTests
     End Sub
 
     <Fact>
-    Public Sub TrazadoTomaLasCotasDelGrid()
+    Public Sub TrazadoDibujadoConElRatonTomaLasCotasDelGrid()
         AbrirPlanos()
         Dim sig As FSIG = NuevoSIG()
         CargarCapa(sig, CrearGrid("mdt2"))
-        Trazar(sig, 1105, 2255, 1305, 2255)
+        TrazarConElRaton(sig, 1105, 2255, 1305, 2255)
+        Dim planta As List(Of CPunto) = sig.GetListaPuntosPlanta()
+        Assert.Equal(2, planta.Count)
         Llamar(sig, "ObtenerCoordenadasPerfil")
         Dim perfil As List(Of CPuntoTopografico) = sig.GetListaPuntosPerfil()
         Assert.True(perfil.Count > 10)
         For Each punto As CPuntoTopografico In perfil.Take(perfil.Count - 1)
             Assert.Equal(100 + Math.Floor((punto.GetCoordenadas.GetX - 1000) / 10), punto.GetCoordenadas.GetZ, 6)
         Next
-        Assert.Equal(1305, perfil.Last.GetCoordenadas.GetX, 6)
+        Assert.Equal(planta(1).GetX, perfil.Last.GetCoordenadas.GetX, 6)
     End Sub
 
     <Fact>
     Public Sub ShapefileCreadoEnElSIGSeLeeDeNuevo()
+        MConfiguracionEjecutable.General = New CGeneral()
         Dim sig As FSIG = NuevoSIG()
         CargarCapa(sig, CrearGrid("mdt3"))
-        Dim ruta As String = Path.Combine(Directorio, "creado3.shp")
-        Dim shp As New MapWinGIS.Shapefile
-        Assert.True(shp.CreateNewWithShapeID(ruta, SHP_POLYLINE))
-        Dim id As Integer = CInt(Llamar(sig, "InsertarCapa", shp, Nothing, Nothing, True, Nothing))
-        CType(Campo(sig, "_leyenda"), LegendControl.Legend).SelectedLayer = id
+        Dim nombre As String = "creado3_" & Process.GetCurrentProcess().Id
+        Formulario("FCrearShapeFileSIG").Dispose()
+        Dim dialogo As Form = Formulario("FCrearShapeFileSIG")
+        AlMostrar(dialogo, Sub()
+                               CType(Campo(dialogo, "_TBNombre"), TextBox).Text = nombre
+                               CType(Campo(dialogo, "_BAceptar"), Button).PerformClick()
+                           End Sub)
+        Llamar(sig, "BCrearShapeFile_Click", sig, EventArgs.Empty)
         Llamar(sig, "BCrearShape_Click", sig, EventArgs.Empty)
         Llamar(sig, "InsertarCoordenadaUTMManual", 1105.0, 2105.0)
         Llamar(sig, "InsertarCoordenadaUTMManual", 1305.0, 2305.0)
         Llamar(sig, "CrearShape")
+        Dim shp As MapWinGIS.Shapefile = sig.GetShapesFilesTmp({FUNCION_SHAPEFILE.USUARIO}).Single().shapeFile
+        Dim ruta As String = Path.Combine(Directorio, "creado3.shp")
+        Assert.Equal(Path.Combine(Path.GetTempPath(), nombre & ".shp"), shp.Filename)
         Assert.True(shp.SaveAs(ruta))
 
         Dim leido As New MapWinGIS.Shapefile
@@ -68,24 +92,30 @@ Public Class SIGTests
         Assert.Equal(2305, leido.Shape(0).Point(1).y, 6)
     End Sub
 
-    <Fact>
-    Public Sub CruzamientoConUnaCapaPasaAlProyecto()
+    ''' <summary>Una línea tomada como línea eléctrica y un recinto de 40 m de ancho tomado como carretera.</summary>
+    <Theory>
+    <InlineData(False, "RBLineasElectricas", 0)>
+    <InlineData(True, "RBCarreteras", 2)>
+    Public Sub CruzamientoConUnaCapaPasaAlProyecto(poligono As Boolean, opcion As String, tipo As Integer)
         MConfiguracionEjecutable.General = New CGeneral()
         MConfiguracionEjecutable.General.SetParametrosDeCalculo(New CParametrosDeCalculo())
         AbrirPlanos()
         Formulario("FSIG").Dispose()
+        Formulario("FShapeFileCruzamientosSIG").Dispose()
+        Formulario("FCruzDetectadosSIG").Dispose()
+        Dim capa As String = If(poligono, CrearShapefile("recinto4", SHP_POLYGON, 1200, 2200, 1240, 2200, 1240, 2300, 1200, 2300, 1200, 2200), CrearShapefile("linea4", SHP_POLYLINE, 1200, 2100, 1200, 2400))
         Dim sig As FSIG = Formulario("FSIG")
         Dim capas As Form = Formulario("FShapeFileCruzamientosSIG")
         AlMostrar(sig, Sub()
                            sig.ResetearTodasLasCapas()
-                           CargarCapa(sig, CrearGrid("mdt4"))
-                           CargarCapa(sig, CrearShapefile("linea4", SHP_POLYLINE, 1200, 2100, 1200, 2400))
+                           CargarCapa(sig, CrearGrid("mdt4" & tipo))
+                           CargarCapa(sig, capa)
                            Trazar(sig, 1105, 2255, 1305, 2255)
                            Llamar(sig, "BCruzamientos_Click", sig, EventArgs.Empty)
                            Llamar(sig, "BAceptar_Click", sig, EventArgs.Empty)
                        End Sub)
         AlMostrar(capas, Sub()
-                             CType(Campo(capas, "_RBLineasElectricas"), RadioButton).Checked = True
+                             CType(Campo(capas, "_" & opcion), RadioButton).Checked = True
                              CType(Campo(capas, "_LBShapesFilesDisponibles"), ListBox).SelectedIndex = 0
                              Llamar(capas, "BInsertarShapeFile_Click", capas, EventArgs.Empty)
                              CType(Campo(capas, "_BContinuar"), Button).PerformClick()
@@ -97,22 +127,36 @@ Public Class SIGTests
 
         Dim cruces As List(Of CCruzMadre) = MConfiguracionEjecutable.General.GetListadoCruzamientos()
         Assert.Single(cruces)
-        Assert.Equal(0, cruces(0).GetTipoCruzamiento())
+        Assert.Equal(tipo, cruces(0).GetTipoCruzamiento())
         Assert.Equal(95, cruces(0).GetDistanciaPuntoOrigen(), 6)
+        If poligono Then Assert.Equal(40, CObj(cruces(0)).GetAnchuraCruzEnTrazado(), 6)
     End Sub
 
     <Fact>
-    Public Sub Visor3DConstruyeElTinDelGrid()
+    Public Sub Visor3DDesdeSusOpcionesConstruyeElTinDelGrid()
         Dim sig As FSIG = NuevoSIG()
         CargarCapa(sig, CrearGrid("mdt5"))
-        Dim visor As New F3DVisorSIG
-        visor.opcionesConfiguracion = New TinOpcionesConfiguracion With {.grids = sig.GetListadoGrids().ToArray(), .numTriangulos = 800, .desviacion = 1, .modoAngulo = True, .angulo = 20, .mallaRejiillaInicial = 10}
-        visor.Show()
-        Application.DoEvents()
-        Dim tin As MapWinGIS.Tin = CType(Campo(visor, "_tinVisor"), AxTKTINVUCLib.Axtktinvuc).Tin
-        visor.Close()
+        Trazar(sig, 1105, 2255, 1305, 2255)
+        Formulario("FTinOpcionesConfiguracionSIG").Dispose()
+        Dim opciones As Form = Formulario("FTinOpcionesConfiguracionSIG")
+        AlMostrar(opciones, Sub() opciones.BeginInvoke(New Action(AddressOf CType(Campo(opciones, "_BGenerar"), Button).PerformClick)))
+        Dim tin As MapWinGIS.Tin = Nothing
+        Using reloj As New Timer With {.Interval = 50}
+            AddHandler reloj.Tick, Sub()
+                                       For Each abierto As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                           If TypeOf abierto Is F3DVisorSIG AndAlso abierto.Visible Then
+                                               tin = CType(Campo(abierto, "_tinVisor"), AxTKTINVUCLib.Axtktinvuc).Tin
+                                               abierto.Close()
+                                           ElseIf abierto.GetType().Name = "MessageBoxForm" Then
+                                               abierto.DialogResult = DialogResult.OK
+                                           End If
+                                       Next
+                                   End Sub
+            reloj.Start()
+            Llamar(sig, "B3D_Click", sig, EventArgs.Empty)
+        End Using
         Assert.NotNull(tin)
-        Assert.InRange(tin.NumTriangles, 100, 800)
+        Assert.InRange(tin.NumTriangles, 100, 2 * 50 * 50)
     End Sub
 
     <Fact>
