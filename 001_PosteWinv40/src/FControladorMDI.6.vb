@@ -118,7 +118,7 @@ Partial Public Class FControladorMDI
         ' not disturb the enumeration.
         For Each child As Form In Me.MdiChildren
             For Each conflin As Object In MConfiguracionEjecutable.General.GetListadoConductoresEnLinea()
-                If (child.Text.Equals("T.T. " & conflin.GetNombre())) Then
+                If (child.Text.Equals("T.T. " & conflin.GetNombreConReferencia())) Then
                     child.WindowState = FormWindowState.Minimized
                     child.Close()
                 End If

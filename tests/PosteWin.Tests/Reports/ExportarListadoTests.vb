@@ -87,4 +87,60 @@ Namespace Reports
 
     End Class
 
+    Partial Public Class InformesTests
+
+        <Fact>
+        Public Sub ExportarListadoCantones_EscribeEnElLibroLasCeldasDelListado()
+            LineaCalculada()
+            Dim listado As Form = FormularioPrograma("FListadoCantones")
+            Dim dgv As DataGridView = Buscar(Of DataGridView)(listado, "DGVCantones")
+            Dim celdas As New List(Of String())
+            Dim ruta As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xlsx")
+            Dim exportado As Boolean = False
+            ' The user presses Exportar, writes the file's name in the save dialog, doesn't open the file and
+            ' closes the listing.
+            Using reloj As New Timer With {.Interval = 200}
+                AddHandler reloj.Tick, Sub()
+                                           Dim cuadro As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                           If cuadro Is Nothing OrElse cuadro.DialogResult <> DialogResult.None Then Return
+                                           If cuadro Is listado AndAlso Not exportado Then
+                                               exportado = True
+                                               celdas.AddRange(dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(f) f.Cells.Cast(Of DataGridViewCell)().Select(
+                                                   Function(c) If(TypeOf c Is DataGridViewCheckBoxCell, If(CBool(c.Value), "Sí", "No"), Convert.ToString(c.Value))).ToArray()))
+                                               cuadro.BeginInvoke(New Action(Sub() Buscar(Of Button)(listado, "BExportar").PerformClick()))
+                                           ElseIf cuadro Is listado Then
+                                               listado.DialogResult = DialogResult.Cancel
+                                           ElseIf cuadro.Controls.OfType(Of ComboBox)().Any() Then
+                                               cuadro.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = ruta
+                                               CType(cuadro.AcceptButton, Button).PerformClick()
+                                           Else
+                                               cuadro.DialogResult = DialogResult.No
+                                           End If
+                                       End Sub
+                reloj.Start()
+                Invocar(VentanaPrincipal(), "BListadoCantones_Click", Nothing, EventArgs.Empty)
+            End Using
+
+            Try
+                Using libro As New ExcelPackage(New FileInfo(ruta))
+                    Dim hoja As ExcelWorksheet = libro.Workbook.Worksheets(1)
+                    ' The zone's heading names the conductor whose tensions the listing shows.
+                    Assert.StartsWith(dgv.Columns(3).HeaderText & " (LA-56", CStr(hoja.Cells(1, 4).Value))
+                    ' A row for each of the listing's rows, under the headings, with its cells (check boxes as Sí/No).
+                    Assert.NotEmpty(celdas)
+                    Assert.Equal(celdas.Count + 1, hoja.Dimension.End.Row)
+                    For f As Integer = 0 To celdas.Count - 1
+                        Assert.Equal(celdas(f), Enumerable.Range(1, celdas(f).Length).Select(Function(c) Convert.ToString(hoja.Cells(f + 2, c).Value)))
+                    Next
+                    ' The section's length and the conductor's tension under the limiting condition.
+                    Assert.Equal(250.0, hoja.Cells(2, 3).Value)
+                    Assert.Equal(TENSE_TENDIDO, hoja.Cells(2, 7).Value)
+                End Using
+            Finally
+                File.Delete(ruta)
+            End Try
+        End Sub
+
+    End Class
+
 End Namespace

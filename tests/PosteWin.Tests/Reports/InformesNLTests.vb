@@ -11,12 +11,13 @@ Namespace Reports
     ''' </summary>
     Public Class InformesNLTests
 
-        Private Shared Function LineaNLCalculada() As CGeneralNL
+        Private Shared Function LineaNLCalculada(Optional editar As Action(Of CParametrosDeCalculoNL) = Nothing) As CGeneralNL
             Globalization.CultureInfo.CurrentCulture = Globalization.CultureInfo.InvariantCulture
             ' The viewers write their pages into the "www" folder beside the running program (here the test host).
             IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "www"))
             Dim general As CGeneralNL = CrearLineaTresApoyosNL()
             general.SetConfiguracionGeneral(New CConfiguracionGeneral())
+            If editar IsNot Nothing Then editar(general.GetParametrosDeCalculo())
             Invocar(VentanaPrincipal(), "CalcularLineaNL", False)
             Assert.True(general.GetCalculosRealizados)
             Return general
@@ -93,11 +94,27 @@ Namespace Reports
 
         <Fact>
         Public Sub EsfuerzosNL_MuestraUnApoyoPorPaginaYPasaAlSiguiente()
-            LineaNLCalculada()
+            ' A load criterion on the structures with the EDS climate, unfactored, for the line's support type.
+            Dim general As CGeneralNL = LineaNLCalculada(
+                Sub(p)
+                    Dim carga As New CCargaEstructuraNL()
+                    carga.SetDescripcion("Tendido")
+                    carga.SetCondicionClima(p.GetCondicionesClimasNL.GetListadoClimas()(0)(0))
+                    carga.SetFactorCargaFuerzasVerticales(1) : carga.SetFactorCargaFuerzasSegunViento(1)
+                    carga.SetFactorCargaLongitudinalSegunTension(1) : carga.SetFactorCargaTransversalSegunTension(1)
+                    carga.GetListadoTiposTorreAplicados().Add(p.GetTiposYFuncionesApoyosNL()(0))
+                    p.GetCargasSobreEstructurasNL()(0).Add(carga)
+                End Sub)
 
             Using visor As New FVisorInformeEsfuerzos_NL()
                 visor.Show(5)
-                Assert.Contains("Apoyo 1" & vbCrLf & "( Tipo 1 - 15 m. u. )", PaginaMostrada(visor))
+                Dim pagina As String = PaginaMostrada(visor)
+                Assert.Contains("Apoyo 1" & vbCrLf & "( Tipo 1 - 15 m. u. )", pagina)
+                ' The hypothesis' vertical, transversal and longitudinal loads on each of the three cable points:
+                ' the end pole takes the cable's tension.
+                Dim v As Double = Math.Round(general.GetListadoApoyos(0).GetVectorPuntosCable(0).GetEsfuerzosNL("Zona 1")(0).GetEsfuerzoVertical)
+                Assert.True(v > 0)
+                Assert.Matches("Tendido\tV\s+T\s+L(\t" & v & "\s+0\s+" & TENSE_TENDIDO & "){3}\t", pagina)
 
                 CType(visor.Controls.Find("navigator", True)(0), BindingNavigator).BindingSource.MoveNext()
                 Assert.Contains("Apoyo 2", PaginaMostrada(visor))

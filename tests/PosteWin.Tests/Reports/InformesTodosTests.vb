@@ -87,6 +87,30 @@ Namespace Reports
             Assert.Equal("INFORMES GENERADOS (6 de 6) ( 100% )", Invocar(principal, "get_TextoProgresoBarraEstado").Text)
         End Sub
 
+        <Fact>
+        Public Sub TablaTendidos_OtraVezCierraLaTablaAnteriorDelConductor()
+            ConfiguracionJuntoAlPrograma()
+            Dim principal As Form = FormularioPrograma("FControladorMDI")
+            Dim tablas As Integer = 0
+
+            Dim errores As List(Of String) = EjecutarPasos(
+                Function()
+                    principal.Show()
+                    Return True
+                End Function,
+                Function()
+                    LineaCalculada()
+                    Invocar(principal, "BGenerarInfTablaTendidos_Click", principal, EventArgs.Empty)
+                    Invocar(principal, "BGenerarInfTablaTendidos_Click", principal, EventArgs.Empty)
+                    tablas = principal.MdiChildren.Count(Function(f) TypeOf f Is FVisorInformeFlechasYTensiones)
+                    Return True
+                End Function)
+
+            Assert.Empty(errores)
+            ' The second click closes the table of the first: one table for the line's one conductor.
+            Assert.Equal(1, tablas)
+        End Sub
+
     End Class
 
 End Namespace
