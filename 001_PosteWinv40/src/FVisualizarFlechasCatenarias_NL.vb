@@ -108,7 +108,9 @@ Public Class FVisualizarFlechasCatenarias_NL
         Dim tb As TabPage = Nothing
         Dim zona As MClases_Genericas_NL.CZonaNL = Nothing
         ' This also removes the designer's sample tab. Its controls remain and are placed on the
-        ' selected tab by ActualizarTabPage.
+        ' selected tab by ActualizarTabPage. Under Mono clearing and adding tabs changes the selected
+        ' tab: the change handler would save the controls' unloaded state over zone 0, so it waits.
+        RemoveHandler TCControlZonas.SelectedIndexChanged, AddressOf TCControlZonas_SelectedIndexChanged
         TCControlZonas.TabPages.Clear()
 
         If Not (parametrosDeCalculoNL.GetZonasNL.Count() > 0) Then
@@ -127,6 +129,7 @@ Public Class FVisualizarFlechasCatenarias_NL
             TCControlZonas.SelectedIndex = 0
             BAceptar.Enabled = True
         End If
+        AddHandler TCControlZonas.SelectedIndexChanged, AddressOf TCControlZonas_SelectedIndexChanged
         ActualizarTabPage()
 
         ' Handlers are attached only after the first ActualizarTabPage, so setting Checked there

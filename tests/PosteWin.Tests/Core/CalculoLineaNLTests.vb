@@ -10,7 +10,7 @@ Public Class CalculoLineaNLTests
     Public Sub CalcularLineaNLDaLaCatenariaDelCriterioDeTraccion()
         Dim general As CGeneralNL = CrearLineaTresApoyosNL()
         Dim ventana As Form = VentanaPrincipal()
-        Invocar(ventana, "CalcularLineaNL", False)
+        Invocar(ventana, "BCalcularLineaNL_Click", ventana, EventArgs.Empty)
 
         Assert.True(general.GetCalculosRealizados)
         ' Con el clima EDS el cable está a la tensión de su criterio: K = T / p (T en kg).

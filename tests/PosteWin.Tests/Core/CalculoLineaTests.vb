@@ -9,7 +9,7 @@ Public Class CalculoLineaTests
     Public Sub CalcularLineaDaLaCatenariaDeLaTensionDeTendido()
         Dim general As CGeneral = CrearLineaTresApoyos()
         Dim ventana As Form = VentanaPrincipal()
-        Invocar(ventana, "CalcularLinea", False)
+        Invocar(ventana, "BCalcularLinea_Click", ventana, EventArgs.Empty)
 
         ' La ventana de progreso ha llegado al último paso y el cálculo queda hecho.
         Assert.Equal(13, CInt(ventana.GetType().GetField("paso", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(ventana)))

@@ -73,11 +73,12 @@ Friend Module CorePruebas
         Using reloj As New Timer With {.Interval = 100}
             AddHandler reloj.Tick, Sub()
                                        Dim cuadro As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                                       If cuadro Is Nothing OrElse cuadro.DialogResult <> DialogResult.None Then Return
+                                       If cuadro Is Nothing Then Return
+                                       ' Mono keeps the DialogResult of a dialog's last showing until it is set again.
                                        If Not atendido Then
                                            atendido = True
                                            cuadro.BeginInvoke(New Action(Sub() alAbrir(cuadro)))
-                                       Else
+                                       ElseIf cuadro.DialogResult = DialogResult.None Then
                                            otros.Add(cuadro.GetType().Name & ": " & cuadro.Text)
                                            cuadro.DialogResult = DialogResult.Cancel
                                        End If

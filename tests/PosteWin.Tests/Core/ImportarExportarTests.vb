@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports PosteWin_v4._0.MClases_Genericas
 Imports Xunit
 
-''' <summary>Importar y exportar parámetros de cálculo, conductores y aisladores; guardar como; abrir el proyecto dado al arrancar.</summary>
+''' <summary>Importar y exportar (menú Configuración) parámetros de cálculo, conductores y aisladores; guardar como; abrir el proyecto dado al arrancar.</summary>
 Public Class ImportarExportarTests
 
     <Fact>
@@ -13,10 +13,10 @@ Public Class ImportarExportarTests
         Dim general As CGeneral = NuevoGeneral()
         general.GetParametrosDeCalculo.SetVelocidadViento(140)
         Dim fichero As String = Path.Combine(DirectorioCore, "Parametros", "viento140.aipdc")
-        Assert.Empty(ConCuadroDeFichero(fichero, Sub() InvocarModulo("MRestaurarGuardarConfiguraciones", "ExportarParametrosDeCalculo")))
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() Invocar(VentanaPrincipal(), "ExportarParametrosDeCalculo_Click", Nothing, EventArgs.Empty)))
 
         general.SetParametrosDeCalculo(New CParametrosDeCalculo())
-        Assert.Empty(ConCuadroDeFichero(fichero, Sub() InvocarModulo("MRestaurarGuardarConfiguraciones", "ImportarParametrosDeCalculo")))
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() Invocar(VentanaPrincipal(), "ImportarParametrosDeCalculo_Click", Nothing, EventArgs.Empty)))
         Assert.Equal(140.0, general.GetParametrosDeCalculo.GetVelocidadViento)
 
         general.SetParametrosDeCalculo(New CParametrosDeCalculo())
@@ -31,13 +31,11 @@ Public Class ImportarExportarTests
         Dim adaptador As New DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter()
         Dim antes = adaptador.GetData().Select(Function(f) f.Nombre & "/" & f._Carga_de_rotura__daN_).ToArray()
         Dim fichero As String = Path.Combine(DirectorioCore, "Conductores", "catalogo.aic")
-        Assert.Empty(ConCuadroDeFichero(fichero, Sub() InvocarModulo("MRestaurarGuardarConfiguraciones", "ExportarConductores")))
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() Invocar(VentanaPrincipal(), "ExportarConductores_Click", Nothing, EventArgs.Empty)))
         adaptador.EliminarTodasLasTuplasConductores()
         adaptador.Insert("LA-280", "", "Aluminio", 281.1, 7700, 0.977, 21.8, 8450, 18.9, 0.1194, 2800, 15, 2800, 2800, 15, 15, 2800, 2800, 15, 15)
 
-        Dim importado As Boolean = False
-        Assert.Empty(ConCuadroDeFichero(fichero, Sub() importado = CBool(InvocarModulo("MRestaurarGuardarConfiguraciones", "ImportarConductores"))))
-        Assert.True(importado)
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() Invocar(VentanaPrincipal(), "ImportarConductores_Click", Nothing, EventArgs.Empty)))
         Assert.NotEmpty(antes)
         Assert.Equal(antes, adaptador.GetData().Select(Function(f) f.Nombre & "/" & f._Carga_de_rotura__daN_).ToArray())
     End Sub
@@ -50,12 +48,10 @@ Public Class ImportarExportarTests
         adaptador.Insert("U70BS", 1.0, 0.1, 5)
         Dim antes = adaptador.GetData().Select(Function(f) f.Denominación & "/" & f._Peso__kg_).ToArray()
         Dim fichero As String = Path.Combine(DirectorioCore, "Aisladores", "catalogo.aia")
-        Assert.Empty(ConCuadroDeFichero(fichero, Sub() InvocarModulo("MRestaurarGuardarConfiguraciones", "ExportarAisladores")))
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() Invocar(VentanaPrincipal(), "ExportarAisladores_Click", Nothing, EventArgs.Empty)))
         adaptador.EliminarTodasLasTuplasAisladores()
 
-        Dim importado As Boolean = False
-        Assert.Empty(ConCuadroDeFichero(fichero, Sub() importado = CBool(InvocarModulo("MRestaurarGuardarConfiguraciones", "ImportarAisladores"))))
-        Assert.True(importado)
+        Assert.Empty(ConCuadroDeFichero(fichero, Sub() Invocar(VentanaPrincipal(), "ImportarAisladores_Click", Nothing, EventArgs.Empty)))
         Assert.Contains("U70BS/5", antes)
         Assert.Equal(antes, adaptador.GetData().Select(Function(f) f.Denominación & "/" & f._Peso__kg_).ToArray())
     End Sub

@@ -14,7 +14,8 @@ Public Class ProyectoTests
         general.SetKElegida(1000)
         general.SetDirectorioProyecto(Path.Combine(DirectorioCore, "Viejo"))
 
-        Invocar(ventana, "ProyectoNuevo")
+        ' Archivo > Nuevo pregunta si se crea un proyecto nuevo: el usuario contesta Sí.
+        Assert.Empty(ConCuadro(Sub(pregunta) pregunta.DialogResult = DialogResult.Yes, Sub() Invocar(ventana, "CrearProyectoNuevo", ventana, EventArgs.Empty)))
 
         Assert.Empty(general.GetListadoApoyos)
         Assert.Empty(general.GetListadoConductoresEnLinea)
@@ -38,8 +39,10 @@ Public Class ProyectoTests
         Invocar(ventana, "BGuardar_Click", ventana, EventArgs.Empty)
         Assert.True(File.Exists(Path.Combine(dir, "Linea1.plp")))
 
+        ' Archivo > Abrir: el usuario elige el fichero (la pregunta de añadir el aislador al catálogo se contesta que no).
+        PrepararConfiguracion()
         NuevoGeneral()
-        InvocarModulo("MRestaurarGuardarConfiguraciones", "CargarProyecto", dir)
+        ConCuadroDeFichero(Path.Combine(dir, "Linea1.plp"), Sub() Invocar(ventana, "BAbrir_Click", ventana, EventArgs.Empty))
         Dim abierto As CGeneral = MConfiguracionEjecutable.General
         Assert.NotSame(general, abierto)
         Assert.Equal({"1", "2", "3"}, abierto.GetListadoApoyos.Select(Function(a) a.GetDenominacion).ToArray())
@@ -52,6 +55,7 @@ Public Class ProyectoTests
         Assert.Equal(general.GetListadoCantones(0).GetVanoRegulacion, abierto.GetListadoCantones(0).GetVanoRegulacion)
         Assert.Equal(dir, abierto.GetDirectorioProyecto)
         Assert.Equal("Linea1", abierto.GetNombreProyecto)
+        Assert.Contains("Linea1", ventana.Text)
     End Sub
 
     <Fact>
