@@ -174,6 +174,7 @@ Public Class FCondicionesFlechaMaxima
     End Function
 
     Private Sub BAceptar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BAceptar.Click
+        If Not MFuncionesGenericas.FilasValidasEnCadaZona(TabZonas, Function() DGVZonaActual, 0, AddressOf VerificarCampos) Then Exit Sub
         Guardar()
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub

@@ -136,6 +136,7 @@ Public Class FCondicionesFlecha_NL
     End Sub
 
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
+        If Not MFuncionesGenericas.FilasValidasEnCadaZona(TCControlZonas, Function() DGVCondFlecha, 0, AddressOf DGVCondFlecha_Row_Validating, 1, 2) Then Exit Sub
         Guardar()
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub

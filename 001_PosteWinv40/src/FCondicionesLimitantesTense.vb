@@ -271,6 +271,7 @@ Public Class FCondicionesLimitantesTense
 
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
 
+        If Not MFuncionesGenericas.FilasValidasEnCadaZona(TabZonas, Function() DGVZonaActual, 0, AddressOf VerificarCampos) Then Exit Sub
         Guardar()
         DialogResult = Windows.Forms.DialogResult.OK
 

@@ -183,6 +183,7 @@ Public Class FCondicionesTablaTendidosPlanos_NL
 
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
 
+        If Not MFuncionesGenericas.FilasValidasEnCadaZona(TCControlZonas, Function() DGVTablaTendidos, 1, AddressOf DGVTablaTendidos_Row_Validating, 0, 1) Then Exit Sub
         Guardar()
         DialogResult = Windows.Forms.DialogResult.OK
 

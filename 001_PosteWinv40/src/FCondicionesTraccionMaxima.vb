@@ -185,6 +185,7 @@ Public Class FCondicionesTraccionMaxima
 
     Private Sub BAceptar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BAceptar.Click
         ' Values are written into the zone arrays only here. Cancel leaves them unchanged.
+        If Not MFuncionesGenericas.FilasValidasEnCadaZona(TabZonas, Function() DGVZonaActual, 0, AddressOf VerificarCampos) Then Exit Sub
         Guardar()
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub

@@ -110,6 +110,19 @@ Public Class ParametrosDeCalculoNLTests
     End Sub
 
     <Fact>
+    Public Sub Zonas_UnaZonaSinNombreSeRechazaConSuMensaje()
+        Dim u = Abrir(Of FZonas_NL)("BZonasNL", Sub(f)
+                                                    f.Pulsar("BAgregarNuevaZona")
+                                                    f.Buscar(Of DataGridView)("DGVZonas").Escribir(1, 0, "")
+                                                    f.Pulsar("BAceptar")
+                                                    f.Pulsar("BCancelar")
+                                                End Sub)
+        Assert.Single(u.Mensajes)
+        Assert.StartsWith("Dato incompleto: El campo '", u.Mensajes(0))
+        Assert.Single(Parametros.GetZonasNL)
+    End Sub
+
+    <Fact>
     Public Sub Climas_UnClimaNuevoQuedaEnSuZona()
         Abrir(Of FCondicionesClima_NL)("BCondicionesClimaNL", Sub(f)
                                                                   f.Pulsar("BAgregarNuevoClima")
@@ -173,6 +186,25 @@ Public Class ParametrosDeCalculoNLTests
             Assert.Equal(ETipoCondicionesCable.DESPUES_DE_FLUENCIA, .GetCondicionCable)
         End With
         Assert.Null(Parametros.GetCondicionesFlechaMinimaNL()(0).GetCondicionesFlecha()(1).GetCondicionDeClima)
+    End Sub
+
+    ''' <summary>A climate with no cable state is refused on Aceptar with its message (Mono's grid raises no RowValidating).</summary>
+    <Theory>
+    <InlineData("BCondFlechaMin", 1)>
+    <InlineData("BCondTablaTendPlanos", 0)>
+    Public Sub UnClimaSinEstadoDelCableSeRechazaConSuMensaje(boton As String, columnaClima As Integer)
+        AgregarClima("Calor")
+        Dim intentar = Sub(f As Form)
+                           Dim dgv = f.Buscar(Of DataGridView)(If(columnaClima = 1, "DGVCondFlecha", "DGVTablaTendidos"))
+                           dgv.Escribir(2, columnaClima, "Calor")
+                           dgv.CurrentCell = dgv.Rows(3).Cells(1)
+                           f.Pulsar("BAceptar")
+                           f.Pulsar("BCancelar")
+                       End Sub
+        Dim u = If(columnaClima = 1, Abrir(Of FCondicionesFlecha_NL)(boton, Sub(f) intentar(f)), Abrir(Of FCondicionesTablaTendidosPlanos_NL)(boton, Sub(f) intentar(f)))
+
+        Assert.Single(u.Mensajes)
+        Assert.StartsWith("Dato incompleto: El campo '", u.Mensajes(0))
     End Sub
 
     <Fact>

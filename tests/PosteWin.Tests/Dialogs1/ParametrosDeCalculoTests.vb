@@ -240,6 +240,35 @@ Public Class ParametrosDeCalculoTests
         Assert.Equal(0.0, Parametros.GetCondicionesTendidos.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA()(1).GetTemperatura)
     End Sub
 
+    ''' <summary>
+    ''' A zone B row with a temperature and no wind: Aceptar shows the row's message and the dialog stays open
+    ''' (Mono's grid raises no RowValidating, so the check runs on Aceptar).
+    ''' </summary>
+    <Theory>
+    <InlineData("BCondicionesTraccionMaxima", "DGVCondTraccionMaximaZonaB", 1)>
+    <InlineData("BCondicionesFlechaMaxim", "DGVCondFlechaMaximaZonaB", 1)>
+    <InlineData("BCondicionesLimTense", "DGVCondLimTenseZonaB", 2)>
+    Public Sub UnaFilaIncompletaSeRechazaConSuMensaje(boton As String, rejilla As String, columnaTemperatura As Integer)
+        Dim intentar = Sub(f As Form)
+                           Dim fila = f.Buscar(Of DataGridView)(rejilla).Rows(1)
+                           fila.Cells(1).Value = "Frío"
+                           fila.Cells(columnaTemperatura).Value = "7"
+                           fila.Cells(columnaTemperatura + 1).Value = ""
+                           f.Pulsar("BAceptar")
+                           f.Pulsar("BCancelar")
+                       End Sub
+        Dim u = New Usuario().Luego(Of FParametrosDeCalculo)(Sub(f) f.Pulsar(boton))
+        Select Case boton
+            Case "BCondicionesTraccionMaxima" : u.Luego(Of FCondicionesTraccionMaxima)(Sub(f) intentar(f))
+            Case "BCondicionesFlechaMaxim" : u.Luego(Of FCondicionesFlechaMaxima)(Sub(f) intentar(f))
+            Case Else : u.Luego(Of FCondicionesLimitantesTense)(Sub(f) intentar(f))
+        End Select
+        u.Luego(Of FParametrosDeCalculo)(Sub(f) f.Pulsar("BCancelar")).Ejecutar(Function() New FParametrosDeCalculo().ShowDialog(200))
+
+        Assert.Single(u.Mensajes)
+        Assert.StartsWith("Dato incompleto: El campo '", u.Mensajes(0))
+    End Sub
+
     <Fact>
     Public Sub AnguloDeDesvioDeCadena()
         AceptarCondicion(Of FCondicionesAngDesvioCadena)("BCondicionesAngDesvCadena", Sub(f)
