@@ -112,7 +112,7 @@ Partial Class FGenerarContorno
         Me.BCancelar.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.BCancelar.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.BCancelar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.BCancelar.ImageKey = "Cancelar.bmp"
+        Me.BCancelar.ImageIndex = 1
         Me.BCancelar.ImageList = Me.ListaImagenes
         Me.BCancelar.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.BCancelar.Location = New System.Drawing.Point(428, 197)
@@ -135,7 +135,7 @@ Partial Class FGenerarContorno
         '
         Me.BGenerar.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.BGenerar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.BGenerar.ImageKey = "Ok.bmp"
+        Me.BGenerar.ImageIndex = 0
         Me.BGenerar.ImageList = Me.ListaImagenes
         Me.BGenerar.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.BGenerar.Location = New System.Drawing.Point(326, 197)

@@ -255,30 +255,30 @@ Partial Public Class FListadoApoyos
 
         If General.GetConfiguracionGeneral().GetAnguloMagnitud_EsSexagesimal Then
             RBAnguloMagnitud.Text = "Sexagesimal"
-            RBAnguloMagnitud.ImageKey = "angulo90.bmp"
+            RBAnguloMagnitud.ImageIndex = RBAnguloMagnitud.ImageList.Images.IndexOfKey("angulo90.bmp")
             AnguloDataGridViewTextBoxColumn.HeaderText = "Ángulo(Sexag. , "
         Else
             RBAnguloMagnitud.Text = "Centesimal"
-            RBAnguloMagnitud.ImageKey = "angulo100.bmp"
+            RBAnguloMagnitud.ImageIndex = RBAnguloMagnitud.ImageList.Images.IndexOfKey("angulo100.bmp")
             AnguloDataGridViewTextBoxColumn.HeaderText = "Ángulo (Cent. , "
         End If
 
         If General.GetConfiguracionGeneral().GetAnguloTipo_EsDesvio Then
             RBAnguloTipo.Text = "Desvio"
-            RBAnguloTipo.ImageKey = "desvio.bmp"
+            RBAnguloTipo.ImageIndex = RBAnguloTipo.ImageList.Images.IndexOfKey("desvio.bmp")
             AnguloDataGridViewTextBoxColumn.HeaderText &= " Desvio)"
         Else
             RBAnguloTipo.Text = "Comprendido"
-            RBAnguloTipo.ImageKey = "comprendido.bmp"
+            RBAnguloTipo.ImageIndex = RBAnguloTipo.ImageList.Images.IndexOfKey("comprendido.bmp")
             AnguloDataGridViewTextBoxColumn.HeaderText &= " Comprendido)"
         End If
 
         If General.GetConfiguracionGeneral().GetAltura_EsSueloCrucetaInferior Then
             RBAlturasSueloPuntoEngrape.Text = "Suelo - cruceta inferior"
-            RBAlturasSueloPuntoEngrape.ImageKey = "suelo cruceta inferior.bmp"
+            RBAlturasSueloPuntoEngrape.ImageIndex = RBAlturasSueloPuntoEngrape.ImageList.Images.IndexOfKey("suelo cruceta inferior.bmp")
         Else
             RBAlturasSueloPuntoEngrape.Text = "Suelo - punto engrape"
-            RBAlturasSueloPuntoEngrape.ImageKey = "suelo punto engrape.bmp"
+            RBAlturasSueloPuntoEngrape.ImageIndex = RBAlturasSueloPuntoEngrape.ImageList.Images.IndexOfKey("suelo punto engrape.bmp")
         End If
         ' The snapshot is taken after every row is loaded, so later comparisons only see user
         ' edits.

@@ -120,7 +120,7 @@ Partial Class FListadoVanos
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
         Me.RBRefApoyo.Appearance = System.Windows.Forms.Appearance.Button
         Me.RBRefApoyo.Checked = True
-        Me.RBRefApoyo.ImageKey = "asuelo.bmp"
+        Me.RBRefApoyo.ImageIndex = 2
         Me.RBRefApoyo.ImageList = Me.ListaImagenes2
         Me.RBRefApoyo.Location = New System.Drawing.Point(11, 23)
         Me.RBRefApoyo.Margin = New System.Windows.Forms.Padding(4)
@@ -162,7 +162,7 @@ Partial Class FListadoVanos
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
         Me.RBRefDesnivel.Appearance = System.Windows.Forms.Appearance.Button
         Me.RBRefDesnivel.Checked = True
-        Me.RBRefDesnivel.ImageKey = "cota1-cota2.bmp"
+        Me.RBRefDesnivel.ImageIndex = 1
         Me.RBRefDesnivel.ImageList = Me.ListaImagenes2
         Me.RBRefDesnivel.Location = New System.Drawing.Point(11, 23)
         Me.RBRefDesnivel.Margin = New System.Windows.Forms.Padding(4)

@@ -207,18 +207,18 @@ Public Class FListadoVanos
         'Inicializamos los botones radiales de referencia
         If MConfiguracionEjecutable.General.GetConfiguracionGeneral.GetCotaRefDesnivel_EsCota1Cota2 Then
             Me.RBRefDesnivel.Text = "cota 1 - cota 2"
-            Me.RBRefDesnivel.ImageKey = "cota1-cota2.bmp"
+            Me.RBRefDesnivel.ImageIndex = Me.RBRefDesnivel.ImageList.Images.IndexOfKey("cota1-cota2.bmp")
         Else
             Me.RBRefDesnivel.Text = "cota 2 - cota 1"
-            Me.RBRefDesnivel.ImageKey = "cota2-cota1.bmp"
+            Me.RBRefDesnivel.ImageIndex = Me.RBRefDesnivel.ImageList.Images.IndexOfKey("cota2-cota1.bmp")
         End If
 
         If MConfiguracionEjecutable.General.GetConfiguracionGeneral.GetCotaRefApoyo_EsAGrapa Then
             Me.RBRefApoyo.Text = "A grapa"
-            Me.RBRefApoyo.ImageKey = "agrapa.bmp"
+            Me.RBRefApoyo.ImageIndex = Me.RBRefApoyo.ImageList.Images.IndexOfKey("agrapa.bmp")
         Else
             Me.RBRefApoyo.Text = "A suelo"
-            Me.RBRefApoyo.ImageKey = "asuelo.bmp"
+            Me.RBRefApoyo.ImageIndex = Me.RBRefApoyo.ImageList.Images.IndexOfKey("asuelo.bmp")
         End If
 
         ' The snapshot is taken after all rows are loaded, so acceptance compares the user's edits

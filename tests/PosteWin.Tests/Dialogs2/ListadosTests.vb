@@ -15,16 +15,30 @@ Namespace Dialogs2
             Return general
         End Function
 
+        Private pintada As Boolean
+
+        Private Function Controles(c As Control) As IEnumerable(Of Control)
+            Return c.Controls.Cast(Of Control)().SelectMany(Function(h) {h}.Concat(Controles(h)))
+        End Function
+
         ''' <summary>Abre un listado desde la ventana principal y devuelve las filas de su tabla como textos.</summary>
         Private Function Filas(nombre As String, tabla As String, manejador As String, Optional exportarA As String = Nothing) As List(Of String())
             Dim f As Form = Ventana(nombre)
             Dim filasLeidas As New List(Of String())
+            pintada = False
             AlMostrar(f, Sub()
                              Dim dgv = CType(Ctl(f, tabla), DataGridView)
                              For Each fila As DataGridViewRow In dgv.Rows
                                  filasLeidas.Add(fila.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)).ToArray())
                              Next
                              If exportarA IsNot Nothing Then Ejecutar("MExportarDataGridView", "Exportar_DGV_a_CSV", exportarA, dgv, True, ";", Nothing)
+                             ' Se pintan los botones de la ventana, con sus imágenes, como al verla.
+                             Using imagen As New System.Drawing.Bitmap(f.Width, f.Height)
+                                 For Each boton As ButtonBase In Controles(f).OfType(Of ButtonBase)()
+                                     boton.DrawToBitmap(imagen, New System.Drawing.Rectangle(0, 0, boton.Width, boton.Height))
+                                 Next
+                             End Using
+                             pintada = True
                          End Sub)
             Ejecutar(VentanaPrincipal(), manejador, Nothing, EventArgs.Empty)
             Return filasLeidas
@@ -38,6 +52,7 @@ Namespace Dialogs2
             Assert.Equal({"100", "150"}, vanos.Select(Function(v) v(1)).ToArray())
             Assert.Equal("205", vanos(0)(3))
             Assert.Contains("150", File.ReadAllLines(csv).Last())
+            Assert.True(pintada)
         End Sub
 
         <Fact>
@@ -46,6 +61,7 @@ Namespace Dialogs2
             Dim apoyos = Filas("FListadoApoyos", "DGVApoyos", "BListadoDeApoyos_Click")
             Assert.Equal({"1", "2", "3"}, apoyos.Select(Function(a) a(0)).ToArray())
             Assert.Equal({"Fin de línea", "Suspensión", "Fin de línea"}, apoyos.Select(Function(a) a(1)).ToArray())
+            Assert.True(pintada)
         End Sub
 
         <Fact>
