@@ -525,6 +525,7 @@ Partial Public Class FCriteriosCargasEstructuras_NL
         ' The pending cell edit is committed before every zone table's changes are accepted and
         ' the data is saved.
         DGVCargasEstructuras.EndEdit()
+        If Not MFuncionesGenericas.FilasValidasEnCadaZona(TCControlZonas, Function() DGVCargasEstructuras, 0, AddressOf DGV_Row_Validating) Then Exit Sub
         For Each dataTableAux As DataTable In Me.DSCargasEstructuras.Tables
             dataTableAux.AcceptChanges()
         Next

@@ -164,6 +164,7 @@ Partial Public Class FEditarAisladores
     'PRE: ---
     'POST: Acepta los cambios en los aisladores
     Private Sub BAceptar_Click(sender As Object, e As EventArgs) Handles BAceptar.Click
+        If Not MFuncionesGenericas.FilasValidas(DGVTablaAisladores, 1, AddressOf VerificarCampos) Then Exit Sub
         ' Eliminar en la BBDD los aisladores eliminados
         AisladoresTableAdapter.Update(DSAisladores.Aisladores.Select(Nothing, Nothing, DataViewRowState.Deleted))
         ' Modificar en la BBDD los aisladores modificados

@@ -500,6 +500,7 @@ Partial Public Class FEditarConductores
       ' This must run before Close. The WM_CLOSE handling in WndProc calls RejectChanges, which
       ' would drop anything not yet written. Rows that Update has already written are accepted, so
       ' they are not rolled back.
+      If Not MFuncionesGenericas.FilasValidas(DGVTablaConductores, 1, AddressOf VerificarCampos) Then Exit Sub
       GuardarConductoresEnVAEnSGBD()
 
       Me.Close()

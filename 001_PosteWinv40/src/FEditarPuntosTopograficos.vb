@@ -507,8 +507,8 @@ Partial Friend Class FEditarPuntosTopograficos
     End Sub
 
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
-        ' Only duplicate names are checked here. Per-row checks run through RowValidating.
-        If Not ExisteDenominacionDuplicada() Then
+        ' Duplicate names, then each row's check (Mono's grid raises no RowValidating).
+        If Not ExisteDenominacionDuplicada() AndAlso MFuncionesGenericas.FilasValidas(DGVPuntosTopograficos, 0, AddressOf ValidarTuplaPuntoTopografico) Then
             FPlanos.GetPerfil().CargarTrazadoModUsuario(DSPuntosTopograficos.Tables(0))
             FControladorMDI.RefrescarTitulo()
             FPlanos.HabilitarONoBotonesModoManual(True)

@@ -212,6 +212,8 @@ Partial Public Class FListadoApoyos
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
         ' Commits the cell being edited so the checks and the save read its final value.
         Me.DGVApoyos.EndEdit()
+        ' Mono's grid raises no RowValidating: each row's heights are bounded and checked here.
+        If Not MFuncionesGenericas.FilasValidas(DGVApoyos, 0, AddressOf DGVApoyos_Validating) Then Exit Sub
         ' Si las zonas anteriores y las modificadas no coinciden exigimos ud. avise que se van a borrar cantones
         If VerificarZonasCantones() Then
             ' This has to run before the save, which reads the flag to decide whether sections are

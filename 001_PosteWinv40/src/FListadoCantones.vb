@@ -384,7 +384,8 @@ Public Class FListadoCantones
     End Sub
     Private Sub BAceptar_Click(sender As System.Object, e As System.EventArgs) Handles BAceptar.Click
         ' If the phase/earth cable check fails, nothing is copied and the dialog stays open with
-        ' the edits intact.
+        ' the edits intact. Mono's grid raises no RowValidating: each row is checked and written back here.
+        If Not MFuncionesGenericas.FilasValidas(DGVCantones, 0, AddressOf ValidarCanton) Then Exit Sub
         If MConfiguracionEjecutable.General.VerificarPosicionYNumeroDeCablesFaseTierra(listadoCantonesClonado) Then
             ClonarListadoCantones(listadoCantonesClonado, MConfiguracionEjecutable.General.GetListadoCantones)
             Me.DialogResult = DialogResult.OK

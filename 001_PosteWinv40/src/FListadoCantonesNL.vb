@@ -508,6 +508,8 @@ Public Class FListadoCantonesNL
     Private Sub BAceptar_Click(sender As System.Object, e As System.EventArgs) Handles BAceptar.Click
         ' Commits the cell being edited so its value is in the table before checking.
         Me.DGVCantones.EndEdit()
+        ' Mono's grid raises no RowValidating: the rows of the page shown are checked here.
+        If Not MFuncionesGenericas.FilasValidas(DGVCantones, 0, AddressOf ValidarCanton) Then Exit Sub
         ' The second check runs only when the cable counts pass, and Guardar writes back to the
         ' cantons only after both checks succeed.
         If VerificarCantidadDeCablesEnCanton() AndAlso General.VerificarPosicionYNumeroDeCablesFaseTierra(Me.listadoCantonesNL) Then

@@ -735,6 +735,8 @@ Public Class FListadoVanos
     private Sub BAceptar_Click(sender As Object, e As EventArgs) Handles BAceptar.Click
         ' This is decided before the structures are rebuilt, by comparing the table with the
         ' snapshot taken in Cargar.
+        ' Mono's grid raises no RowValidating: each row is checked here.
+        If Not MFuncionesGenericas.FilasValidas(DGVVanos, 0, AddressOf DGVVanos_Validating) Then Exit Sub
         hayQueCalcularCantones = ComprobarSiHayQueRecalcularCantones()
         FControladorMDI.VisibilidadProgresoBarraEstado(True)
         ' The dialog stays hidden while the progress bar runs; Shown makes it visible again on the

@@ -666,20 +666,27 @@ Partial Public Module MFuncionesGenericas
 
     ''' <summary>
     ''' Mono's grid raises no RowValidating: this runs a grid's row check (the one leaving a row runs) on each row of
-    ''' each zone tab (the grid the tab shows), skipping rows whose cells given in vacias are all empty, and is False at
-    ''' the first row refused.
+    ''' each zone tab (the grid the tab shows), as FilasValidas does, and is False at the first row refused.
     ''' </summary>
     Friend Function FilasValidasEnCadaZona(zonas As TabControl, rejilla As Func(Of DataGridView), columna As Integer, verificar As DataGridViewCellCancelEventHandler, ParamArray vacias() As Integer) As Boolean
         For zona As Integer = 0 To zonas.TabCount - 1
             zonas.SelectedIndex = zona
-            Dim dgv As DataGridView = rejilla()
-            For Each fila As DataGridViewRow In dgv.Rows
-                If vacias.Length > 0 AndAlso vacias.All(Function(c) Convert.ToString(fila.Cells(c).Value) = "") Then Continue For
-                dgv.CurrentCell = fila.Cells(columna)
-                Dim validar As New DataGridViewCellCancelEventArgs(columna, fila.Index)
-                verificar(dgv, validar)
-                If validar.Cancel Then Return False
-            Next
+            If Not FilasValidas(rejilla(), columna, verificar, vacias) Then Return False
+        Next
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Mono's grid raises no RowValidating: this runs a grid's row check (the one leaving a row runs) on each row of
+    ''' one grid, skipping rows whose cells given in vacias are all empty, and is False at the first row refused.
+    ''' </summary>
+    Friend Function FilasValidas(dgv As DataGridView, columna As Integer, verificar As DataGridViewCellCancelEventHandler, ParamArray vacias() As Integer) As Boolean
+        For Each fila As DataGridViewRow In dgv.Rows
+            If vacias.Length > 0 AndAlso vacias.All(Function(c) Convert.ToString(fila.Cells(c).Value) = "") Then Continue For
+            dgv.CurrentCell = fila.Cells(columna)
+            Dim validar As New DataGridViewCellCancelEventArgs(columna, fila.Index)
+            verificar(dgv, validar)
+            If validar.Cancel Then Return False
         Next
         Return True
     End Function

@@ -38,6 +38,16 @@ Partial Public Class CatalogoTests
     End Sub
 
     <Fact>
+    Public Sub CatalogoDeConductoresNoGuardaUnConductorConElNombreDeOtro()
+        Dim ventana As New FEditarConductores()
+        ventana.Show()
+        CType(Campo(ventana, "DSConductores"), DBMS_Evravel_DataSet).Conductores.AddConductoresRow(" la-56 ", "", "Aluminio", 281.1, 7700, 0.977, 21.8, 8450, 18.9, 0.1194, 2800, 15, 2800, 2800, 15, 15, 2800, 2800, 15, 15)
+        Assert.Equal({"Error en duplicado"}, MensajesAl(Sub() Llamar(ventana, "BAceptar_Click", ventana, EventArgs.Empty)))
+        ventana.Close()
+        Assert.Equal(3, New DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter().GetData().Count)
+    End Sub
+
+    <Fact>
     Public Sub CableDeFaseSeEligeDelCatalogoConSusPropiedades()
         Dim cuadro As New FSeleccionarConductores()
         Dim catalogo As DBMS_Evravel_DataSet = Campo(cuadro, "DBMS_Evravel_DataSet")
@@ -106,6 +116,17 @@ Partial Public Class CatalogoTests
         Assert.Equal(3, leidos.Count)
         Assert.Equal(22.0, leidos.Single(Function(f) f.Denominación.StartsWith("Cadena U120BS"))._Peso__kg_, 6)
         Assert.Equal(3.5, leidos.Single(Function(f) f.Denominación.StartsWith("Polimérico"))._Peso__kg_, 6)
+    End Sub
+
+    <Fact>
+    Public Sub CatalogoDeAisladoresNoGuardaUnAisladorSinLongitud()
+        Dim ventana As New FEditarAisladores()
+        ventana.Show()
+        CType(Campo(ventana, "DSAisladores"), DBMS_Evravel_DataSet).Aisladores.AddAisladoresRow("Cadena U120BS (4 elementos)", 0, 0.07, 22.0)
+        Assert.Equal({"Dato incompleto"}, MensajesAl(Sub() Llamar(ventana, "BAceptar_Click", ventana, EventArgs.Empty)))
+        Assert.Equal(3, CType(Campo(ventana, "DGVTablaAisladores"), DataGridView).CurrentRow.Index)
+        MensajesAl(AddressOf ventana.Close)
+        Assert.Equal(3, New DBMS_Evravel_DataSetTableAdapters.AisladoresTableAdapter().GetData().Count)
     End Sub
 
     <Fact>

@@ -363,6 +363,18 @@ Public Class ParametrosDeCalculoNLTests
     End Sub
 
     <Fact>
+    Public Sub CriteriosDeCargasSobreEstructuras_UnaCargaSinDescripcionSeRechazaConSuMensaje()
+        AgregarClima("Viento")
+        Dim u = Abrir(Of FCriteriosCargasEstructuras_NL)("BCriteriosCargasSobreEstructuras", Sub(f)
+                                                                                                 f.Pulsar("BInsertarCargaEstructura")
+                                                                                                 f.Pulsar("BAceptar")
+                                                                                                 f.Pulsar("BCancelar")
+                                                                                             End Sub)
+        Assert.Equal({"Dato incompleto: El campo 'Descripción' ha de contener algún valor."}, u.Mensajes)
+        Assert.Empty(Parametros.GetCargasSobreEstructurasNL()(0))
+    End Sub
+
+    <Fact>
     Public Sub TiposYFuncionesDeApoyos_UnNombreRepetidoSeRechaza()
         Dim u = Abrir(Of FTiposYFuncionesApoyos_NL)("BTiposDeApoyosNL", Sub(f)
                                                                             f.Pulsar("BAgregarNuevoTipoDeApoyo")

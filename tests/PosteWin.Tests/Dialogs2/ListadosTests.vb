@@ -115,6 +115,42 @@ Namespace Dialogs2
             Assert.Equal(60.0, CDbl(flechas.GetCatTempFlechaMax))
         End Sub
 
+        ''' <summary>Edita una celda del listado y pulsa Aceptar, como el usuario (la rejilla de Mono no valida la fila al dejarla).</summary>
+        Private Sub EditarYAceptar(nombre As String, tabla As String, manejador As String, fila As Integer, columna As Integer, valor As Object)
+            Dim f As Form = Ventana(nombre)
+            AlMostrar(f, Sub()
+                             Dim dgv = CType(Ctl(f, tabla), DataGridView)
+                             dgv.Rows(fila).Cells(columna).Value = valor
+                             Pulsar(f, "BAceptar")
+                             ' Si Aceptar rechaza la fila, se sale como con Escape, que deja de validar la rejilla.
+                             dgv.CausesValidation = False
+                         End Sub)
+            Ejecutar(VentanaPrincipal(), manejador, Nothing, EventArgs.Empty)
+        End Sub
+
+        <Fact>
+        Public Sub ElTenseEditadoEnElListadoDeCantonesSeGuarda()
+            Dim general As CGeneral = LineaCalculada()
+            EditarYAceptar("FListadoCantones", "DGVCantones", "BListadoCantones_Click", 0, 6, "500")
+            Assert.Equal(500.0, CDbl(general.GetListadoCantones(0).GetListadoCondicionesConductores()(0).GetCondicionesZonaA()(0)))
+        End Sub
+
+        <Fact>
+        Public Sub LaAlturaEditadaEnElListadoDeApoyosSeLimitaA200()
+            Dim general As CGeneral = LineaCalculada()
+            ' Una ventana nueva: la rejilla de Mono no se deja cargar dos veces (las otras pruebas ya abrieron la suya).
+            Ventana("FListadoApoyos").Dispose()
+            EditarYAceptar("FListadoApoyos", "DGVApoyos", "BListadoDeApoyos_Click", 1, 4, 300.0)
+            Assert.InRange(general.GetListadoApoyos(1).GetAltura(), 190.0, 200.0)
+        End Sub
+
+        <Fact>
+        Public Sub UnVanoNuloNoSeGuardaDesdeElListadoDeVanos()
+            LineaCalculada()
+            EditarYAceptar("FListadoVanos", "DGVVanos", "BListadoVanos_Click", 0, 1, "0")
+            Assert.Equal({"100", "150"}, Filas("FListadoVanos", "DGVVanos", "BListadoVanos_Click").Select(Function(v) v(1)).ToArray())
+        End Sub
+
     End Class
 
 End Namespace

@@ -25,6 +25,33 @@ Namespace Dialogs2
         End Sub
 
         <Fact>
+        Public Sub UnTenseVacioNoSeGuardaDesdeElListadoDeCantonesNL()
+            Dim general As CGeneralNL = CrearLineaTresApoyosNL()
+            general.SetConfiguracionGeneral(New PosteWin_v4._0.MClases_Genericas.CConfiguracionGeneral())
+            Ejecutar(VentanaPrincipal(), "CalcularLineaNL", False)
+            Dim condicion As Object = general.GetListadoCantonesNL(0).GetListadoCondicionesCablesEnLinea()(0)
+            ' El listado muestra las condiciones del conductor de la línea (la misma instancia).
+            condicion.SetCable(general.GetListadoConductoresEnLinea()(0))
+            Dim tense As Double = condicion.GetTense()
+            Dim f As Form = Ventana("FListadoCantonesNL")
+            Dim fallo As Exception = Nothing
+            AlMostrar(f, Sub()
+                             Dim dgv = CType(Ctl(f, "DGVCantones"), DataGridView)
+                             dgv.Rows(0).Cells(6).Value = ""
+                             Try
+                                 Pulsar(f, "BAceptar")
+                             Catch ex As Exception
+                                 fallo = ex
+                             End Try
+                             ' Si Aceptar rechaza la fila, se sale como con Escape, que deja de validar la rejilla.
+                             dgv.CausesValidation = False
+                         End Sub)
+            Ejecutar(VentanaPrincipal(), "BListadoCantonesNL_Click", Nothing, EventArgs.Empty)
+            Assert.Null(fallo)
+            Assert.Equal(tense, general.GetListadoCantonesNL(0).GetListadoCondicionesCablesEnLinea()(0).GetTense())
+        End Sub
+
+        <Fact>
         Public Sub LaGraficaDelCableSumaLasTensionesExteriorEInterior()
             Dim f As Form = Ventana("FGraficaCable_NL")
             Dim series As New List(Of Object)
