@@ -226,8 +226,8 @@ Public Class FCruzDetectadosSIG
   ''' </summary>
   Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
     ' DialogResult OK closes the modal dialog; when either check fails the dialog stays open with
-    ' the offending cell in edit mode.
-    If VerificarCamposNoNulos() AndAlso VerificarDatosTipoNumericos() Then
+    ' the offending cell in edit mode. Mono's grid raises no RowValidating: the row check (unique names) runs here too.
+    If VerificarCamposNoNulos() AndAlso VerificarDatosTipoNumericos() AndAlso MFuncionesGenericas.FilasValidas(DGVCruzamientos, 1, AddressOf VerificarCampos) Then
       Me.DialogResult = Windows.Forms.DialogResult.OK
     End If
   End Sub

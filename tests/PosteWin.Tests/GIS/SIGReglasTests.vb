@@ -85,6 +85,30 @@ Public Class SIGReglasTests
         Assert.Equal(30, cruce.GetAnchuraCruzEnTrazado(), 6)
     End Sub
 
+    <Fact>
+    Public Sub DosCruzamientosConElMismoNombreNoSeAceptan()
+        Dim sig As FSIG = CruzarCapa(18, 0, CrearShapefile("lineas18", SHP_POLYLINE, 1200, 2400, 1200, 2100, 1250, 2100, 1250, 2400))
+        Formulario("FCruzDetectadosSIG").Dispose()
+        Dim detectados As FCruzDetectadosSIG = Formulario("FCruzDetectadosSIG")
+        Dim mensajes As New List(Of String)
+        Dim reloj As New Timer With {.Interval = 100}
+        AddHandler reloj.Tick, Sub()
+                                   For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(v) v.Visible AndAlso v.GetType().FullName.Contains("MessageBox")).ToList()
+                                       mensajes.Add(caja.Text) : caja.Close()
+                                   Next
+                               End Sub
+        AlMostrar(detectados, Sub()
+                                  Dim tabla As DataGridView = Campo(detectados, "_DGVCruzamientos")
+                                  tabla.Rows(1).Cells(1).Value = " cruzamiento 1"
+                                  reloj.Start()
+                                  Llamar(detectados, "BAceptar_Click", detectados, EventArgs.Empty)
+                                  reloj.Stop()
+                                  detectados.Close()
+                              End Sub)
+        Assert.NotEqual(DialogResult.OK, CType(detectados.ShowDialog(Campo(sig, "listaCruzamientos"), Campo(sig, "listaDatosCruzamientosSIG"), sig.GetListaPuntosPlanta()), DialogResult))
+        Assert.Equal({"Error asignación denominación"}, mensajes)
+    End Sub
+
     ''' <summary>Un grid de 5 m sobre el de 10 m, sin datos entre x = 1150 y x = 1200: ahí la cota es la del grid de 10 m.</summary>
     <Fact>
     Public Sub CotaSinDatoEnElGridMasFinoSeTomaDelOtroGrid()
