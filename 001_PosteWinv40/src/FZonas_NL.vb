@@ -338,14 +338,8 @@ Public Class FZonas_NL
     ''' On a duplicate name the dialog stays open and DialogResult is left unchanged.
     ''' </summary>
     Private Sub BAceptar_Click(sender As Object, e As EventArgs) Handles BAceptar.Click
-        ' Mono's grid raises no RowValidating, so a row left without a name gets here the check leaving it runs.
-        For Each fila As DataGridViewRow In DGVZonas.Rows
-            If Strings.Trim(Convert.ToString(fila.Cells(0).Value)) <> "" Then Continue For
-            DGVZonas.CurrentCell = fila.Cells(0)
-            Dim validar As New DataGridViewCellCancelEventArgs(0, fila.Index)
-            DGVZonas_Row_Validating(DGVZonas, validar)
-            If validar.Cancel Then Exit Sub
-        Next
+        ' Mono's grid raises no RowValidating, so each row gets here the check leaving it runs (a name is required).
+        If Not MFuncionesGenericas.FilasValidas(DGVZonas, 0, AddressOf DGVZonas_Row_Validating) Then Exit Sub
         If ExisteDenominacionDuplicada() Then
             Exit Sub
         End If
