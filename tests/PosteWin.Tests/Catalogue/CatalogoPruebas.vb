@@ -70,32 +70,11 @@ Partial Public Class CatalogoTests
                                    Else
                                        visto = cuadro
                                        If antes IsNot Nothing Then antes(cuadro)
-                                       Dim b As Button = If(boton = "", Todos(cuadro).OfType(Of Button)().First(), CType(cuadro.Controls.Find(boton, True).First(), Button))
+                                       Dim b As Button = If(boton = "", Descendientes(cuadro).OfType(Of Button)().First(), CType(cuadro.Controls.Find(boton, True).First(), Button))
                                        cuadro.BeginInvoke(New Action(AddressOf b.PerformClick))
                                    End If
                                End Sub
         reloj.Start()
     End Sub
 
-    ''' <summary>Hace la acción contestando cada mensaje que salga, y devuelve sus títulos.</summary>
-    Private Shared Function MensajesAl(accion As Action) As List(Of String)
-        Dim mensajes As New List(Of String)
-        Dim reloj As New Timer With {.Interval = 100}
-        AddHandler reloj.Tick, Sub()
-                                   For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(v) v.Visible AndAlso v.GetType().FullName.Contains("MessageBox")).ToList()
-                                       mensajes.Add(caja.Text) : caja.Close()
-                                   Next
-                               End Sub
-        reloj.Start()
-        Try
-            accion()
-        Finally
-            reloj.Stop()
-        End Try
-        Return mensajes
-    End Function
-
-    Private Shared Function Todos(control As Control) As IEnumerable(Of Control)
-        Return control.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Todos(c)))
-    End Function
 End Class

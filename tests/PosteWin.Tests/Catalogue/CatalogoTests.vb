@@ -61,7 +61,7 @@ Partial Public Class CatalogoTests
         disponibles.CurrentCell = disponibles.Rows.Cast(Of DataGridViewRow)().First(Function(f) CStr(f.Cells(0).Value) = "LA-110").Cells(0)
 
         PulsarAlAbrir("BAceptar", Sub(propiedades)
-                                      For Each aisladores As ComboBox In Todos(propiedades).OfType(Of ComboBox)().Where(Function(c) c.Name.StartsWith("CBAisladores"))
+                                      For Each aisladores As ComboBox In Descendientes(propiedades).OfType(Of ComboBox)().Where(Function(c) c.Name.StartsWith("CBAisladores"))
                                           aisladores.SelectedIndex = 0
                                       Next
                                       propiedades.Controls.Find("TBNumCablesLinea", True)(0).Text = "3"
@@ -88,7 +88,7 @@ Partial Public Class CatalogoTests
         disponibles.CurrentCell = disponibles.Rows.Cast(Of DataGridViewRow)().First(Function(f) CStr(f.Cells(0).Value) = "LA-110").Cells(0)
 
         PulsarAlAbrir("BAceptar", Sub(propiedades)
-                                      For Each aisladores As ComboBox In Todos(propiedades).OfType(Of ComboBox)().Where(Function(c) c.Name.StartsWith("CBAisladores"))
+                                      For Each aisladores As ComboBox In Descendientes(propiedades).OfType(Of ComboBox)().Where(Function(c) c.Name.StartsWith("CBAisladores"))
                                           aisladores.SelectedIndex = 0
                                       Next
                                       propiedades.Controls.Find("TBNumCablesLinea", True)(0).Text = "3"
@@ -180,7 +180,7 @@ Partial Public Class CatalogoTests
                                       For Each caja As TextBox In cuadro.Controls.Find("TBNombre", True).Concat(cuadro.Controls.Find("TBTipo", True))
                                           caja.Text = If(caja.Name = "TBNombre", "ACSR Nuevo", "ACSR")
                                       Next
-                                      For Each caja As TextBox In Todos(cuadro).OfType(Of TextBox)().Where(Function(t) t.Text = "")
+                                      For Each caja As TextBox In Descendientes(cuadro).OfType(Of TextBox)().Where(Function(t) t.Text = "")
                                           caja.Text = "1"
                                       Next
                                   End Sub)

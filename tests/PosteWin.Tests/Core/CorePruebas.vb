@@ -217,4 +217,22 @@ Friend Module CorePruebas
         Next
     End Sub
 
+    ''' <summary>Hace la acción contestando cada mensaje que salga, y devuelve sus títulos.</summary>
+    Friend Function MensajesAl(accion As Action) As List(Of String)
+        Dim mensajes As New List(Of String)
+        Dim reloj As New Timer With {.Interval = 100}
+        AddHandler reloj.Tick, Sub()
+                                   For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(v) v.Visible AndAlso v.GetType().FullName.Contains("MessageBox")).ToList()
+                                       mensajes.Add(caja.Text) : caja.Close()
+                                   Next
+                               End Sub
+        reloj.Start()
+        Try
+            accion()
+        Finally
+            reloj.Stop()
+        End Try
+        Return mensajes
+    End Function
+
 End Module

@@ -126,7 +126,7 @@ Friend Module Controles
         End If
     End Sub
 
-    Private Function Descendientes(c As Control) As IEnumerable(Of Control)
+    Friend Function Descendientes(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(h) {h}.Concat(Descendientes(h)))
     End Function
 End Module

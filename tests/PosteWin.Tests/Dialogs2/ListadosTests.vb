@@ -17,10 +17,6 @@ Namespace Dialogs2
 
         Private pintada As Boolean
 
-        Private Function Controles(c As Control) As IEnumerable(Of Control)
-            Return c.Controls.Cast(Of Control)().SelectMany(Function(h) {h}.Concat(Controles(h)))
-        End Function
-
         ''' <summary>Abre un listado desde la ventana principal y devuelve las filas de su tabla como textos.</summary>
         Private Function Filas(nombre As String, tabla As String, manejador As String, Optional exportarA As String = Nothing) As List(Of String())
             Dim f As Form = Ventana(nombre)
@@ -34,7 +30,7 @@ Namespace Dialogs2
                              If exportarA IsNot Nothing Then Ejecutar("MExportarDataGridView", "Exportar_DGV_a_CSV", exportarA, dgv, True, ";", Nothing)
                              ' Se pintan los botones de la ventana, con sus imágenes, como al verla.
                              Using imagen As New System.Drawing.Bitmap(f.Width, f.Height)
-                                 For Each boton As ButtonBase In Controles(f).OfType(Of ButtonBase)()
+                                 For Each boton As ButtonBase In Descendientes(f).OfType(Of ButtonBase)()
                                      boton.DrawToBitmap(imagen, New System.Drawing.Rectangle(0, 0, boton.Width, boton.Height))
                                  Next
                              End Using

@@ -30,24 +30,14 @@ Namespace Dialogs2
             CrearLineaTresApoyos().SetConfiguracionGeneral(New CConfiguracionGeneral())
             Dim f As Form = Ventana("FEditarPuntosTopograficos")
             Ejecutar(VentanaPrincipal(), "BPuntosTopograficos_Click", Nothing, EventArgs.Empty)
-            Dim mensajes As New List(Of String)
-            Dim reloj As New Timer With {.Interval = 100}
-            AddHandler reloj.Tick, Sub()
-                                       For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(v) v.Visible AndAlso v.GetType().FullName.Contains("MessageBox")).ToList()
-                                           mensajes.Add(caja.Text) : caja.Close()
-                                       Next
-                                   End Sub
             Try
                 Dim dgv = CType(Ctl(f, "DGVPuntosTopograficos"), DataGridView)
                 dgv.BindingContext = f.BindingContext
                 Ejecutar(f, "FEditPuntosTopograficos_Shown", f, EventArgs.Empty)
                 dgv.Rows(1).Cells(1).Value = DBNull.Value
-                reloj.Start()
-                Ejecutar(f, "BAceptar_Click", f, EventArgs.Empty)
-                Assert.Equal({"Dato incompleto"}, mensajes)
+                Assert.Equal({"Dato incompleto"}, MensajesAl(Sub() Ejecutar(f, "BAceptar_Click", f, EventArgs.Empty)))
                 Assert.Equal({1, 1}, {dgv.CurrentCell.RowIndex, dgv.CurrentCell.ColumnIndex})
             Finally
-                reloj.Stop()
                 f.Close()
             End Try
         End Sub

@@ -90,19 +90,11 @@ Public Class SIGReglasTests
         Dim sig As FSIG = CruzarCapa(18, 0, CrearShapefile("lineas18", SHP_POLYLINE, 1200, 2400, 1200, 2100, 1250, 2100, 1250, 2400))
         Formulario("FCruzDetectadosSIG").Dispose()
         Dim detectados As FCruzDetectadosSIG = Formulario("FCruzDetectadosSIG")
-        Dim mensajes As New List(Of String)
-        Dim reloj As New Timer With {.Interval = 100}
-        AddHandler reloj.Tick, Sub()
-                                   For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(v) v.Visible AndAlso v.GetType().FullName.Contains("MessageBox")).ToList()
-                                       mensajes.Add(caja.Text) : caja.Close()
-                                   Next
-                               End Sub
+        Dim mensajes As List(Of String) = Nothing
         AlMostrar(detectados, Sub()
                                   Dim tabla As DataGridView = Campo(detectados, "_DGVCruzamientos")
                                   tabla.Rows(1).Cells(1).Value = " cruzamiento 1"
-                                  reloj.Start()
-                                  Llamar(detectados, "BAceptar_Click", detectados, EventArgs.Empty)
-                                  reloj.Stop()
+                                  mensajes = MensajesAl(Sub() Llamar(detectados, "BAceptar_Click", detectados, EventArgs.Empty))
                                   detectados.Close()
                               End Sub)
         Assert.NotEqual(DialogResult.OK, CType(detectados.ShowDialog(Campo(sig, "listaCruzamientos"), Campo(sig, "listaDatosCruzamientosSIG"), sig.GetListaPuntosPlanta()), DialogResult))
