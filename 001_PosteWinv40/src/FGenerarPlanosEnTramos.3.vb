@@ -162,7 +162,7 @@ Partial Public Class FGenerarPlanosEnTramos
             FPlanos.GetPlanta.CalcularMaximasDistanciasEnPuntosCables(i, distMaxX, distMaxY)
             ' Labels sit 3 units above the highest cable point. For example, 200 + 12 + 3 = 215.
             tmpPuntoDenominacion.SetY(desplazamientoYEnTramosPlanta + distMaxY + 3)
-            DibujarEntidadPlanta(denominacionApoyo)
+            DibujarEntidadPlanta(denominacionApoyo, False)
 
             'Si el apoyo es de ángulo y no es el primero o el último (tmp), debemos dibujar
             'la denominación adicional
@@ -173,7 +173,7 @@ Partial Public Class FGenerarPlanosEnTramos
                 ' Angle supports other than the first and last get a second label, displaced like
                 ' the duplicated profile section.
                 tmpPuntoDenominacion.SetX(tmpPuntoDenominacion.GetX + DESP_X_APOYO_ANG_PLANO_GEN)
-                DibujarEntidadPlanta(denominacionApoyo)
+                DibujarEntidadPlanta(denominacionApoyo, False)
             End If
         Next i
     End Sub

@@ -548,6 +548,7 @@ Partial Public Class FGenerarPlanosEnTramos
             ' DESP_X_APOYO_ANG_PLANO_GEN and y = desplazamientoYEnTramosPlanta. Each segment index
             ' adds one more fixed gap.
             PlanoGUI.SelMove(125000 + listasTmp.listaPuntosAngulosYUltimoPerfil(tramos).GetX() + (tramos * DESP_X_APOYO_ANG_PLANO_GEN), desplazamientoYEnTramosPlanta - 150, 0)
+            PlanoGUI.SelClear()
             PlanoGUI.EntityErase(idPoligono, -1)
 
             PlanoGUI.Regen()
@@ -639,7 +640,6 @@ Partial Public Class FGenerarPlanosEnTramos
     End Sub
 
     Private Sub EliminarPlantaOriginal()
-        ' No SelClear runs first, so the erase covers whatever the selection already holds.
         SeleccionarPlantaOriginal()
 
         PlanoGUI.SelErase()

@@ -10,6 +10,9 @@ namespace VeCADStandIn
     {
         private int curLayer, curColor = 256, curLinetype;
 
+        /// <summary>The control's "true" in its sbyte results: -1, VB's True, as the program reads it with Not and CBool.</summary>
+        private const sbyte VbTrue = -1;
+
         private int CurLayer => dwg.FindLayer(curLayer) != null ? curLayer : dwg.Layers[0].Handle;
 
         private Drawing.Entity Add(int type, IEnumerable<double[]> points, Action<Drawing.Entity> set = null)
@@ -69,10 +72,10 @@ namespace VeCADStandIn
         {
             var e = E(hEnt);
             if (e == null) return 0;
+            // An erased entity keeps its place in the selection, so a walk of the selection that erases goes on to the next one.
             e.Deleted = bErase != 0;
-            selection.Remove(hEnt);
             Invalidate();
-            return 1;
+            return VbTrue;
         }
 
         public int EntityGetType(int hEnt) => E(hEnt)?.Type ?? 0;
@@ -89,7 +92,7 @@ namespace VeCADStandIn
 
         public void EntityPutVisible(int hEnt, int bVisible) { var e = E(hEnt); if (e != null) { e.Visible = bVisible != 0; Invalidate(); } }
 
-        public sbyte EntityGetVisible(int hEnt) => (sbyte)(E(hEnt)?.Visible == true ? 1 : 0);
+        public sbyte EntityGetVisible(int hEnt) => E(hEnt)?.Visible == true ? VbTrue : (sbyte)0;
 
         public int EntityGetNumPaths(int hEnt) => E(hEnt)?.Points.Count > 0 ? 1 : 0;
 
@@ -100,7 +103,7 @@ namespace VeCADStandIn
             var e = E(hEnt);
             if (e == null || iVer < 0 || iVer >= e.Points.Count) return 0;
             pX = e.Points[iVer][0]; pY = e.Points[iVer][1];
-            return 1;
+            return VbTrue;
         }
 
         public void EntityMove(int hEnt, double dX, double dY, double dZ)
@@ -126,7 +129,7 @@ namespace VeCADStandIn
             var e = E(hEnt);
             if (e == null || iVer < 0 || iVer >= e.Points.Count) return 0;
             Out(e.Points[iVer], ref pX, ref pY, ref pZ);
-            return 1;
+            return VbTrue;
         }
 
         public sbyte PlinePutVer(int hEnt, int iVer, double x, double y, double z)
@@ -135,7 +138,7 @@ namespace VeCADStandIn
             if (e == null || iVer < 0 || iVer >= e.Points.Count) return 0;
             e.Points[iVer] = P(x, y, z);
             Invalidate();
-            return 1;
+            return VbTrue;
         }
 
         public void PlinePutWidth(int hEnt, double width) { var e = E(hEnt); if (e != null) e.LineWidth = width; }
@@ -212,7 +215,7 @@ namespace VeCADStandIn
                 Add(e.Type, after, k => { k.Layer = e.Layer; k.Color = e.Color; k.Linetype = e.Linetype; k.Owner = e.Owner; k.LineWidth = e.LineWidth; });
             e.Points = before.Count > 1 ? before : after;
             Invalidate();
-            return 1;
+            return VbTrue;
         }
 
         private static double[] Lerp(double[] a, double[] b, double t) => new[] { a[0] + (b[0] - a[0]) * t, a[1] + (b[1] - a[1]) * t, a[2] + (b[2] - a[2]) * t };
@@ -249,7 +252,7 @@ namespace VeCADStandIn
         {
             if (E(hEnt) == null) return 0;
             edges.Add(hEnt);
-            return 1;
+            return VbTrue;
         }
 
         // ---------------------------------------------------------------- layers and linetypes
@@ -287,14 +290,14 @@ namespace VeCADStandIn
             int h = GetLayerByName(szName);
             if (h == 0) return 0;
             curLayer = h;
-            return 1;
+            return VbTrue;
         }
 
         public sbyte SetCurLayerByID(int iD)
         {
             if (dwg.FindLayer(iD) == null) return 0;
             curLayer = iD;
-            return 1;
+            return VbTrue;
         }
 
         public void SetCurColor(int color) => curColor = color;
@@ -314,7 +317,7 @@ namespace VeCADStandIn
             int h = GetLinetypeByName(szName);
             if (h == 0) return 0;
             curLinetype = h;
-            return 1;
+            return VbTrue;
         }
 
         // ---------------------------------------------------------------- blocks
@@ -338,7 +341,7 @@ namespace VeCADStandIn
             e.Owner = hBlock;
             selection.Remove(hEnt);
             Invalidate();
-            return 1;
+            return VbTrue;
         }
 
         public int AddInsBlock(int hBlock, double x, double y, double z, double scale, double angle) =>
@@ -358,7 +361,7 @@ namespace VeCADStandIn
             selection.Remove(hEnt);
             if (bSelect != 0) selection.Add(hEnt);
             Invalidate();
-            return 1;
+            return VbTrue;
         }
 
         public void SelClear() { selection.Clear(); Invalidate(); }
@@ -482,7 +485,7 @@ namespace VeCADStandIn
             try
             {
                 dwg.Save(szFileName);
-                return 1;
+                return VbTrue;
             }
             catch (Exception ex) when (ex is System.IO.IOException || ex is UnauthorizedAccessException || ex is ArgumentException || ex is NotSupportedException)
             {

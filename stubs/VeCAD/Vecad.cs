@@ -178,8 +178,11 @@ namespace VeCADStandIn
                 commandPoints.Add(new[] { x, y });
                 if (commandPoints.Count < 2) return;
                 double[] a = commandPoints[0], b = commandPoints[1];
+                double d = Math.Sqrt((b[0] - a[0]) * (b[0] - a[0]) + (b[1] - a[1]) * (b[1] - a[1]));
                 if (command == 106) ViewRect(Math.Min(a[0], b[0]), Math.Min(a[1], b[1]), Math.Max(a[0], b[0]), Math.Max(a[1], b[1]));
-                else Raise(s => s.Distance(a[0], a[1], b[0], b[1], Math.Sqrt((b[0] - a[0]) * (b[0] - a[0]) + (b[1] - a[1]) * (b[1] - a[1])) * distScale));
+                else Raise(s => s.Distance(a[0], a[1], b[0], b[1], d * distScale));
+                // The measured distance is shown to the user, times the distance scale as the Distance handlers leave it.
+                if (command == 952) MessageBox.Show(this, (d * distScale).ToString("0.00"), "Distancia");
                 command = 0; commandPoints.Clear();
                 return;
             }

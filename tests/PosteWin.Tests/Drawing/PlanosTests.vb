@@ -78,13 +78,42 @@ Public Class PlanosTests
         IntroducirPuntos(planos)
         Dim generar As Form = Formulario("FGenerarPlanosEnTramos")
         Try
-            Llamar(generar, "Show", False, False, 100.0)
-            Dim gui As AxVecad = CType(Campo(generar, "_PlanoGUI"), AxVecad)
+            Llamar(generar, "Show", True, False, 100.0)
             Dim ruta As String = Path.Combine(Directorio, "tramos.dwg")
-            Directory.CreateDirectory(Directorio)
-            Assert.NotEqual(0, gui.FileSaveAs(ruta))
+            File.Delete(ruta)
+            ' El botón Guardar plano guarda el fichero elegido sin mensaje de error.
+            Assert.Empty(ConCuadroDeFichero(ruta, Sub() Llamar(generar, "BGuardarPlano_Click", generar, EventArgs.Empty)))
             Dim lineas As String() = File.ReadAllLines(ruta)
             Assert.Contains(lineas, Function(l) l.StartsWith("ENTITY") AndAlso l.Contains(vbTab & "Estaciones" & vbTab))
+        Finally
+            generar.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GenerarPlanoEnTramosSinConservarLaPlantaDaACadaTramoSuPlanta()
+        Dim planos As FPlanos = AbrirPlanos()
+        IntroducirPuntos(planos)
+        Dim generar As Form = Formulario("FGenerarPlanosEnTramos")
+        Try
+            Llamar(generar, "Show", False, False, 100.0)
+            Dim gui As AxVecad = CType(Campo(generar, "_PlanoGUI"), AxVecad)
+            Dim y As Double = CDbl(Campo(generar, "desplazamientoYEnTramosPlanta"))
+            ' Los tramos de 0 a 120 m y de 120 a 200 m (tras el giro) quedan uno tras otro, 100 más allá en x, cada uno en su
+            ' banda de ±150 en y: con su traza, sus apoyos y sus rótulos, y de la planta original no queda nada.
+            Dim tramos As Double()() = {New Double() {0, 120}, New Double() {220, 300}}
+            For Each capa As String In {"Traza__ptw_", "Apoyos__ptw_", "Denominación apoyos__ptw_"}
+                Dim puntos As New List(Of Double())
+                Dim id As Integer = gui.LayerGetFirstEntity(gui.GetLayerByName(capa))
+                Do While id <> 0
+                    Dim x, yEnt As Double
+                    gui.EntityGetVer(id, 0, x, yEnt)
+                    If yEnt > y - 150 OrElse capa = "Traza__ptw_" Then puntos.Add({x, yEnt})
+                    id = gui.LayerGetNextEntity(gui.GetLayerByName(capa), id)
+                Loop
+                Assert.All(puntos, Sub(p) Assert.Contains(tramos, Function(t) p(0) >= t(0) - 2 AndAlso p(0) <= t(1) + 2 AndAlso Math.Abs(p(1) - y) <= 150))
+                Assert.All(tramos, Sub(t) Assert.Contains(puntos, Function(p) p(0) >= t(0) - 2 AndAlso p(0) <= t(1) + 2))
+            Next
         Finally
             generar.Close()
         End Try
@@ -153,11 +182,19 @@ Public Class PlanosTests
         Assert.Equal(escala / 2, CDbl(Campo(planos, "escalaPlanos")), 9)
 
         ' Las cotas del perfil se dibujan a cuatro veces: de (60, 400) a (120, 720) hay 60 m en horizontal y 80 m en
-        ' vertical, 100 m, y la escala de distancias del control pasa a dar esa medida.
+        ' vertical, 100 m, y la escala de distancias del control pasa a dar esa medida, la que ve el usuario.
         gui.PutDistScale(1)
         Llamar(planos, "BMedirDistancia_Click", planos, EventArgs.Empty)
         Clic(gui, 60, 400)
-        Clic(gui, 120, 720)
+        Dim medida As String = Nothing
+        ConDialogos(Sub(abierto)
+                        medida = CStr(Campo(abierto, "msgbox_text"))
+                        abierto.DialogResult = DialogResult.OK
+                    End Sub, Function()
+                                 Clic(gui, 120, 720)
+                                 Return Nothing
+                             End Function)
+        Assert.InRange(CDbl(medida), 99.0, 101.0)
         Dim esperada As Double = 100 / Math.Sqrt(60 * 60 + 320 * 320)
         Assert.InRange(gui.GetDistScale(), esperada * 0.99, esperada * 1.01)
     End Sub

@@ -56,7 +56,7 @@ Public Class ReglasPlanosTests
             Llamar(planos, "BMedirDistancia_Click", planos, EventArgs.Empty)
             ' Clics junto a los puntos del terreno (0, 100) y (120, 105), dibujados con la cota a cuatro veces.
             Clic(gui, 0.5, 401)
-            Clic(gui, 119.5, 419)
+            MensajesAl(Sub() Clic(gui, 119.5, 419))
             Assert.Equal(Math.Sqrt(120 * 120 + 5 * 5) / Math.Sqrt(120 * 120 + 20 * 20), gui.GetDistScale(), 9)
         Finally
             Llamar(planos, "BSnapToNone_Click", planos, EventArgs.Empty)
