@@ -375,13 +375,13 @@ namespace VeCADStandIn
             return selection.Count;
         }
 
-        /// <summary>Selects the entities with a point inside the polygon entity (bInside) or touching it.</summary>
+        /// <summary>Selects the entities with a point inside the polygon entity (bInside) or touching it; the polygon itself is the shape selected by, not selected.</summary>
         public int SelectByPolygon(int hPolygon, int bInside, int bSelect)
         {
             var polygon = E(hPolygon);
             if (polygon == null) return 0;
             int n = 0;
-            foreach (var e in dwg.ModelEntities().ToList())
+            foreach (var e in dwg.ModelEntities().Where(k => k != polygon).ToList())
             {
                 var pts = dwg.Outline(e).ToList();
                 bool hit = bInside != 0 ? pts.Count > 0 && pts.Any(p => Drawing.Inside(polygon.Points, p[0], p[1])) : pts.All(p => Drawing.Inside(polygon.Points, p[0], p[1]));
