@@ -80,7 +80,6 @@ Public Class PlanosTests
         Try
             Llamar(generar, "Show", True, False, 100.0)
             Dim ruta As String = Path.Combine(Directorio, "tramos.dwg")
-            File.Delete(ruta)
             ' El botón Guardar plano guarda el fichero elegido sin mensaje de error.
             Assert.Empty(ConCuadroDeFichero(ruta, Sub() Llamar(generar, "BGuardarPlano_Click", generar, EventArgs.Empty)))
             Dim lineas As String() = File.ReadAllLines(ruta)
