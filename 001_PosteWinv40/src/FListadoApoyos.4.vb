@@ -269,7 +269,9 @@ Partial Public Class FListadoApoyos
                 DGVApoyos.Rows(apoyoActual).Cells(DGV_COLUMS_HAS.ALTURA_CONDUCTOR).Value = 0
             End If
 
-            If (DGVApoyos.Rows(apoyoActual).Cells(DGV_COLUMS_HAS.ALTURA_CONDUCTOR).Value > 200.0) Then
+            If Not IsNumeric(DGVApoyos.Rows(apoyoActual).Cells(DGV_COLUMS_HAS.ALTURA_CONDUCTOR).Value) Then
+                ' Mono's grid keeps "" where Windows gives DBNull: VerificarCampos below refuses the empty height.
+            ElseIf (DGVApoyos.Rows(apoyoActual).Cells(DGV_COLUMS_HAS.ALTURA_CONDUCTOR).Value > 200.0) Then
                 DGVApoyos.Rows(apoyoActual).Cells(DGV_COLUMS_HAS.ALTURA_CONDUCTOR).Value = 200.0
             Else
 
@@ -372,6 +374,8 @@ Partial Public Class FListadoApoyos
 
     Private Sub FListadoApoyos_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
+        ' Mono keeps the current cell and its combo editor past the rows cleared below, and the next load then throws.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then DGVApoyos.CurrentCell = Nothing
         DSApoyos.Tables(0).Rows.Clear()
         ' Any close other than OK, including the cancel button and Escape, restores the saved
         ' heights.

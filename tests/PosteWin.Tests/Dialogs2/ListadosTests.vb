@@ -134,10 +134,23 @@ Namespace Dialogs2
         <Fact>
         Public Sub LaAlturaEditadaEnElListadoDeApoyosSeLimitaA200()
             Dim general As CGeneral = LineaCalculada()
-            ' Una ventana nueva: la rejilla de Mono no se deja cargar dos veces (las otras pruebas ya abrieron la suya).
-            Ventana("FListadoApoyos").Dispose()
             EditarYAceptar("FListadoApoyos", "DGVApoyos", "BListadoDeApoyos_Click", 1, 4, 300.0)
             Assert.InRange(general.GetListadoApoyos(1).GetAltura(), 190.0, 200.0)
+        End Sub
+
+        <Fact>
+        Public Sub UnaAlturaVaciaEnElListadoDeApoyosSeRechazaConSuMensaje()
+            Dim general As CGeneral = LineaCalculada()
+            Dim mensajes = MensajesAl(Sub() EditarYAceptar("FListadoApoyos", "DGVApoyos", "BListadoDeApoyos_Click", 1, 4, ""))
+            Assert.Equal({"Dato incompleto"}, mensajes.ToArray())
+            Assert.Equal(14.0, general.GetListadoApoyos(1).GetAltura())
+        End Sub
+
+        <Fact>
+        Public Sub ElListadoDeApoyosSeAbreDosVeces()
+            LineaCalculada()
+            Filas("FListadoApoyos", "DGVApoyos", "BListadoDeApoyos_Click")
+            Assert.Equal(3, Filas("FListadoApoyos", "DGVApoyos", "BListadoDeApoyos_Click").Count)
         End Sub
 
         <Fact>
