@@ -326,7 +326,8 @@ Partial Public Class FEditarApoyo
     End Sub
 
     Private Sub ValidarAlturaMinima(ByVal sender As Object, ByVal e As EventArgs) Handles TBAlturaUtil.LostFocus
-
+        ' A value that is not a number has been refused by ValidarNumerico; there is no height to compare.
+        If Not IsNumeric(TBAlturaUtil.Text) Then Exit Sub
         If apoyoClonado.GetIndexFuncion = 0 Then
             ' Under Option Compare Text the text is converted to a number for this comparison.
             ' With function index 0 the minimum is ground clearance plus the longest suspension

@@ -41,6 +41,33 @@ Namespace Dialogs2
             Assert.Equal("2", general.GetListadoApoyos(1).GetDenominacion)
         End Sub
 
+        <Fact>
+        Public Sub UnaAlturaUtilVaciaSeRechazaConSuMensaje()
+            Dim general As CGeneral = CrearLineaTresApoyos()
+            general.SetConfiguracionGeneral(New CConfiguracionGeneral())
+            Dim editor As Form = Ventana("FEditarApoyo")
+            Dim mensajes As List(Of String) = Nothing
+            Dim fallo As Exception = Nothing
+            AlMostrar(editor, Sub()
+                                  Dim altura As Control = Ctl(editor, "TBAlturaUtil")
+                                  altura.Text = ""
+                                  ' Al dejar la casilla: su comprobación numérica y luego la de la altura mínima.
+                                  Try
+                                      mensajes = MensajesAl(Sub()
+                                                                Ejecutar(editor, "ValidarNumerico", altura, EventArgs.Empty)
+                                                                Ejecutar(editor, "ValidarAlturaMinima", altura, EventArgs.Empty)
+                                                            End Sub)
+                                  Catch ex As Exception
+                                      fallo = ex
+                                  End Try
+                                  Pulsar(editor, "BCancelar")
+                              End Sub)
+            Ejecutar(editor, "ShowDialog", 1)
+            Assert.Null(fallo)
+            Assert.Equal({"Valor inválido"}, mensajes.ToArray())
+            Assert.Equal(14.0, general.GetListadoApoyos(1).GetAltura)
+        End Sub
+
     End Class
 
 End Namespace
