@@ -103,6 +103,24 @@ Namespace Dialogs2
             Assert.Equal(80.25, CDbl(Ejecutar(f, "GetDistPuntoColisionSeleccionado")))
         End Sub
 
+        <Fact>
+        Public Sub UnAnguloVacioNoSeAceptaYElDialogoSigueAbierto()
+            Dim f As Form = Ventana("FAnguloLinea")
+            Dim mensajes As List(Of String) = Nothing
+            Dim sigueAbierto As Boolean
+            AlMostrar(f, Sub()
+                             Ctl(f, "TBAngulo").Text = ""
+                             mensajes = MensajesAl(Sub() Pulsar(f, "BAceptar"))
+                             sigueAbierto = f.DialogResult = DialogResult.None
+                             Ctl(f, "TBAngulo").Text = "45"
+                             Pulsar(f, "BAceptar")
+                         End Sub)
+            Assert.Equal(DialogResult.OK, CType(Ejecutar(f, "ShowDialog", 90.0), DialogResult))
+            Assert.Equal({"Dato incompleto"}, mensajes.ToArray())
+            Assert.True(sigueAbierto)
+            Assert.Equal("45", Ctl(f, "TBAngulo").Text)
+        End Sub
+
     End Class
 
 End Namespace
