@@ -217,6 +217,12 @@ Public Class FCoordenadasTrazadoSIG
         End If
     End Sub
 
+    Private Sub BAceptar_Click(sender As Object, e As EventArgs) Handles BAceptar.Click
+        ' Mono's grid raises no RowValidating: each point is checked here, and a refused one keeps the dialog open.
+        DGVCoordendasUTM.EndEdit()
+        If Not MFuncionesGenericas.FilasValidas(DGVCoordendasUTM, 0, AddressOf VerificarCampos) Then Me.DialogResult = Windows.Forms.DialogResult.None
+    End Sub
+
     Private Sub DGVCoordenadasUTM_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGVCoordendasUTM.CellFormatting
         ' The DBNull check comes first, and only the displayed text is trimmed.
         If e.RowIndex > -1 AndAlso e.Value IsNot DBNull.Value AndAlso Not String.IsNullOrEmpty(e.Value) Then

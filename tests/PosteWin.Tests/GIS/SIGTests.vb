@@ -218,6 +218,25 @@ Public Class SIGTests
         Assert.Equal(1305, perfil.Last.GetCoordenadas.GetX, 6)
     End Sub
 
+    <Fact>
+    Public Sub UnPuntoVacioDelTrazadoSeRechazaConSuMensaje()
+        Dim sig As FSIG = NuevoSIG()
+        Trazar(sig, 1105, 2255, 1305, 2255)
+        Dim f As Form = Formulario("FCoordenadasTrazadoSIG")
+        Dim mensajes As List(Of String) = Nothing
+        Dim sigueAbierto As Boolean
+        AlMostrar(f, Sub()
+                         f.Pulsar("BAgregarNuevoPunto")
+                         mensajes = MensajesAl(Sub() f.Pulsar("BAceptar"))
+                         sigueAbierto = f.DialogResult = DialogResult.None
+                         f.Pulsar("BCancelar")
+                     End Sub)
+        Llamar(sig, "BCoordenadasTrazado_Click", sig, EventArgs.Empty)
+        Assert.Equal({"Dato incompleto"}, mensajes.ToArray())
+        Assert.True(sigueAbierto)
+        Assert.Equal(2, sig.GetListaPuntosPlanta().Count)
+    End Sub
+
 End Class
 
 End Namespace
