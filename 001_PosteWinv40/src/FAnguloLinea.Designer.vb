@@ -50,7 +50,6 @@ Partial Class FAnguloLinea
         'BAceptar
         '
         Me.BAceptar.BackColor = System.Drawing.SystemColors.Control
-        Me.BAceptar.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.BAceptar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.BAceptar.ImageIndex = 0
         Me.BAceptar.ImageList = Me.ListaImagenes

@@ -163,8 +163,8 @@ Public Class FAnguloLinea
     ''' <param name="e">Parametro que almacena los argumentos del evento "click" sobre el formulario "FAnguloLinea".</param>
     ''' <remarks>Sin requisitos previos</remarks>
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
-        ' A refused angle keeps the dialog open (the designer's DialogResult would close it).
-        If Not VerificaAngulo() Then Me.DialogResult = Windows.Forms.DialogResult.None
+        ' Only an accepted angle closes the dialog: a refused one keeps it open.
+        If VerificaAngulo() Then Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
 End Class

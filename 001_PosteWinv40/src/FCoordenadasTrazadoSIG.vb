@@ -218,9 +218,9 @@ Public Class FCoordenadasTrazadoSIG
     End Sub
 
     Private Sub BAceptar_Click(sender As Object, e As EventArgs) Handles BAceptar.Click
-        ' Mono's grid raises no RowValidating: each point is checked here, and a refused one keeps the dialog open.
+        ' Mono's grid raises no RowValidating: each point is checked here, and only valid points close the dialog.
         DGVCoordendasUTM.EndEdit()
-        If Not MFuncionesGenericas.FilasValidas(DGVCoordendasUTM, 0, AddressOf VerificarCampos) Then Me.DialogResult = Windows.Forms.DialogResult.None
+        If MFuncionesGenericas.FilasValidas(DGVCoordendasUTM, 0, AddressOf VerificarCampos) Then Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub DGVCoordenadasUTM_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGVCoordendasUTM.CellFormatting

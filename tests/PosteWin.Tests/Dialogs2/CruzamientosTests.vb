@@ -108,10 +108,12 @@ Namespace Dialogs2
             Dim f As Form = Ventana("FAnguloLinea")
             Dim mensajes As List(Of String) = Nothing
             Dim sigueAbierto As Boolean
+            Dim cierres As Integer
             AlMostrar(f, Sub()
+                             AddHandler f.FormClosing, Sub() cierres += 1
                              Ctl(f, "TBAngulo").Text = ""
                              mensajes = MensajesAl(Sub() Pulsar(f, "BAceptar"))
-                             sigueAbierto = f.DialogResult = DialogResult.None
+                             sigueAbierto = cierres = 0
                              Ctl(f, "TBAngulo").Text = "45"
                              Pulsar(f, "BAceptar")
                          End Sub)

@@ -225,10 +225,12 @@ Public Class SIGTests
         Dim f As Form = Formulario("FCoordenadasTrazadoSIG")
         Dim mensajes As List(Of String) = Nothing
         Dim sigueAbierto As Boolean
+        Dim cierres As Integer
         AlMostrar(f, Sub()
+                         AddHandler f.FormClosing, Sub() cierres += 1
                          f.Pulsar("BAgregarNuevoPunto")
                          mensajes = MensajesAl(Sub() f.Pulsar("BAceptar"))
-                         sigueAbierto = f.DialogResult = DialogResult.None
+                         sigueAbierto = cierres = 0
                          f.Pulsar("BCancelar")
                      End Sub)
         Llamar(sig, "BCoordenadasTrazado_Click", sig, EventArgs.Empty)
