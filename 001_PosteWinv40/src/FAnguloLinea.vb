@@ -37,7 +37,10 @@ Public Class FAnguloLinea
         TBAngulo.Text = angulo
         ' The text is set before showing, so TextChanged brings the incoming angle into range and
         ' Load then selects it.
-        Return MyBase.ShowDialog()
+        Dim resultado As DialogResult = MyBase.ShowDialog()
+        ' A cancelled dialog keeps the angle it was given: the crossing editor reads this box again.
+        If resultado <> Windows.Forms.DialogResult.OK Then TBAngulo.Text = angulo
+        Return resultado
 
     End Function
 

@@ -114,13 +114,13 @@ Namespace Dialogs2
                              Ctl(f, "TBAngulo").Text = ""
                              mensajes = MensajesAl(Sub() Pulsar(f, "BAceptar"))
                              sigueAbierto = cierres = 0
-                             Ctl(f, "TBAngulo").Text = "45"
-                             Pulsar(f, "BAceptar")
+                             Pulsar(f, "BCancelar")
                          End Sub)
-            Assert.Equal(DialogResult.OK, CType(Ejecutar(f, "ShowDialog", 90.0), DialogResult))
+            Assert.Equal(DialogResult.Cancel, CType(Ejecutar(f, "ShowDialog", 90.0), DialogResult))
             Assert.Equal({"Dato incompleto"}, mensajes.ToArray())
             Assert.True(sigueAbierto)
-            Assert.Equal("45", Ctl(f, "TBAngulo").Text)
+            ' Cancelado, queda el ángulo que tenía: el editor de cruzamientos vuelve a leerlo.
+            Assert.Equal("90", Ctl(f, "TBAngulo").Text)
         End Sub
 
     End Class
