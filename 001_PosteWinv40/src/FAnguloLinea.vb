@@ -37,7 +37,10 @@ Public Class FAnguloLinea
         TBAngulo.Text = angulo
         ' The text is set before showing, so TextChanged brings the incoming angle into range and
         ' Load then selects it.
-        Return MyBase.ShowDialog()
+        Dim resultado As DialogResult = MyBase.ShowDialog()
+        ' A cancelled dialog keeps the angle it was given: the crossing editor reads this box again.
+        If resultado <> Windows.Forms.DialogResult.OK Then TBAngulo.Text = angulo
+        Return resultado
 
     End Function
 
@@ -163,7 +166,8 @@ Public Class FAnguloLinea
     ''' <param name="e">Parametro que almacena los argumentos del evento "click" sobre el formulario "FAnguloLinea".</param>
     ''' <remarks>Sin requisitos previos</remarks>
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
-
+        ' Only an accepted angle closes the dialog: a refused one keeps it open.
+        If VerificaAngulo() Then Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
 End Class

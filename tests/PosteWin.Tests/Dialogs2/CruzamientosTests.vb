@@ -103,6 +103,26 @@ Namespace Dialogs2
             Assert.Equal(80.25, CDbl(Ejecutar(f, "GetDistPuntoColisionSeleccionado")))
         End Sub
 
+        <Fact>
+        Public Sub UnAnguloVacioNoSeAceptaYElDialogoSigueAbierto()
+            Dim f As Form = Ventana("FAnguloLinea")
+            Dim mensajes As List(Of String) = Nothing
+            Dim sigueAbierto As Boolean
+            Dim cierres As Integer
+            AlMostrar(f, Sub()
+                             AddHandler f.FormClosing, Sub() cierres += 1
+                             Ctl(f, "TBAngulo").Text = ""
+                             mensajes = MensajesAl(Sub() Pulsar(f, "BAceptar"))
+                             sigueAbierto = cierres = 0
+                             Pulsar(f, "BCancelar")
+                         End Sub)
+            Assert.Equal(DialogResult.Cancel, CType(Ejecutar(f, "ShowDialog", 90.0), DialogResult))
+            Assert.Equal({"Dato incompleto"}, mensajes.ToArray())
+            Assert.True(sigueAbierto)
+            ' Cancelado, queda el ángulo que tenía: el editor de cruzamientos vuelve a leerlo.
+            Assert.Equal("90", Ctl(f, "TBAngulo").Text)
+        End Sub
+
     End Class
 
 End Namespace
