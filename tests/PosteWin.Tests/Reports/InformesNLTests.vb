@@ -48,6 +48,37 @@ Namespace Reports
         End Sub
 
         <Fact>
+        Public Sub TablaTendidosNL_TerminaParaUnConductorNoLinealDelCatalogo()
+            ' The line's LA-56 as the program adds it from the shipped catalogue: "No lineal", with its curves.
+            PrepararConfiguracion()
+            LineaNLCalculada(
+                Sub(p)
+                    Dim enLinea As CConductorNL = MConfiguracionEjecutable.General.GetListadoConductoresEnLinea(0)
+                    Using seleccion As New FSeleccionarCables_NL()
+                        Invocar(seleccion, "FSeleccionarCables_Load", seleccion, EventArgs.Empty)
+                        Dim catalogo As CConductorNL = Invocar(seleccion, "ObtenerCableDisponible", "LA-56")
+                        catalogo.SetNumeroReferencia(1) : catalogo.SetNumCables(3)
+                        catalogo.SetAisladorSuspension(enLinea.GetAisladorSuspension) : catalogo.SetAisladorAmarre(enLinea.GetAisladorAmarre)
+                        catalogo.Clonar(enLinea)
+                    End Using
+                    Assert.False(enLinea.GetEsLineal)
+                    ' The zone's creep and after-load climate: the EDS one.
+                    Dim eds As CCondicionClimaNL = p.GetCondicionesClimasNL.GetListadoClimas()(0)(0)
+                    p.GetCondicionesClimaFluenciaCargaNL()(0).setClimaParaFluenciaLenta(eds)
+                    p.GetCondicionesClimaFluenciaCargaNL()(0).GetClimasParaDespuesDeCarga()(0) = eds
+                End Sub)
+
+            Using visor As New FVisorInformeTendidos_NL()
+                visor.Show(1, 0)
+                Dim pagina As String = PaginaMostrada(visor)
+
+                Assert.Contains("Tabla Despues de Fluencia", pagina)
+                Assert.Contains("Tabla Despues de Carga", pagina)
+                visor.Close()
+            End Using
+        End Sub
+
+        <Fact>
         Public Sub TablaLN_MuestraUnaFilaPorApoyoConSusVanos()
             LineaNLCalculada()
 
