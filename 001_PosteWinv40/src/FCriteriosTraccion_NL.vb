@@ -203,6 +203,9 @@ Public Class FCriteriosTraccion_NL
         ' Without this, reopening the same instance would clone tables on top of the extra ones
         ' and attach the handlers twice.
         EliminarEventosEnDGV()
+        ' Mono keeps the grid's current cell, still in edit, across the rows dropped below and
+        ' fails on it when the combo lists are refilled at the next opening.
+        DGVTraccion.CurrentCell = Nothing
         EliminarDataSetInnecesarios()
     End Sub
 

@@ -85,6 +85,30 @@ Namespace Dialogs2
             Assert.Equal(CType(1, ETipoCondicionesCable), flechas.GetCondicionCableFlechaMax)
         End Sub
 
+        <Fact>
+        Public Sub LosCriteriosDeTraccionSeAbrenOtraVezTrasCancelarUnaFilaSinClima()
+            ' A new NL project: one zone and no climate yet.
+            VentanaPrincipal()
+            Dim general As New CGeneralNL()
+            MConfiguracionEjecutable.General = general
+            general.SetParametrosDeCalculo(New CParametrosDeCalculoNL(True))
+            general.ResetearCriteriosTraccion()
+            Dim f As Form = Ventana("FCriteriosTraccion_NL")
+            ' A row added with no climate to choose, refused on Aceptar, and the dialog cancelled.
+            AlMostrar(f, Sub()
+                             Ejecutar(f, "BAgregarTraccion_Click", Nothing, EventArgs.Empty)
+                             Pulsar(f, "BAceptar")
+                             Pulsar(f, "BCancelar")
+                         End Sub)
+            Ejecutar(VentanaPrincipal(), "BCriteriosDeTracciónNL_Click", Nothing, EventArgs.Empty)
+            For vez As Integer = 1 To 2
+                Dim filas As Integer = -1
+                AlMostrar(f, Sub() filas = CType(Ctl(f, "DGVTraccion"), DataGridView).Rows.Count)
+                Ejecutar(VentanaPrincipal(), "BCriteriosDeTracciónNL_Click", Nothing, EventArgs.Empty)
+                Assert.Equal(0, filas)
+            Next
+        End Sub
+
     End Class
 
 End Namespace
