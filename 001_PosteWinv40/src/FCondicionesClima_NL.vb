@@ -697,6 +697,7 @@ Public Class FCondicionesClima_NL
 
         Dim pos As Integer
         Dim columIndex As Integer
+        Dim fila As Integer
 
 
         ' Guardamos la condición clima en el listado de eliminadas
@@ -722,11 +723,16 @@ Public Class FCondicionesClima_NL
 
         ' Eliminamos la fila de la tabla
         columIndex = DGVClima.CurrentCell.ColumnIndex
-        Me.DSClima.Tables(posZonaActual).Rows.RemoveAt(DGVClima.CurrentCell.RowIndex)
+        fila = DGVClima.CurrentCell.RowIndex
+        ' Mono leaves the current cell on a row removed from the table and fails on it at the next
+        ' move, delete or closing: the cell is let go first and set again on the row chosen above.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then DGVClima.CurrentCell = Nothing
+        Me.DSClima.Tables(posZonaActual).Rows.RemoveAt(fila)
 
         ' Posicionamos el foco
 
         If pos >= 0 Then
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then DGVClima.CurrentCell = DGVClima.Rows.Item(pos).Cells(columIndex)
             DGVClima.Rows.Item(pos).Cells(columIndex).Selected = True
         End If
 

@@ -7,6 +7,16 @@ Namespace Dialogs2
     ''' <summary>Ventanas del modo NL: listado de cantones, gráfica del cable y flechas de las catenarias.</summary>
     Public Class NLTests
 
+        ''' <summary>A new NL project, as the program starts one: one zone and no climate yet.</summary>
+        Private Shared Function ProyectoNLNuevo() As CGeneralNL
+            VentanaPrincipal()
+            Dim general As New CGeneralNL()
+            MConfiguracionEjecutable.General = general
+            general.SetParametrosDeCalculo(New CParametrosDeCalculoNL(True))
+            general.ResetearCriteriosTraccion()
+            Return general
+        End Function
+
         <Fact>
         Public Sub ElListadoDeCantonesNLMuestraElCantonCalculado()
             Dim general As CGeneralNL = CrearLineaTresApoyosNL()
@@ -87,12 +97,7 @@ Namespace Dialogs2
 
         <Fact>
         Public Sub LosCriteriosDeTraccionSeAbrenOtraVezTrasCancelarUnaFilaSinClima()
-            ' A new NL project: one zone and no climate yet.
-            VentanaPrincipal()
-            Dim general As New CGeneralNL()
-            MConfiguracionEjecutable.General = general
-            general.SetParametrosDeCalculo(New CParametrosDeCalculoNL(True))
-            general.ResetearCriteriosTraccion()
+            ProyectoNLNuevo()
             Dim f As Form = Ventana("FCriteriosTraccion_NL")
             ' A row added with no climate to choose, refused on Aceptar, and the dialog cancelled.
             AlMostrar(f, Sub()
@@ -106,6 +111,40 @@ Namespace Dialogs2
                 AlMostrar(f, Sub() filas = CType(Ctl(f, "DGVTraccion"), DataGridView).Rows.Count)
                 Ejecutar(VentanaPrincipal(), "BCriteriosDeTracciónNL_Click", Nothing, EventArgs.Empty)
                 Assert.Equal(0, filas)
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub LasCondicionesDeClimaSeCierranTrasEliminarDosClimas()
+            Dim parametros As CParametrosDeCalculoNL = ProyectoNLNuevo().GetParametrosDeCalculo()
+            For n As Integer = 1 To 6
+                Dim clima As New CCondicionClimaNL()
+                clima.SetDescripcion("Clima " & n) : clima.SetTemperatura(5 * n)
+                parametros.GetCondicionesClimasNL.GetListadoClimas()(0).Add(clima)
+            Next
+            Dim f As Form = Ventana("FCondicionesClima_NL")
+            Dim fallo As Exception = Nothing
+            Dim filas As Integer = -1
+            For vez As Integer = 1 To 2
+                ' The last climate deleted, a move to the first row, the new last one deleted, and Cancelar.
+                AlMostrar(f, Sub()
+                                 Dim dgv = CType(Ctl(f, "DGVClima"), DataGridView)
+                                 Try
+                                     dgv.CurrentCell = dgv.Rows(5).Cells(1)
+                                     Ejecutar(f, "BEliminarClima_Click", Nothing, EventArgs.Empty)
+                                     dgv.CurrentCell = dgv.Rows(0).Cells(1)
+                                     dgv.CurrentCell = dgv.Rows(4).Cells(1)
+                                     Ejecutar(f, "BEliminarClima_Click", Nothing, EventArgs.Empty)
+                                     filas = dgv.Rows.Count
+                                     Pulsar(f, "BCancelar")
+                                 Catch ex As Exception
+                                     fallo = ex
+                                 End Try
+                             End Sub)
+                Ejecutar(f, "ShowDialog", parametros)
+                Assert.Null(fallo)
+                Assert.Equal(4, filas)
+                Assert.False(f.Visible)
             Next
         End Sub
 
