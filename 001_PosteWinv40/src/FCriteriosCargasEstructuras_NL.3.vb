@@ -493,6 +493,9 @@ Partial Public Class FCriteriosCargasEstructuras_NL
     Private Sub CerrandoFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         FormFade(Me, "out")
         EliminarEventosEnDGV()
+        ' Mono keeps the grid's current cell across the rows dropped below and fails on it when
+        ' the form is shown again.
+        DGVCargasEstructuras.CurrentCell = Nothing
         EliminarDataSetInnecesarios()
     End Sub
 

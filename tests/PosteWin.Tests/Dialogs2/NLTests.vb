@@ -4,10 +4,10 @@ Imports Xunit
 
 Namespace Dialogs2
 
-    ''' <summary>Ventanas del modo NL: listado de cantones, gráfica del cable y flechas de las catenarias.</summary>
+    ''' <summary>Ventanas del modo NL: listado de cantones, gráfica del cable, flechas de las catenarias, criterios de tracción, climas y cargas sobre estructuras.</summary>
     Public Class NLTests
 
-        ''' <summary>A new NL project, as the program starts one: one zone and no climate yet.</summary>
+        ''' <summary>Un proyecto NL nuevo, como lo empieza el programa: una zona y aún ningún clima.</summary>
         Private Shared Function ProyectoNLNuevo() As CGeneralNL
             VentanaPrincipal()
             Dim general As New CGeneralNL()
@@ -99,7 +99,7 @@ Namespace Dialogs2
         Public Sub LosCriteriosDeTraccionSeAbrenOtraVezTrasCancelarUnaFilaSinClima()
             ProyectoNLNuevo()
             Dim f As Form = Ventana("FCriteriosTraccion_NL")
-            ' A row added with no climate to choose, refused on Aceptar, and the dialog cancelled.
+            ' Una fila añadida sin clima que elegir, rechazada al Aceptar, y el cuadro cancelado.
             AlMostrar(f, Sub()
                              Ejecutar(f, "BAgregarTraccion_Click", Nothing, EventArgs.Empty)
                              Pulsar(f, "BAceptar")
@@ -126,7 +126,7 @@ Namespace Dialogs2
             Dim fallo As Exception = Nothing
             Dim filas As Integer = -1
             For vez As Integer = 1 To 2
-                ' The last climate deleted, a move to the first row, the new last one deleted, and Cancelar.
+                ' Se elimina el último clima, se pasa a la primera fila, se elimina el nuevo último y se cancela.
                 AlMostrar(f, Sub()
                                  Dim dgv = CType(Ctl(f, "DGVClima"), DataGridView)
                                  Try
@@ -145,6 +145,24 @@ Namespace Dialogs2
                 Assert.Null(fallo)
                 Assert.Equal(4, filas)
                 Assert.False(f.Visible)
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub LosCriteriosDeCargasSobreEstructurasSeAbrenCadaVez()
+            Dim parametros As CParametrosDeCalculoNL = ProyectoNLNuevo().GetParametrosDeCalculo()
+            Dim eds As New CCondicionClimaNL()
+            eds.SetDescripcion("EDS") : eds.SetTemperatura(15)
+            parametros.GetCondicionesClimasNL.GetListadoClimas()(0).Add(eds)
+            Dim carga As New CCargaEstructuraNL()
+            carga.SetDescripcion("Tendido") : carga.SetCondicionClima(eds)
+            parametros.GetCargasSobreEstructurasNL()(0).Add(carga)
+            Dim f As Form = Ventana("FCriteriosCargasEstructuras_NL")
+            For vez As Integer = 1 To 3
+                Dim filas As Integer = -1
+                AlMostrar(f, Sub() filas = CType(Ctl(f, "DGVCargasEstructuras"), DataGridView).Rows.Count)
+                Ejecutar(f, "ShowDialog", parametros)
+                Assert.Equal(1, filas)
             Next
         End Sub
 
