@@ -4,8 +4,18 @@ Imports Xunit
 
 Namespace Dialogs2
 
-    ''' <summary>Ventanas del modo NL: listado de cantones, gráfica del cable y flechas de las catenarias.</summary>
+    ''' <summary>Ventanas del modo NL: listado de cantones, gráfica del cable, flechas de las catenarias, criterios de tracción, climas y cargas sobre estructuras.</summary>
     Public Class NLTests
+
+        ''' <summary>Un proyecto NL nuevo, como lo empieza el programa: una zona y aún ningún clima.</summary>
+        Private Shared Function ProyectoNLNuevo() As CGeneralNL
+            VentanaPrincipal()
+            Dim general As New CGeneralNL()
+            MConfiguracionEjecutable.General = general
+            general.SetParametrosDeCalculo(New CParametrosDeCalculoNL(True))
+            general.ResetearCriteriosTraccion()
+            Return general
+        End Function
 
         <Fact>
         Public Sub ElListadoDeCantonesNLMuestraElCantonCalculado()
@@ -83,6 +93,77 @@ Namespace Dialogs2
             Assert.False(flechas.GetSelFlechaMaxima)
             Assert.Equal("TMAX", flechas.GetCondicionClimaFlechaMax.GetDescripcion)
             Assert.Equal(CType(1, ETipoCondicionesCable), flechas.GetCondicionCableFlechaMax)
+        End Sub
+
+        <Fact>
+        Public Sub LosCriteriosDeTraccionSeAbrenOtraVezTrasCancelarUnaFilaSinClima()
+            ProyectoNLNuevo()
+            Dim f As Form = Ventana("FCriteriosTraccion_NL")
+            ' Una fila añadida sin clima que elegir, rechazada al Aceptar, y el cuadro cancelado.
+            AlMostrar(f, Sub()
+                             Ejecutar(f, "BAgregarTraccion_Click", Nothing, EventArgs.Empty)
+                             Pulsar(f, "BAceptar")
+                             Pulsar(f, "BCancelar")
+                         End Sub)
+            Ejecutar(VentanaPrincipal(), "BCriteriosDeTracciónNL_Click", Nothing, EventArgs.Empty)
+            For vez As Integer = 1 To 2
+                Dim filas As Integer = -1
+                AlMostrar(f, Sub() filas = CType(Ctl(f, "DGVTraccion"), DataGridView).Rows.Count)
+                Ejecutar(VentanaPrincipal(), "BCriteriosDeTracciónNL_Click", Nothing, EventArgs.Empty)
+                Assert.Equal(0, filas)
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub LasCondicionesDeClimaSeCierranTrasEliminarDosClimas()
+            Dim parametros As CParametrosDeCalculoNL = ProyectoNLNuevo().GetParametrosDeCalculo()
+            For n As Integer = 1 To 6
+                Dim clima As New CCondicionClimaNL()
+                clima.SetDescripcion("Clima " & n) : clima.SetTemperatura(5 * n)
+                parametros.GetCondicionesClimasNL.GetListadoClimas()(0).Add(clima)
+            Next
+            Dim f As Form = Ventana("FCondicionesClima_NL")
+            Dim fallo As Exception = Nothing
+            Dim filas As Integer = -1
+            For vez As Integer = 1 To 2
+                ' Se elimina el último clima, se pasa a la primera fila, se elimina el nuevo último y se cancela.
+                AlMostrar(f, Sub()
+                                 Dim dgv = CType(Ctl(f, "DGVClima"), DataGridView)
+                                 Try
+                                     dgv.CurrentCell = dgv.Rows(5).Cells(1)
+                                     Ejecutar(f, "BEliminarClima_Click", Nothing, EventArgs.Empty)
+                                     dgv.CurrentCell = dgv.Rows(0).Cells(1)
+                                     dgv.CurrentCell = dgv.Rows(4).Cells(1)
+                                     Ejecutar(f, "BEliminarClima_Click", Nothing, EventArgs.Empty)
+                                     filas = dgv.Rows.Count
+                                     Pulsar(f, "BCancelar")
+                                 Catch ex As Exception
+                                     fallo = ex
+                                 End Try
+                             End Sub)
+                Ejecutar(f, "ShowDialog", parametros)
+                Assert.Null(fallo)
+                Assert.Equal(4, filas)
+                Assert.False(f.Visible)
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub LosCriteriosDeCargasSobreEstructurasSeAbrenCadaVez()
+            Dim parametros As CParametrosDeCalculoNL = ProyectoNLNuevo().GetParametrosDeCalculo()
+            Dim eds As New CCondicionClimaNL()
+            eds.SetDescripcion("EDS") : eds.SetTemperatura(15)
+            parametros.GetCondicionesClimasNL.GetListadoClimas()(0).Add(eds)
+            Dim carga As New CCargaEstructuraNL()
+            carga.SetDescripcion("Tendido") : carga.SetCondicionClima(eds)
+            parametros.GetCargasSobreEstructurasNL()(0).Add(carga)
+            Dim f As Form = Ventana("FCriteriosCargasEstructuras_NL")
+            For vez As Integer = 1 To 3
+                Dim filas As Integer = -1
+                AlMostrar(f, Sub() filas = CType(Ctl(f, "DGVCargasEstructuras"), DataGridView).Rows.Count)
+                Ejecutar(f, "ShowDialog", parametros)
+                Assert.Equal(1, filas)
+            Next
         End Sub
 
     End Class
