@@ -13,6 +13,9 @@ Partial Public Class FControladorMDI
     Public Sub New()
 
         InitializeComponent()
+        ' Mono never enables the native window of the main form once it is made disabled, and then hands it every
+        ' click: it is made enabled, and the login in Shown still decides (through Enabled) whether its controls work.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then Me.Enabled = True
 
         ' DoubleBuffer only takes effect together with AllPaintingInWmPaint and UserPaint, which
         ' is why all three are set.

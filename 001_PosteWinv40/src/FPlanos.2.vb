@@ -47,7 +47,9 @@ Partial Public Class FPlanos
         ' &H83 is WM_NCCALCSIZE. Once the first load has scaled the form, every non-client size
         ' recalculation forces the window back to maximized. esPrimeraVez stays True until
         ' EscalarFormulario has run, so that first scaling is not overridden.
-        If m.Msg = &H83 And Not esPrimeraVez Then
+        ' Under Mono the MDI area makes this window Normal when another child is activated, and making it maximized
+        ' again here took the front (and the activation) back from that child: there it does so only while active.
+        If m.Msg = &H83 And Not esPrimeraVez AndAlso (Type.GetType("Mono.Runtime") Is Nothing OrElse If(MdiParent?.ActiveMdiChild, Me) Is Me) Then
             Me.WindowState = FormWindowState.Maximized
         End If
         MyBase.WndProc(m)
