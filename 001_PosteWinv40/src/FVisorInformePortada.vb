@@ -31,6 +31,9 @@ Public Class FVisorInformePortada
     End Sub
 
     Private Sub FVisorInformePortada_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono lays the viewer docked to fill a form that sizes itself out at the viewer's own size (102x1 once the
+        ' window is no longer maximized), so the report did not fill the window or vanished: there the form does not.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then Me.AutoSize = False
         ' The flag keeps scaling from being applied more than once.
         If esPrimeraVez Then
             MFuncionesGenericas.EscalarFormulario(Me)
