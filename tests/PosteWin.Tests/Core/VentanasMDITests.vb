@@ -46,6 +46,8 @@ Public Class VentanasMDITests
             reloj.Start()
             MensajesAl(Sub() Application.Run(New ApplicationContext(principal)))
         Finally
+            ' Oculta otra vez, como la dejan las demás pruebas.
+            VentanaPrincipal().Hide()
             AppDomain.CurrentDomain.SetData("DataDirectory", datos)
         End Try
         Assert.True(habilitada)
@@ -76,6 +78,8 @@ Public Class VentanasMDITests
             Assert.Equal(FormWindowState.Maximized, planos.WindowState)
             Assert.True(planos.Enabled)
         Finally
+            ' Oculta otra vez, como la dejan las demás pruebas.
+            VentanaPrincipal().Hide()
             AppDomain.CurrentDomain.SetData("DataDirectory", datos)
         End Try
     End Sub
@@ -101,6 +105,8 @@ Public Class VentanasMDITests
             visor.Close()
             Application.DoEvents()
         Finally
+            ' Oculta otra vez, como la dejan las demás pruebas.
+            VentanaPrincipal().Hide()
             AppDomain.CurrentDomain.SetData("DataDirectory", datos)
         End Try
     End Sub
