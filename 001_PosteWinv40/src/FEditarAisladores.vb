@@ -153,6 +153,9 @@ Partial Public Class FEditarAisladores
         ' This stays True until RowsRemoved fires, so the row being deleted is not validated on
         ' its way out.
         eliminandoAislador = True
+        ' Mono's grid moves to the next row before the removal and keeps that place after it, editing another row than
+        ' it shows (or the removed one, with a data error): the grid is left with no current cell.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then DGVTablaAisladores.CurrentCell = Nothing
     End Sub
 
     'PRE: ---
@@ -385,6 +388,10 @@ Partial Public Class FEditarAisladores
     End Sub
 
 #End Region
+
+    Private Sub AisladoresBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles AisladoresBindingSource.ListChanged
+        MFuncionesGenericas.QuitarFilasDeMas(DGVTablaAisladores, e)
+    End Sub
 
     Private Sub FEditarAisladores_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         CentrarNavegador()

@@ -487,6 +487,9 @@ Partial Public Class FEditarConductores
       ' The navigator's DeleteItem removes the row from the BindingSource. The deletion reaches
       ' the database only when Aceptar calls Update.
       eliminandoConductor = True
+      ' Mono's grid moves to the next row before the removal and keeps that place after it, editing another row than
+      ' it shows (or the removed one, with a data error): the grid is left with no current cell.
+      If Type.GetType("Mono.Runtime") IsNot Nothing Then DGVTablaConductores.CurrentCell = Nothing
    End Sub
 
    ''' <name>BAceptar_Click</name>
@@ -828,6 +831,10 @@ Partial Public Class FEditarConductores
       If Not e.RowIndex <= -1 AndAlso e.Value IsNot DBNull.Value AndAlso Not String.IsNullOrEmpty(CStr(e.Value)) Then
          e.Value = e.Value.ToString.Trim()
       End If
+   End Sub
+
+   Private Sub ConductoresBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles ConductoresBindingSource.ListChanged
+      MFuncionesGenericas.QuitarFilasDeMas(DGVTablaConductores, e)
    End Sub
 
    Private Sub FEditarConductores_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
