@@ -255,13 +255,17 @@ Public Class ParametrosDeCalculoTests
                            fila.Cells(columnaTemperatura).Value = "7"
                            fila.Cells(columnaTemperatura + 1).Value = ""
                            f.Pulsar("BAceptar")
-                           f.Pulsar("BCancelar")
                        End Sub
+        ' Still open after the message, with the row as the user left it.
+        Dim seguir = Sub(f As Form)
+                         Assert.Equal(7.0, CDbl(f.Buscar(Of DataGridView)(rejilla).Rows(1).Cells(columnaTemperatura).Value))
+                         f.Pulsar("BCancelar")
+                     End Sub
         Dim u = New Usuario().Luego(Of FParametrosDeCalculo)(Sub(f) f.Pulsar(boton))
         Select Case boton
-            Case "BCondicionesTraccionMaxima" : u.Luego(Of FCondicionesTraccionMaxima)(Sub(f) intentar(f))
-            Case "BCondicionesFlechaMaxim" : u.Luego(Of FCondicionesFlechaMaxima)(Sub(f) intentar(f))
-            Case Else : u.Luego(Of FCondicionesLimitantesTense)(Sub(f) intentar(f))
+            Case "BCondicionesTraccionMaxima" : u.Luego(Of FCondicionesTraccionMaxima)(Sub(f) intentar(f)).Luego(Of FCondicionesTraccionMaxima)(Sub(f) seguir(f))
+            Case "BCondicionesFlechaMaxim" : u.Luego(Of FCondicionesFlechaMaxima)(Sub(f) intentar(f)).Luego(Of FCondicionesFlechaMaxima)(Sub(f) seguir(f))
+            Case Else : u.Luego(Of FCondicionesLimitantesTense)(Sub(f) intentar(f)).Luego(Of FCondicionesLimitantesTense)(Sub(f) seguir(f))
         End Select
         u.Luego(Of FParametrosDeCalculo)(Sub(f) f.Pulsar("BCancelar")).Ejecutar(Function() New FParametrosDeCalculo().ShowDialog(200))
 
