@@ -341,7 +341,7 @@ Public Class FSeleccionarConductores
     ''' <remarks></remarks>
     Private Sub BEditCondDisponible_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BEditCondDisponible.Click
         If DGVConductoresDisponibles.CurrentRow IsNot Nothing Then
-            FPropiedadesConductorDisponible.ShowDialog(ObtenerConductor(DGVConductoresDisponibles.CurrentRow.Cells(0).Value, False))
+            FPropiedadesConductorDisponible.ShowDialog(CType(ObtenerConductor(DGVConductoresDisponibles.CurrentRow.Cells(0).Value, False), MClases_Genericas.CConductorDisponible))
         End If
     End Sub
     ''' <summary>
@@ -494,7 +494,7 @@ Public Class FSeleccionarConductores
     ''' <remarks></remarks>
     Private Sub DGVConductoresDisponibles_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVConductoresDisponibles.CellDoubleClick
         If DGVConductoresDisponibles.CurrentRow IsNot Nothing Then
-            FPropiedadesConductorDisponible.ShowDialog(ObtenerConductor(DGVConductoresDisponibles.CurrentRow.Cells(0).Value, False))
+            FPropiedadesConductorDisponible.ShowDialog(CType(ObtenerConductor(DGVConductoresDisponibles.CurrentRow.Cells(0).Value, False), MClases_Genericas.CConductorDisponible))
         End If
     End Sub
     ''' <summary>

@@ -13,11 +13,13 @@ Partial Public Class CatalogoTests
                 For Each fila In {({"Cadena U120BS (4 elementos)", 22, 0.73, 0.07}), ({"Cadena U160BS (4 elementos)", 26, 0.8, 0.08})}
                     CType(Campo(ventana, "bAnadirAislador"), ToolStripButton).PerformClick()
                     Application.DoEvents()
+                    Dim nueva As Integer = rejilla.Rows.Count - 1
                     For columna As Integer = 1 To 4
-                        Escribir(rejilla, rejilla.Rows.Count - 1, columna, CStr(fila(columna - 1)))
+                        rejilla.Escribir(nueva, columna, CStr(fila(columna - 1)))
+                        Application.DoEvents()
                     Next
                 Next
-                Escribir(rejilla, 0, 2, CStr(13.5))
+                rejilla.Escribir(0, 2, CStr(13.5))
                 rejilla.CurrentCell = rejilla.Rows(2).Cells(1)
                 CType(Campo(ventana, "bEliminarAislador"), ToolStripButton).PerformClick()
                 Application.DoEvents()
@@ -32,13 +34,20 @@ Partial Public Class CatalogoTests
         Assert.Equal(13.5, leidos.Single(Function(f) f.Denominación.StartsWith("Cadena U70BS (3"))._Peso__kg_, 6)
     End Sub
 
-    ''' <summary>El usuario va a la celda (la rejilla edita al entrar), escribe el texto y lo deja.</summary>
-    Private Shared Sub Escribir(rejilla As DataGridView, fila As Integer, columna As Integer, texto As String)
-        rejilla.CurrentCell = rejilla.Rows(fila).Cells(columna)
-        rejilla.BeginEdit(True)
-        rejilla.EditingControl.Text = texto
-        rejilla.EndEdit()
-        Application.DoEvents()
+    <Fact>
+    Public Sub PropiedadesDeUnConductorDelCatalogoSeVenDesdeLosCablesDeLaLinea()
+        Dim cuadro As New FSeleccionarConductores()
+        Dim catalogo As DBMS_Evravel_DataSet = Campo(cuadro, "DBMS_Evravel_DataSet")
+        CType(Campo(cuadro, "ConductoresTableAdapter"), DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter).ObtenerTodasLasTuplasConductores(catalogo.Conductores)
+        CType(Campo(cuadro, "CBTipoConductores"), ComboBox).SelectedItem = "Aluminio"
+        Llamar(cuadro, "ActualizarConductoresDisponibles")
+        Dim disponibles As DataGridView = Campo(cuadro, "DGVConductoresDisponibles")
+        disponibles.CurrentCell = disponibles.Rows.Cast(Of DataGridViewRow)().First(Function(f) CStr(f.Cells(0).Value) = "LA-180").Cells(0)
+        Dim vistos As New List(Of String)
+        PulsarAlAbrir("BContinuar", Sub(propiedades) vistos.AddRange({"TBNombre", "TBCargaRotura"}.Select(Function(n) propiedades.Controls.Find(n, True)(0).Text)))
+        Llamar(cuadro, "BEditCondDisponible_Click", cuadro, EventArgs.Empty)
+
+        Assert.Equal({"LA-180", CStr(6390)}, vistos)
     End Sub
 
 End Class
