@@ -272,6 +272,8 @@ Public Class FDatosGenerales
             ' Only the last circuit type lets the user choose the phase count.
             NUDNumFases.Enabled = True
         End If
+        ' Mono's NumericUpDown keeps its Value when its Text is set by code.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then NUDNumFases.Value = CDec(NUDNumFases.Text)
 
         ActualizarCrucetas()
     End Sub

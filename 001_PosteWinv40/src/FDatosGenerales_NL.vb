@@ -284,6 +284,8 @@ Public Class FDatosGenerales_NL
             NUDNumFases.Text = MConfiguracion.NUM_FASES_CIRCUITO_PREDOMINANTE(3)
             NUDNumFases.Enabled = True
         End If
+        ' Mono's NumericUpDown keeps its Value when its Text is set by code.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then NUDNumFases.Value = CDec(NUDNumFases.Text)
 
         ' Actualizo las crucetas.
         Me.ActualizarCrucetas()

@@ -73,6 +73,25 @@ Public Class DatosEstudioTests
         Assert.Equal({"Valor inválido: El campo modificado no admite dicho valor, introduce un valor numérico."}, u.Mensajes)
     End Sub
 
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub DatosGenerales_DobleCircuitoOfreceLasCrucetasDeDobleCircuito(nl As Boolean)
+        Dim crucetas As String() = Nothing
+        Dim elegir = Sub(f As Form)
+                         f.Buscar(Of ComboBox)("CBCircuitoPredominante").SelectedItem = "Doble circuito"
+                         crucetas = f.Buscar(Of ComboBox)("CBCrucetaPredominante").Items.Cast(Of String)().ToArray()
+                         f.Pulsar("BCancelar")
+                     End Sub
+        If nl Then
+            Call New Usuario().Luego(Of FDatosGenerales_NL)(elegir).Ejecutar(Function() New FDatosGenerales_NL().ShowDialog())
+        Else
+            Call New Usuario().Luego(Of FDatosGenerales)(elegir).Ejecutar(Function() New FDatosGenerales().ShowDialog())
+        End If
+
+        Assert.Equal({"Doble circuito", "Danubio", "Port. 1 Nivel", "Port. 2 Niveles", "Ninguna de las anteriores"}, crucetas)
+    End Sub
+
     <Fact>
     Public Sub DatosGeneralesNL_AceptarGuardaTensionYDistanciaNegativaComoCero()
         Dim u = New Usuario().Luego(Of FDatosGenerales_NL)(Sub(f)
