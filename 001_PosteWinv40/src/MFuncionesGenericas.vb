@@ -681,7 +681,7 @@ Partial Public Module MFuncionesGenericas
     ''' one grid, skipping rows whose cells given in vacias are all empty, and is False at the first row refused.
     ''' </summary>
     Friend Function FilasValidas(dgv As DataGridView, columna As Integer, verificar As DataGridViewCellCancelEventHandler, ParamArray vacias() As Integer) As Boolean
-        ' By index: leaving an edited added row commits it, and Mono's grid then adds a row (see QuitarFilasDeMas).
+        ' By index: leaving an edited added row commits it, and Mono's grid then adds and takes out a row (see QuitarFilasDeMas).
         For i As Integer = 0 To dgv.Rows.Count - 1
             Dim fila As DataGridViewRow = dgv.Rows(i)
             If vacias.Length > 0 AndAlso vacias.All(Function(c) Convert.ToString(fila.Cells(c).Value) = "") Then Continue For
@@ -695,15 +695,10 @@ Partial Public Module MFuncionesGenericas
 
     ''' <summary>
     ''' Mono's DataView announces an added row again each time it is changed or committed, and Mono's grid adds a row
-    ''' for each announcement, a row not in the table: once the event is over, the grid is bound again on its cell.
+    ''' for each announcement, at the end, a row not in the table: that row is taken out again.
     ''' </summary>
     Friend Sub QuitarFilasDeMas(dgv As DataGridView, e As System.ComponentModel.ListChangedEventArgs)
-        If Type.GetType("Mono.Runtime") Is Nothing OrElse e.ListChangedType <> System.ComponentModel.ListChangedType.ItemAdded OrElse dgv.Rows.Count <= CType(dgv.DataSource, BindingSource).Count Then Return
-        dgv.BeginInvoke(New Action(Sub()
-                                       Dim celda As Point = dgv.CurrentCellAddress
-                                       CType(dgv.DataSource, BindingSource).ResetBindings(False)
-                                       If celda.Y >= 0 AndAlso celda.Y < dgv.Rows.Count Then dgv.CurrentCell = dgv(celda.X, celda.Y)
-                                   End Sub))
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso dgv.Rows.Count > CType(dgv.DataSource, BindingSource).Count Then dgv.Rows.RemoveAt(dgv.Rows.Count - 1)
     End Sub
 
 End Module

@@ -12,17 +12,14 @@ Partial Public Class CatalogoTests
             Sub()
                 For Each fila In {({"Cadena U120BS (4 elementos)", 22, 0.73, 0.07}), ({"Cadena U160BS (4 elementos)", 26, 0.8, 0.08})}
                     CType(Campo(ventana, "bAnadirAislador"), ToolStripButton).PerformClick()
-                    Application.DoEvents()
                     Dim nueva As Integer = rejilla.Rows.Count - 1
                     For columna As Integer = 1 To 4
                         rejilla.Escribir(nueva, columna, CStr(fila(columna - 1)))
-                        Application.DoEvents()
                     Next
                 Next
                 rejilla.Escribir(0, 2, CStr(13.5))
                 rejilla.CurrentCell = rejilla.Rows(2).Cells(1)
                 CType(Campo(ventana, "bEliminarAislador"), ToolStripButton).PerformClick()
-                Application.DoEvents()
                 Assert.Equal(4, rejilla.Rows.Count)
                 CType(Campo(ventana, "BAceptar"), Button).PerformClick()
             End Sub)
