@@ -1,0 +1,50 @@
+Imports System.Windows.Forms
+Imports Xunit
+
+Partial Public Class CatalogoTests
+
+    <Fact>
+    Public Sub CatalogoDeAisladoresGuardaLoAgregadoCambiadoYEliminadoEnLaRejilla()
+        Dim ventana As New FEditarAisladores()
+        ventana.Show()
+        Dim rejilla As DataGridView = Campo(ventana, "DGVTablaAisladores")
+        Dim mensajes As List(Of String) = MensajesAl(
+            Sub()
+                For Each fila In {({"Cadena U120BS (4 elementos)", 22, 0.73, 0.07}), ({"Cadena U160BS (4 elementos)", 26, 0.8, 0.08})}
+                    CType(Campo(ventana, "bAnadirAislador"), ToolStripButton).PerformClick()
+                    Dim nueva As Integer = rejilla.Rows.Count - 1
+                    For columna As Integer = 1 To 4
+                        rejilla.Escribir(nueva, columna, CStr(fila(columna - 1)))
+                    Next
+                Next
+                rejilla.Escribir(0, 2, CStr(13.5))
+                rejilla.CurrentCell = rejilla.Rows(2).Cells(1)
+                CType(Campo(ventana, "bEliminarAislador"), ToolStripButton).PerformClick()
+                Assert.Equal(4, rejilla.Rows.Count)
+                CType(Campo(ventana, "BAceptar"), Button).PerformClick()
+            End Sub)
+
+        Assert.Empty(mensajes)
+        Dim leidos = New DBMS_Evravel_DataSetTableAdapters.AisladoresTableAdapter().GetData()
+        Assert.Equal({"Cadena U120BS (4 elementos)", "Cadena U160BS (4 elementos)", "Cadena U70BS (3 elementos)", "Cadena U70BS (4 elementos)"}, leidos.Select(Function(f) f.Denominación).OrderBy(Function(n) n).ToArray())
+        Assert.Equal(26.0, leidos.Single(Function(f) f.Denominación.StartsWith("Cadena U160BS"))._Peso__kg_, 6)
+        Assert.Equal(13.5, leidos.Single(Function(f) f.Denominación.StartsWith("Cadena U70BS (3"))._Peso__kg_, 6)
+    End Sub
+
+    <Fact>
+    Public Sub PropiedadesDeUnConductorDelCatalogoSeVenDesdeLosCablesDeLaLinea()
+        Dim cuadro As New FSeleccionarConductores()
+        Dim catalogo As DBMS_Evravel_DataSet = Campo(cuadro, "DBMS_Evravel_DataSet")
+        CType(Campo(cuadro, "ConductoresTableAdapter"), DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter).ObtenerTodasLasTuplasConductores(catalogo.Conductores)
+        CType(Campo(cuadro, "CBTipoConductores"), ComboBox).SelectedItem = "Aluminio"
+        Llamar(cuadro, "ActualizarConductoresDisponibles")
+        Dim disponibles As DataGridView = Campo(cuadro, "DGVConductoresDisponibles")
+        disponibles.CurrentCell = disponibles.Rows.Cast(Of DataGridViewRow)().First(Function(f) CStr(f.Cells(0).Value) = "LA-180").Cells(0)
+        Dim vistos As New List(Of String)
+        PulsarAlAbrir("BContinuar", Sub(propiedades) vistos.AddRange({"TBNombre", "TBCargaRotura"}.Select(Function(n) propiedades.Controls.Find(n, True)(0).Text)))
+        Llamar(cuadro, "BEditCondDisponible_Click", cuadro, EventArgs.Empty)
+
+        Assert.Equal({"LA-180", CStr(6390)}, vistos)
+    End Sub
+
+End Class
