@@ -32,6 +32,10 @@ Public Class VentanasMDITests
         Dim datos As Object = AppDomain.CurrentDomain.GetData("DataDirectory")
         NuevoGeneral()
         Dim principal As Form = VentanaPrincipal()
+        ' Al arrancar solo está abierta la ventana de planos: se cierran las que otras pruebas dejaron abiertas.
+        For Each hijo As Form In principal.MdiChildren
+            If hijo IsNot FormularioPrograma("FPlanos") Then hijo.Close()
+        Next
         Dim habilitada As Boolean = False
         ' El programa la arranca como ventana principal de su contexto de aplicación; se mira tras mostrarse (Shown).
         Dim reloj As New Timer With {.Interval = 500}
