@@ -26,93 +26,93 @@ Public Class VentanasMDITests
         Return principal
     End Function
 
-    <Fact>
-    Public Sub LaVentanaPrincipalArrancadaRecibeLosClics()
+    ''' <summary>
+    ''' Corre la prueba con la configuración de las pruebas; después oculta otra vez la ventana principal y devuelve los datos
+    ''' adonde estaban, como los dejan las demás pruebas.
+    ''' </summary>
+    Private Shared Sub ConLaVentanaPrincipal(prueba As Action)
         PrepararConfiguracion()
         Dim datos As Object = AppDomain.CurrentDomain.GetData("DataDirectory")
-        NuevoGeneral()
-        Dim principal As Form = VentanaPrincipal()
-        ' Al arrancar solo está abierta la ventana de planos: se cierran las que otras pruebas dejaron abiertas.
-        For Each hijo As Form In principal.MdiChildren
-            If hijo IsNot FormularioPrograma("FPlanos") Then hijo.Close()
-        Next
-        Dim habilitada As Boolean = False
-        ' El programa la arranca como ventana principal de su contexto de aplicación; se mira tras mostrarse (Shown).
-        Dim reloj As New Timer With {.Interval = 500}
-        AddHandler reloj.Tick, Sub()
-                                   reloj.Stop()
-                                   ' Solo con su ventana nativa habilitada reparte el sistema de ventanas los clics a sus controles.
-                                   habilitada = principal.Enabled AndAlso CBool(SistemaDeVentanas("IsEnabled", principal.Handle))
-                                   ' El bucle de mensajes termina sin cerrar la ventana.
-                                   SistemaDeVentanas("PostQuitMessage", 0)
-                               End Sub
         Try
-            reloj.Start()
-            MensajesAl(Sub() Application.Run(New ApplicationContext(principal)))
+            prueba()
         Finally
-            ' Oculta otra vez, como la dejan las demás pruebas.
             VentanaPrincipal().Hide()
             AppDomain.CurrentDomain.SetData("DataDirectory", datos)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub LaVentanaPrincipalArrancadaRecibeLosClics()
+        Dim habilitada As Boolean = False
+        ConLaVentanaPrincipal(
+            Sub()
+                NuevoGeneral()
+                Dim principal As Form = VentanaPrincipal()
+                ' Al arrancar solo está abierta la ventana de planos: se cierran las que otras pruebas dejaron abiertas.
+                For Each hijo As Form In principal.MdiChildren
+                    If hijo IsNot FormularioPrograma("FPlanos") Then hijo.Close()
+                Next
+                ' El programa la arranca como ventana principal de su contexto de aplicación; se mira tras mostrarse (Shown).
+                Dim reloj As New Timer With {.Interval = 500}
+                AddHandler reloj.Tick, Sub()
+                                           reloj.Stop()
+                                           ' Solo con su ventana nativa habilitada reparte el sistema de ventanas los clics a sus controles.
+                                           habilitada = principal.Enabled AndAlso CBool(SistemaDeVentanas("IsEnabled", principal.Handle))
+                                           ' El bucle de mensajes termina sin cerrar la ventana.
+                                           SistemaDeVentanas("PostQuitMessage", 0)
+                                       End Sub
+                reloj.Start()
+                MensajesAl(Sub() Application.Run(New ApplicationContext(principal)))
+            End Sub)
         Assert.True(habilitada)
     End Sub
 
     <Fact>
     Public Sub ElEditorAbiertoQuedaDelanteYActivoYLosPlanosVuelvenAlCerrarlo()
-        PrepararConfiguracion()
-        Dim datos As Object = AppDomain.CurrentDomain.GetData("DataDirectory")
-        Try
-            CrearLineaTresApoyos()
-            Dim principal As Form = VentanaPrincipalMostrada()
-            Dim planos As Form = FormularioPrograma("FPlanos")
-            Dim editor As Form = FormularioPrograma("FEditarAisladores")
-            Dim area As MdiClient = principal.Controls.OfType(Of MdiClient)().Single()
+        ConLaVentanaPrincipal(
+            Sub()
+                CrearLineaTresApoyos()
+                Dim principal As Form = VentanaPrincipalMostrada()
+                Dim planos As Form = FormularioPrograma("FPlanos")
+                Dim editor As Form = FormularioPrograma("FEditarAisladores")
+                Dim area As MdiClient = principal.Controls.OfType(Of MdiClient)().Single()
 
-            ' Configuración > Aisladores.
-            Invocar(principal, "BConfigAisladores_Click", principal, EventArgs.Empty)
-            Application.DoEvents()
-            Assert.Same(editor, principal.ActiveMdiChild)
-            Assert.Same(editor, area.Controls(0))
-            Assert.Equal(FormWindowState.Maximized, editor.WindowState)
-            Assert.True(CType(editor.GetType().GetField("formularioActivo", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(editor), Boolean))
+                ' Configuración > Aisladores.
+                Invocar(principal, "BConfigAisladores_Click", principal, EventArgs.Empty)
+                Application.DoEvents()
+                Assert.Same(editor, principal.ActiveMdiChild)
+                Assert.Same(editor, area.Controls(0))
+                Assert.Equal(FormWindowState.Maximized, editor.WindowState)
+                Assert.True(CType(editor.GetType().GetField("formularioActivo", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(editor), Boolean))
 
-            editor.Close()
-            Application.DoEvents()
-            Assert.Same(planos, principal.ActiveMdiChild)
-            Assert.Equal(FormWindowState.Maximized, planos.WindowState)
-            Assert.True(planos.Enabled)
-        Finally
-            ' Oculta otra vez, como la dejan las demás pruebas.
-            VentanaPrincipal().Hide()
-            AppDomain.CurrentDomain.SetData("DataDirectory", datos)
-        End Try
+                editor.Close()
+                Application.DoEvents()
+                Assert.Same(planos, principal.ActiveMdiChild)
+                Assert.Equal(FormWindowState.Maximized, planos.WindowState)
+                Assert.True(planos.Enabled)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub LaPortadaSeVeDelanteYLlenaSuVentanaTambienEnCascada()
-        PrepararConfiguracion()
-        Dim datos As Object = AppDomain.CurrentDomain.GetData("DataDirectory")
-        Try
-            CrearLineaTresApoyos()
-            Dim principal As Form = VentanaPrincipalMostrada()
-            Dim visor As Form = FormularioPrograma("FVisorInformePortada")
+        ConLaVentanaPrincipal(
+            Sub()
+                CrearLineaTresApoyos()
+                Dim principal As Form = VentanaPrincipalMostrada()
+                Dim visor As Form = FormularioPrograma("FVisorInformePortada")
 
-            ' Generar informes > Portada, y después Ventanas > Cascada.
-            Invocar(principal, "BGenerarInfPortada_Click", principal, EventArgs.Empty)
-            Application.DoEvents()
-            Assert.Same(visor, principal.ActiveMdiChild)
-            Assert.Equal(visor.ClientSize, visor.Controls(0).Size)
-            Invocar(principal, "BVentanasEnCascada_Click", principal, EventArgs.Empty)
-            Application.DoEvents()
-            Assert.Same(visor, principal.ActiveMdiChild)
-            Assert.Equal(visor.ClientSize, visor.Controls(0).Size)
-            visor.Close()
-            Application.DoEvents()
-        Finally
-            ' Oculta otra vez, como la dejan las demás pruebas.
-            VentanaPrincipal().Hide()
-            AppDomain.CurrentDomain.SetData("DataDirectory", datos)
-        End Try
+                ' Generar informes > Portada, y después Ventanas > Cascada.
+                Invocar(principal, "BGenerarInfPortada_Click", principal, EventArgs.Empty)
+                Application.DoEvents()
+                Assert.Same(visor, principal.ActiveMdiChild)
+                Assert.Equal(visor.ClientSize, visor.Controls(0).Size)
+                Invocar(principal, "BVentanasEnCascada_Click", principal, EventArgs.Empty)
+                Application.DoEvents()
+                Assert.Same(visor, principal.ActiveMdiChild)
+                Assert.Equal(visor.ClientSize, visor.Controls(0).Size)
+                visor.Close()
+                Application.DoEvents()
+            End Sub)
     End Sub
 
 End Class
