@@ -430,6 +430,8 @@ Public Class FCondicionesClima_NL
         If VerificarCamposTupla() Then
             'Si lo esta, ya podemos agregar una nueva fila a la tabla
             DSClima.Tables(posZonaActual).Rows.Add()
+            ' Mono's grid raises no RowsAdded for a row added to its bound table: there the new row is the last one.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then positionInserccion = DGVClima.Rows.Count - 1
             ' Ponemos el foco en la nueva fila y activamos el modo de edición
             DGVClima.CurrentCell = DGVClima.Rows(positionInserccion).Cells(0)
             DGVClima.RefreshEdit()
@@ -832,6 +834,10 @@ Public Class FCondicionesClima_NL
 
         ' One grid is shared by all tabs. It is moved into the selected page and rebound to that
         ' zone's table instead of each page having its own grid.
+        ' Mono sizes a new page only at its first layout, after the grid has gone in, and the grid (anchored on
+        ' all four sides) grew by the difference at each opening: there the page first takes the size of the page
+        ' the grid leaves.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then TCControlZonas.SelectedTab.Size = DGVClima.Parent.Size
         Me.TCControlZonas.SelectedTab.Controls.Add(Me.DGVClima)
 
         Me.BindingSourceClima.DataMember = Me.DSClima.Tables(Me.posZonaActual).TableName

@@ -624,6 +624,10 @@ Public Class FCriteriosTraccion_NL
 
         ' A single grid serves every zone. It is moved into the selected tab and rebound to that
         ' zone's table, not duplicated.
+        ' Mono sizes a new page only at its first layout, after the grid has gone in, and the grid (anchored on
+        ' all four sides) grew by the difference at each opening: there the page first takes the size of the page
+        ' the grid leaves.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then TCControlZonas.SelectedTab.Size = DGVTraccion.Parent.Size
         TCControlZonas.SelectedTab.Controls.Add(DGVTraccion)
 
         'Se rellenan los combobox el cual la condición de clima es variable dependiento de la zona

@@ -145,6 +145,11 @@ Partial Public Class FListadoApoyos
                        IsNumeric(Me.DGVApoyos.CurrentRow.Cells(4).Value)) Then
             If Me.RBConservarTerreno.Checked Then
                 CalcularNEnApoyo(Me.DGVApoyos.CurrentCell.RowIndex, True)
+                ' Mono's grid leaves edit mode at CalcularNEnApoyo's EndEdit (in EditOnEnter mode it stays), and the next
+                ' key began a new edit over the number being typed: there the edit goes on after the text.
+                If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Me.DGVApoyos.BeginEdit(False) Then
+                    CType(Me.DGVApoyos.EditingControl, TextBox).SelectionStart = Me.DGVApoyos.EditingControl.Text.Length
+                End If
             End If
         End If
     End Sub

@@ -11,6 +11,9 @@ Public Class FSeleccionarAisladores
 #Region "Metodos"
     Public Sub New()
         Me.InitializeComponent()
+        ' Under Mono the buttons strip docked at the bottom shrank to its border when it sized itself (its buttons are
+        ' anchored to its bottom), so Aceptar and Cancelar were out of sight: there it keeps its designed size.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then Me.PanelBotones.AutoSize = False
         Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.DoubleBuffer, True)
         Me.SetStyle(ControlStyles.UserPaint, True)
     End Sub

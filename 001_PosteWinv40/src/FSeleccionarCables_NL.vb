@@ -25,6 +25,13 @@ Public Class FSeleccionarCables_NL
     Public Sub New()
         ' Llamada necesaria para el Diseñador.
         InitializeComponent()
+        ' Under Mono the buttons strip docked at the bottom shrank to its border when it sized itself (its buttons are
+        ' anchored to its bottom), so Aceptar and Cancelar were out of sight, and the content panel grew past the
+        ' form's right side: there both keep their designed size.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Me.PanelBotones.AutoSize = False
+            Me.PanelContenido.AutoSize = False
+        End If
         ' Agregue cualquier inicialización después de la llamada a InitializeComponent().
         '-----------------------------------------------------------------------------------
 

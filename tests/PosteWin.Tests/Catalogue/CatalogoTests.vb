@@ -147,6 +147,30 @@ Partial Public Class CatalogoTests
     End Sub
 
     <Fact>
+    Public Sub LosCuadrosDeSeleccionMuestranSusBotonesYRejillasDentro()
+        MConfiguracionEjecutable.General.GetListadoAisladoresEnLinea().Add(New CAislador("U70BS"))
+        For Each cuadro As Form In {New FSeleccionarAisladores(), New FSeleccionarConductores(), New FSeleccionarCables_NL()}
+            If TypeOf cuadro Is FSeleccionarCables_NL Then
+                MConfiguracionEjecutable.General = New MClases_Genericas_NL.CGeneralNL()
+                Llamar(Modulo("MRestaurarGuardarConfiguraciones"), "ComprobarYEstablecerConfiguracion")
+            End If
+            Dim fuera As New List(Of String)
+            PulsarAlAbrir("BCancelar", Sub(visto)
+                                           ' Cada botón y rejilla, entero dentro de cada control que lo contiene (si no, queda recortado).
+                                           For Each c As Control In Descendientes(visto).Where(Function(x) x.Visible AndAlso (TypeOf x Is Button OrElse TypeOf x Is DataGridView))
+                                               Dim p As Control = c.Parent
+                                               While p IsNot Nothing AndAlso p.RectangleToScreen(p.ClientRectangle).Contains(c.RectangleToScreen(c.ClientRectangle))
+                                                   p = p.Parent
+                                               End While
+                                               If p IsNot Nothing Then fuera.Add(c.Name & " en " & p.Name)
+                                           Next
+                                       End Sub)
+            If TypeOf cuadro Is FSeleccionarAisladores Then CType(cuadro, FSeleccionarAisladores).ShowDialog() Else cuadro.ShowDialog()
+            Assert.Empty(fuera)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub AlAbrirUnProyectoSeAnyadenAlCatalogoSusAisladoresQueNoEstan()
         Dim aislador As New CAislador("Cadena del proyecto")
         aislador.SetLongitud(0.9) : aislador.SetPeso(14) : aislador.SetSuperficieExpuesta(0.05)

@@ -147,6 +147,26 @@ Namespace Dialogs2
         End Sub
 
         <Fact>
+        Public Sub UnaAlturaDeDosCifrasSeEscribeEnElListadoDeApoyos()
+            Dim general As CGeneral = LineaCalculada()
+            Dim f As Form = Ventana("FListadoApoyos")
+            AlMostrar(f, Sub()
+                             Dim dgv = CType(Ctl(f, "DGVApoyos"), DataGridView)
+                             dgv.CurrentCell = dgv.Rows(1).Cells(4)
+                             ' Cada tecla escribe sobre lo seleccionado (fuera de edición empieza una edición nueva, todo
+                             ' seleccionado) y al soltarla el listado recalcula la N del apoyo.
+                             For Each tecla As Char In "16"
+                                 If Not dgv.IsCurrentCellInEditMode Then dgv.BeginEdit(True)
+                                 CType(dgv.EditingControl, TextBox).SelectedText = tecla
+                                 Ejecutar(f, "DGVCellApoyos_KeyUp", dgv.EditingControl, New KeyEventArgs(Keys.D6))
+                             Next
+                             Pulsar(f, "BAceptar")
+                         End Sub)
+            Ejecutar(VentanaPrincipal(), "BListadoDeApoyos_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(16.0, general.GetListadoApoyos(1).GetAltura())
+        End Sub
+
+        <Fact>
         Public Sub ElListadoDeApoyosSeAbreDosVeces()
             LineaCalculada()
             Filas("FListadoApoyos", "DGVApoyos", "BListadoDeApoyos_Click")

@@ -17,6 +17,14 @@ Namespace Dialogs2
             Return general
         End Function
 
+        ''' <summary>El clima EDS (15 ºC), añadido a la primera zona.</summary>
+        Private Shared Function ClimaEDS(parametros As CParametrosDeCalculoNL) As CCondicionClimaNL
+            Dim eds As New CCondicionClimaNL()
+            eds.SetDescripcion("EDS") : eds.SetTemperatura(15)
+            parametros.GetCondicionesClimasNL.GetListadoClimas()(0).Add(eds)
+            Return eds
+        End Function
+
         <Fact>
         Public Sub ElListadoDeCantonesNLMuestraElCantonCalculado()
             Dim general As CGeneralNL = CrearLineaTresApoyosNL()
@@ -149,11 +157,47 @@ Namespace Dialogs2
         End Sub
 
         <Fact>
+        Public Sub LasRejillasDeTraccionYClimaCabenEnSuPestanaCadaVez()
+            Dim parametros As CParametrosDeCalculoNL = ProyectoNLNuevo().GetParametrosDeCalculo()
+            For Each cuadro In {"FCriteriosTraccion_NL", "FCondicionesClima_NL"}
+                Dim f As Form = Ventana(cuadro)
+                Dim margenes As New List(Of System.Drawing.Size)
+                For vez As Integer = 1 To 3
+                    AlMostrar(f, Sub()
+                                     Dim dgv = CType(Ctl(f, If(cuadro = "FCriteriosTraccion_NL", "DGVTraccion", "DGVClima")), DataGridView)
+                                     margenes.Add(New System.Drawing.Size(dgv.Parent.ClientSize.Width - dgv.Right, dgv.Parent.ClientSize.Height - dgv.Bottom))
+                                 End Sub)
+                    If cuadro = "FCriteriosTraccion_NL" Then
+                        Ejecutar(VentanaPrincipal(), "BCriteriosDeTracciónNL_Click", Nothing, EventArgs.Empty)
+                    Else
+                        Ejecutar(f, "ShowDialog", parametros)
+                    End If
+                Next
+                Assert.True(margenes(0).Width >= 0 AndAlso margenes(0).Height >= 0, cuadro & " " & margenes(0).ToString())
+                Assert.Equal({margenes(0), margenes(0)}, margenes.Skip(1).ToArray())
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub UnClimaAgregadoSinDescripcionNoSeAcepta()
+            Dim parametros As CParametrosDeCalculoNL = ProyectoNLNuevo().GetParametrosDeCalculo()
+            ClimaEDS(parametros)
+            Dim f As Form = Ventana("FCondicionesClima_NL")
+            Dim mensajes As List(Of String) = Nothing
+            AlMostrar(f, Sub()
+                             Ejecutar(f, "BAgregarNuevoClima_Click", Nothing, EventArgs.Empty)
+                             mensajes = MensajesAl(Sub() Pulsar(f, "BAceptar"))
+                             Pulsar(f, "BCancelar")
+                         End Sub)
+            Ejecutar(f, "ShowDialog", parametros)
+            Assert.Equal({"Dato incompleto"}, mensajes.ToArray())
+            Assert.Equal({"EDS"}, parametros.GetCondicionesClimasNL.GetListadoClimas()(0).Select(Function(c) c.GetDescripcion).ToArray())
+        End Sub
+
+        <Fact>
         Public Sub LosCriteriosDeCargasSobreEstructurasSeAbrenCadaVez()
             Dim parametros As CParametrosDeCalculoNL = ProyectoNLNuevo().GetParametrosDeCalculo()
-            Dim eds As New CCondicionClimaNL()
-            eds.SetDescripcion("EDS") : eds.SetTemperatura(15)
-            parametros.GetCondicionesClimasNL.GetListadoClimas()(0).Add(eds)
+            Dim eds As CCondicionClimaNL = ClimaEDS(parametros)
             Dim carga As New CCargaEstructuraNL()
             carga.SetDescripcion("Tendido") : carga.SetCondicionClima(eds)
             parametros.GetCargasSobreEstructurasNL()(0).Add(carga)
