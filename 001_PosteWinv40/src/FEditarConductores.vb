@@ -300,23 +300,23 @@ Partial Public Class FEditarConductores
    ''' <param name="columnaInicial">Columna desde la que será la primera.</param>
    Public Sub GuardarConductoresEnVAEnSGBD(ByRef limTenseSegunZona() As MClases_Genericas.CCondicionLimTense, ByVal maxCond As Integer, ByVal columnaInicial As Integer)
 
-      ' Grid rows and snapshot rows are paired by position, up to the snapshot's count. Deleted
-      ' rows stay in Rows until their changes are accepted, so the positions stay aligned.
+      ' Grid rows and snapshot rows are paired by position, up to the snapshot's count; the rows after it are added
+      ' ones. Deleted rows stay in Rows until their changes are accepted, so the positions stay aligned.
       Dim conductoresVA As Data.DataRowCollection = Me.DSConductores.Conductores.Rows
       Dim conductoresSGDB As Data.DataRowCollection = Me.DTConductoresOriginal.Rows
 
       ' guardar las condiciones limitante de tense, desde el SGBD al VA.
       For cond As Integer = 0 To maxCond - 1
          If (limTenseSegunZona(cond) IsNot Nothing) AndAlso (limTenseSegunZona(cond).GetTenseEnPorcentaje) Then
-            ' Actualización de los conductores.
-            For fila As Integer = 0 To conductoresSGDB.Count - 1
+            ' Actualización de los conductores (the added rows, past the snapshot, too).
+            For fila As Integer = 0 To conductoresVA.Count - 1
                ' Reading a deleted row's current value throws DeletedRowInaccessibleException, so
                ' deleted rows are skipped here. The daN branch below catches the same exception
                ' instead.
                If (conductoresVA.Item(fila).RowState <> DataRowState.Deleted) Then
                   ' Verificar: si la Tense en porcentaje ha sido modificada en VA, se pasa a DaN;
-                  ' si no ha sido modificada, se recupera el valor del SGBD
-                  If (Math.Round(MFuncionesGenericas.DaNaPorcentaje(conductoresSGDB.Item(fila).Item(MConfiguracion.TABLA_CONDUCTORES_CAMPOS(8)), conductoresSGDB.Item(fila).Item(cond + columnaInicial)), 2) <> conductoresVA.Item(fila).Item(cond + columnaInicial)) Then
+                  ' si no ha sido modificada, se recupera el valor del SGBD. An added row has no earlier value.
+                  If fila >= conductoresSGDB.Count OrElse (Math.Round(MFuncionesGenericas.DaNaPorcentaje(conductoresSGDB.Item(fila).Item(MConfiguracion.TABLA_CONDUCTORES_CAMPOS(8)), conductoresSGDB.Item(fila).Item(cond + columnaInicial)), 2) <> conductoresVA.Item(fila).Item(cond + columnaInicial)) Then
                      ' Guardar DaN en el SGBD.
                      conductoresVA.Item(fila).Item(cond + columnaInicial) = MFuncionesGenericas.PorcentajeaDan(conductoresVA.Item(fila).Item(MConfiguracion.TABLA_CONDUCTORES_CAMPOS(8)), conductoresVA.Item(fila).Item(cond + columnaInicial))
                   Else

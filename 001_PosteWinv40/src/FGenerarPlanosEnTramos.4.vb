@@ -650,9 +650,6 @@ Partial Public Class FGenerarPlanosEnTramos
         Dim idCapa As Object
         Dim idEnt As Object
 
-        ' The unexploded route polyline from the configuration is selected along with its pieces.
-        PlanoGUI.SelectEntity(CType(MConfiguracionEjecutable.General.GetListadoCapasPlanta()(MConfiguracionEjecutable.General.GetNombreCapaTrazado())(0), CPolilinea).GetID(), -1)
-
         For Each index As Integer In listasTmp.listaIDEntidadesPlanta
             PlanoGUI.SelectEntity(index, -1)
         Next

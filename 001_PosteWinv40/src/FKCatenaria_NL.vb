@@ -130,11 +130,11 @@ Partial Public Class FKCatenaria_NL
             ' A result of -1 means the sag could not be computed, so the field is cleared.
             If flecha <> -1 Then
                 'Calculamos la kHor exacta para el vano de montea.
-                khorExacta = flecha / sobrecarga
+                khorExacta = PasarDaNPorMetrosAKGPorMetros(flecha) / sobrecarga
 
                 'Si la kHor se encuentran en el rango aceptable, se actualiza la interfaz de usuario.
                 If (khorExacta >= 50) AndAlso (khorExacta <= 15000) Then
-                    ' k is the sag divided by the overload, rounded to a whole number. For
+                    ' k is the tension in kg divided by the overload, rounded to a whole number. For
                     ' example, 600 / 0.8 = 750.
                     Me.TBKElegida.Text = Math.Round(khorExacta, 0)
                 Else

@@ -38,6 +38,22 @@ Partial Public Class CatalogoTests
     End Sub
 
     <Fact>
+    Public Sub UnConductorAgregadoConSuTenseEnPorcentajeSeGuardaEnDaN()
+        Dim zonaA As CCondicionLimTense() = MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetCondicionesLimitanteTense.GetListaCondTenseZonaA()
+        zonaA(0) = New CCondicionLimTense()
+        zonaA(0).SetPorcentajeEnPorcentaje(True)
+        Dim ventana As New FEditarConductores()
+        Llamar(ventana, "ActualizarConductores")
+        CType(Campo(ventana, "DSConductores"), DBMS_Evravel_DataSet).Conductores.AddConductoresRow("LA-280", "242-AL1/39-ST1A", "Aluminio", 281.1, 7700, 0.977, 21.8, 8450, 18.9, 0.1194, 33, 15, 2800, 2800, 15, 15, 2800, 2800, 15, 15)
+        ventana.GuardarConductoresEnVAEnSGBD()
+
+        Dim reabierta As New FEditarConductores()
+        Llamar(reabierta, "ActualizarConductores")
+        Assert.Equal(33, CType(Campo(reabierta, "DSConductores"), DBMS_Evravel_DataSet).Conductores.Single(Function(f) f.Nombre = "LA-280").Zona_A_Cond_1, 6)
+        Assert.Equal(2788.5, New DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter().GetData().Single(Function(f) f.Nombre = "LA-280").Zona_A_Cond_1, 6)
+    End Sub
+
+    <Fact>
     Public Sub CatalogoDeConductoresNoGuardaUnConductorConElNombreDeOtro()
         Dim ventana As New FEditarConductores()
         ventana.Show()

@@ -38,9 +38,8 @@ Public Class CatenariaTests
                                    CType(cuadro.Controls.Find("BAceptar", True)(0), Button).PerformClick()
                                End Sub, Sub() Invocar(planos, "BKCatenaria_Click", planos, EventArgs.Empty)))
 
-        ' La del cable a 50 ºC en el vano de regulación, la de la línea calculada; el cuadro divide la tensión en daN
-        ' por el peso en daN/m (la línea pasa antes la tensión a kg).
-        Assert.Equal(Math.Round(general.GetListadoApoyos(0).GetCatenariaDER(0).GetKMinima * 0.981), general.GetKElegida)
+        ' La del cable a 50 ºC en el vano de regulación, la de la línea calculada (la tensión pasada a kg).
+        Assert.Equal(Math.Round(general.GetListadoApoyos(0).GetCatenariaDER(0).GetKMinima), general.GetKElegida)
     End Sub
 
     <Fact>

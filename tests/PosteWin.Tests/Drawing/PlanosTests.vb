@@ -119,6 +119,34 @@ Public Class PlanosTests
     End Sub
 
     <Fact>
+    Public Sub GenerarPlanoEnTramosSinConservarLaPlantaNoBorraNadaDelPerfil()
+        Dim planos As FPlanos = AbrirPlanos()
+        IntroducirPuntos(planos)
+        Dim traza As CPolilinea = MConfiguracionEjecutable.General.GetListadoCapasPlanta()(MConfiguracionEjecutable.General.GetNombreCapaTrazado())(0)
+        Dim entidades As New List(Of List(Of Integer))
+        For Each conservar As Boolean In {True, False}
+            Dim generar As Form = Formulario("FGenerarPlanosEnTramos")
+            Try
+                Llamar(generar, "Show", conservar, False, 100.0)
+                Dim gui As AxVecad = CType(Campo(generar, "_PlanoGUI"), AxVecad)
+                entidades.Add(New List(Of Integer))
+                For Each capa As String In {"Perfil__ptw_", "Linea mínima distancia__ptw_", "Guitarra__ptw_"}
+                    Dim id As Integer = gui.LayerGetFirstEntity(gui.GetLayerByName(capa))
+                    Do While id <> 0
+                        entidades.Last().Add(id)
+                        id = gui.LayerGetNextEntity(gui.GetLayerByName(capa), id)
+                    Loop
+                Next
+            Finally
+                generar.Close()
+            End Try
+            ' La traza de la planta lleva, en la ventana de planos, el número que el terreno lleva en el plano generado.
+            Llamar(traza, "SetID", entidades(0)(0))
+        Next
+        Assert.Equal(entidades(0), entidades(1))
+    End Sub
+
+    <Fact>
     Public Sub PlanosSincronizadosGiranLaPlantaAlTramoDelPerfil()
         Dim planos As FPlanos = AbrirPlanos()
         IntroducirPuntos(planos)
