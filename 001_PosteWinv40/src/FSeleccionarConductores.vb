@@ -22,8 +22,12 @@ Public Class FSeleccionarConductores
         ' Llamada necesaria para el diseñador.
         InitializeComponent()
         ' Under Mono the buttons strip docked at the bottom shrank to its border when it sized itself (its buttons are
-        ' anchored to its bottom), so Aceptar and Cancelar were out of sight: there it keeps its designed size.
-        If Type.GetType("Mono.Runtime") IsNot Nothing Then Me.PanelBotones.AutoSize = False
+        ' anchored to its bottom), so Aceptar and Cancelar were out of sight, and the content panel grew at each
+        ' opening until the grid on its right hid the add and remove buttons: there both keep their designed size.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Me.PanelBotones.AutoSize = False
+            Me.PanelContenido.AutoSize = False
+        End If
         Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.DoubleBuffer, True)
         Me.SetStyle(ControlStyles.UserPaint, True)
         CargarEstructuras()

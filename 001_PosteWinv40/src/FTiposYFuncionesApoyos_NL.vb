@@ -169,6 +169,8 @@ Public Class FTiposYFuncionesApoyos_NL
         If Not ExisteDenominacionVacia() Then
             'Se añade el tipo de modo que quedará con un nombre por defecto y un tipo por defecto.
             DSApoyos.Tables(0).Rows.Add("Tipo " & DSApoyos.Tables(0).Rows.Count + 1, MConfiguracion_NL.FUNCIONES_APOYOS_NL(MConfiguracion.INDEX_FUNCION_APOYO_DEFAULT), False, False, True)
+            ' Mono's grid raises no RowsAdded for a row added to its bound table: there the new row is the last one.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then posicionInserccion = DGVTiposApoyos.Rows.Count - 1
 
             'Cambio en el enfoque y se activa la posibilidad de modificar la celda.
             DGVTiposApoyos.CurrentCell = DGVTiposApoyos.Rows(posicionInserccion).Cells(0)

@@ -137,6 +137,8 @@ Public Class FZonas_NL
 
         'INSERTA UN NUEVO REGISTRO
         DSZonas.Tables(0).Rows.Add("Zona " & (DSZonas.Tables(0).Rows.Count + 1), "", True)
+        ' Mono's grid raises no RowsAdded for a row added to its bound table: there the new row is the last one.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then positionInserccion = DGVZonas.Rows.Count - 1
 
         'PONE EN EDICIÓN POSICIÓN DENOMINACIÓN.
         DGVZonas.CurrentCell = DGVZonas.Rows(positionInserccion).Cells(0)

@@ -187,6 +187,19 @@ Partial Public Class CatalogoTests
     End Sub
 
     <Fact>
+    Public Sub CablesFaseTierraTieneElMismoTamanyoCadaVezQueSeAbre()
+        ' Como en el programa, la misma ventana se abre una y otra vez en una ejecución.
+        MConfiguracionEjecutable.General.GetListadoAisladoresEnLinea().Add(New CAislador("U70BS"))
+        Dim cuadro As New FSeleccionarConductores()
+        Dim anchos As New List(Of Integer)
+        For vez As Integer = 1 To 3
+            PulsarAlAbrir("BCancelar", Sub(visto) anchos.Add(visto.Width))
+            cuadro.ShowDialog()
+        Next
+        Assert.Single(anchos.Distinct())
+    End Sub
+
+    <Fact>
     Public Sub AlAbrirUnProyectoSeAnyadenAlCatalogoSusAisladoresQueNoEstan()
         Dim aislador As New CAislador("Cadena del proyecto")
         aislador.SetLongitud(0.9) : aislador.SetPeso(14) : aislador.SetSuperficieExpuesta(0.05)

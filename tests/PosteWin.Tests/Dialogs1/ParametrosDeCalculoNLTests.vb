@@ -231,6 +231,28 @@ Public Class ParametrosDeCalculoNLTests
     End Sub
 
     <Fact>
+    Public Sub ZonasYTiposDeApoyos_LoEscritoTrasAgregarNombraLaFilaNueva()
+        ' Tras "Agregar" se escribe sin elegir celda: lo escrito va a la celda que el cuadro deja en edición.
+        Dim escribir = Sub(dgv As DataGridView, valor As String)
+                           dgv.EditingControl.Text = valor
+                           dgv.NotifyCurrentCellDirty(True)
+                           dgv.EndEdit()
+                       End Sub
+        Abrir(Of FZonas_NL)("BZonasNL", Sub(f)
+                                            f.Pulsar("BAgregarNuevaZona")
+                                            escribir(f.Buscar(Of DataGridView)("DGVZonas"), "Norte")
+                                            f.Pulsar("BAceptar")
+                                        End Sub)
+        Abrir(Of FTiposYFuncionesApoyos_NL)("BTiposDeApoyosNL", Sub(f)
+                                                                    f.Pulsar("BAgregarNuevoTipoDeApoyo")
+                                                                    escribir(f.Buscar(Of DataGridView)("DGVTiposApoyos"), "Fin")
+                                                                    f.Pulsar("BAceptar")
+                                                                End Sub)
+        Assert.Equal({"Zona 1", "Norte"}, Parametros.GetZonasNL.Select(Function(z) z.GetDenominacion()))
+        Assert.Equal({"Tipo 1", "Fin"}, Parametros.GetTiposYFuncionesApoyosNL.Select(Function(t) t.GetDenominacion()))
+    End Sub
+
+    <Fact>
     Public Sub CriteriosDeTraccion_UnCriterioNuevoQuedaEnSuZona()
         AgregarClima("Viento")
         Dim u = New Usuario().Luego(Of FCriteriosTraccion_NL)(Sub(f)
