@@ -191,12 +191,18 @@ Partial Public Class CatalogoTests
         ' Como en el programa, la misma ventana se abre una y otra vez en una ejecución.
         MConfiguracionEjecutable.General.GetListadoAisladoresEnLinea().Add(New CAislador("U70BS"))
         Dim cuadro As New FSeleccionarConductores()
+        Dim cancelar As Button = cuadro.Controls.Find("BCancelar", True)(0)
         Dim anchos As New List(Of Integer)
+        AddHandler cuadro.VisibleChanged, Sub()
+                                              If cuadro.Visible Then cuadro.BeginInvoke(Sub()
+                                                                                            anchos.Add(cuadro.Width)
+                                                                                            cancelar.PerformClick()
+                                                                                        End Sub)
+                                          End Sub
         For vez As Integer = 1 To 3
-            PulsarAlAbrir("BCancelar", Sub(visto) anchos.Add(visto.Width))
             cuadro.ShowDialog()
         Next
-        Assert.Single(anchos.Distinct())
+        Assert.Equal({anchos(0), anchos(0), anchos(0)}, anchos)
     End Sub
 
     <Fact>
