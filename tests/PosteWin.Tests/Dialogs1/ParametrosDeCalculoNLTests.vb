@@ -232,20 +232,17 @@ Public Class ParametrosDeCalculoNLTests
 
     <Fact>
     Public Sub ZonasYTiposDeApoyos_LoEscritoTrasAgregarNombraLaFilaNueva()
-        ' Tras "Agregar" se escribe sin elegir celda: lo escrito va a la celda que el cuadro deja en edición.
-        Dim escribir = Sub(dgv As DataGridView, valor As String)
-                           dgv.EditingControl.Text = valor
-                           dgv.NotifyCurrentCellDirty(True)
-                           dgv.EndEdit()
-                       End Sub
+        ' Tras "Agregar" se escribe sin elegir celda: lo escrito va a la fila que el cuadro deja en edición.
         Abrir(Of FZonas_NL)("BZonasNL", Sub(f)
                                             f.Pulsar("BAgregarNuevaZona")
-                                            escribir(f.Buscar(Of DataGridView)("DGVZonas"), "Norte")
+                                            Dim dgv = f.Buscar(Of DataGridView)("DGVZonas")
+                                            dgv.Escribir(dgv.CurrentCell.RowIndex, 0, "Norte")
                                             f.Pulsar("BAceptar")
                                         End Sub)
         Abrir(Of FTiposYFuncionesApoyos_NL)("BTiposDeApoyosNL", Sub(f)
                                                                     f.Pulsar("BAgregarNuevoTipoDeApoyo")
-                                                                    escribir(f.Buscar(Of DataGridView)("DGVTiposApoyos"), "Fin")
+                                                                    Dim dgv = f.Buscar(Of DataGridView)("DGVTiposApoyos")
+                                                                    dgv.Escribir(dgv.CurrentCell.RowIndex, 0, "Fin")
                                                                     f.Pulsar("BAceptar")
                                                                 End Sub)
         Assert.Equal({"Zona 1", "Norte"}, Parametros.GetZonasNL.Select(Function(z) z.GetDenominacion()))
