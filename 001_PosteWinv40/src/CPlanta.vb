@@ -118,7 +118,7 @@ Partial Module MPlanta
                             Dim Dist_Nodo_PC_Sig As Double = ApoyoSiguiente.CalcularDistanciaEntrePuntoCableYApoyo(Apoyo.GetVectorAbaniqueo(i), -1)
 
                             'Catenaria superior.
-                            If Dist_Nodo_PC_Act >= 0 And Dist_Nodo_PC_Sig >= 0 Or (Not Math.Sign(CInt(Dist_Nodo_PC_Act)) = Math.Sign(CInt(Dist_Nodo_PC_Sig))) Then
+                            If Dist_Nodo_PC_Act >= 0 And Dist_Nodo_PC_Sig >= 0 Or (Not Math.Sign(Dist_Nodo_PC_Act) = Math.Sign(Dist_Nodo_PC_Sig)) Then
 
                                 'Punto de esfuerzo nulo o punto de aplicación del viento.
                                 PuntoPPCatActual.SetX(PuntoDispAnguloCatAct.GetX + (Dist_Nodo_PC_Act + LongMenor) * Math.Cos(AnguloPlantaCadenaActual + Math.PI / 2))
@@ -215,7 +215,7 @@ Partial Module MPlanta
                             End If
 
                             'Catenaria inferior.
-                            If Dist_Nodo_PC_Act <= 0 And Dist_Nodo_PC_Sig <= 0 Or (Not Math.Sign(CInt(Dist_Nodo_PC_Act)) = Math.Sign(CInt(Dist_Nodo_PC_Sig))) Then
+                            If Dist_Nodo_PC_Act <= 0 And Dist_Nodo_PC_Sig <= 0 Or (Not Math.Sign(Dist_Nodo_PC_Act) = Math.Sign(Dist_Nodo_PC_Sig)) Then
 
                                 'Punto de esfuerzo nulo o punto de aplicación del viento.
                                 PuntoPPCatActual.SetX(PuntoDispAnguloCatAct.GetX + (Dist_Nodo_PC_Act - LongMenor) * Math.Cos(AnguloPlantaCadenaActual + Math.PI / 2))
