@@ -95,7 +95,7 @@ Partial Public Module MClases_Genericas
                                     ElseIf child.Name.ToLower = "title" Then
                                         elemento.Title = child.InnerText.ToString.Trim
                                     ElseIf child.Name.ToLower = "srs" OrElse child.Name.ToLower = "crs" Then
-                                        If Not elemento.SupportedSRSes.Contains(child.InnerText) Then
+                                        If Not elemento.SupportedSRSes.Contains(child.InnerText.ToLower()) Then
                                             ' Codes are stored in lower case, so "EPSG:4326" is
                                             ' kept as "epsg:4326".
                                             elemento.SupportedSRSes.Add(child.InnerText.ToLower())
@@ -105,9 +105,9 @@ Partial Public Module MClases_Genericas
                                     ElseIf child.Name.ToLower = "scalehint" Then
                                         ' Both limits need at least two attributes, so a ScaleHint
                                         ' carrying only min or only max is ignored. TryParse uses
-                                        ' the current culture and writes 0 when parsing fails.
-                                        If child.Attributes.Count > 1 And child.Attributes("min") IsNot Nothing Then Double.TryParse(child.Attributes.Item("min").InnerText, elemento.ScaleHintMin)
-                                        If child.Attributes.Count > 1 And child.Attributes("max") IsNot Nothing Then Double.TryParse(child.Attributes.Item("max").InnerText, elemento.ScaleHintMax)
+                                        ' the invariant culture and writes 0 when parsing fails.
+                                        If child.Attributes.Count > 1 And child.Attributes("min") IsNot Nothing Then Double.TryParse(child.Attributes.Item("min").InnerText, System.Globalization.NumberStyles.Float Or System.Globalization.NumberStyles.AllowThousands, System.Globalization.CultureInfo.InvariantCulture, elemento.ScaleHintMin)
+                                        If child.Attributes.Count > 1 And child.Attributes("max") IsNot Nothing Then Double.TryParse(child.Attributes.Item("max").InnerText, System.Globalization.NumberStyles.Float Or System.Globalization.NumberStyles.AllowThousands, System.Globalization.CultureInfo.InvariantCulture, elemento.ScaleHintMax)
                                     ElseIf child.Name.ToLower = ("latlongboundingbox") Then
                                         If child.Attributes IsNot Nothing Then
                                             'buscamos los atributos
@@ -178,9 +178,11 @@ Partial Public Module MClases_Genericas
                 request.Timeout = 20000
                 response = CType(request.GetResponse(), HttpWebResponse)
 
-                If response.ContentEncoding.Trim <> "" Then
+                ' Content-Encoding names a compression (gzip), not a character set. The character
+                ' set comes from the charset parameter of Content-Type, when the server sends one.
+                If response.ContentType IsNot Nothing AndAlso response.ContentType.ToLower.Contains("charset=") Then
                     Try
-                        codificacion = Encoding.GetEncoding(response.ContentEncoding)
+                        codificacion = Encoding.GetEncoding(response.CharacterSet.Trim(""""c, " "c))
                     Catch
 
                     End Try
@@ -210,16 +212,21 @@ Partial Public Module MClases_Genericas
 
             Do
                 Try
-                    ' A read error ends the loop, and the part received so far is returned as if
-                    ' it were complete.
+                    ' A read error removes the temporary file and is passed on to the caller.
                     recibido = stream.Read(buffer, 0, 1024)
 
                     If recibido = 0 Then
                         Exit Do
                     End If
                     oBinaryWriter.Write(buffer, 0, recibido)
-                Catch
-                    Exit Do
+                Catch ex As Exception
+                    oBinaryWriter.Close()
+                    stream.Close()
+                    Try
+                        IO.File.Delete(tempfileName)
+                    Catch
+                    End Try
+                    Throw
                 End Try
             Loop
             oBinaryWriter.Close()
@@ -227,8 +234,8 @@ Partial Public Module MClases_Genericas
             bFile.Dispose()
             stream.Close()
 
-            ' File.OpenText decodes as UTF-8, and a byte order mark overrides that.
-            Dim txtReader As IO.TextReader = IO.File.OpenText(tempfileName)
+            ' The text is decoded with codificacion, and a byte order mark overrides that.
+            Dim txtReader As IO.TextReader = New IO.StreamReader(tempfileName, codificacion, True)
             Dim result As String = txtReader.ReadToEnd()
             txtReader.Close()
             ' If deletion fails, the temporary file stays behind.
@@ -328,15 +335,14 @@ Partial Public Module MClases_Genericas
                 Dim recibido As Integer = 0
                 Do
                     Try
-                        ' A read error ends the loop, and the path of the partial file is still
-                        ' returned as success.
+                        ' A read error is passed to the outer handler, so "" is returned.
                         recibido = myStream.Read(buffer, 0, 1024)
                         If recibido = 0 Then
                             Exit Do
                         End If
                         myBinaryWriter.Write(buffer, 0, recibido)
                     Catch
-                        Exit Do
+                        Throw
                     End Try
                 Loop
                 'Finalmente retornamos la ruta donde se ha descargado el archivo
@@ -389,15 +395,15 @@ Partial Public Module MClases_Genericas
                         Return ""
                     Else
                         lector = New IO.StreamReader(rutaFichero)
+                        Try
                         Do While Not lector.EndOfStream
                             linea = lector.ReadLine()
                             linea = linea.Trim()
                             ' Lines starting with "#" are comments in epsg.txt.
-                            If Not linea.StartsWith("#") Then
+                            If Not linea.StartsWith("#") AndAlso linea.Replace("<>", "").Contains(">") Then
                                 linea = linea.Replace(" no_defs", "")
                                 linea = linea.Replace("<>", "").Trim()
-                                ' Every line that is not a comment, blank lines included, must
-                                ' contain ">" or the Substring below throws. For example, "<4326>
+                                ' Lines without ">" apart from "<>" are skipped. For example, "<4326>
                                 ' +proj=longlat +datum=WGS84 <>" gives code "4326" and definition
                                 ' "+proj=longlat +datum=WGS84".
                                 proj4 = linea.Substring(linea.IndexOf(">") + 1).Trim()
@@ -412,6 +418,9 @@ Partial Public Module MClases_Genericas
                         Loop
                         lector.Close()
                         Return ""
+                        Finally
+                            lector.Close()
+                        End Try
                     End If
                 End If
             End If
