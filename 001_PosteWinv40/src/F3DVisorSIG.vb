@@ -62,6 +62,9 @@ Public Class F3DVisorSIG
         ' This local hides the field m_pTin. The TIN reaches the viewers through the list entry
         ' that AnadirTin makes, not through the field.
         Dim m_pTin As Tin = CrearTIN(grid)
+        If grid IsNot Nothing Then
+            grid.Close()
+        End If
         If (Not (m_pTin Is Nothing)) Then
             ActualizarProgreso(100, MMensajes.PASOS_VISOR_3D(1), True)
             ' This binds to the Object overload, because neither argument converts to String.
@@ -516,6 +519,7 @@ Public Class F3DVisorSIG
             m_activeTin = m_activeTin + 1
 
         Catch ex As Exception
+            MessageBox.Show(Me, ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -576,7 +580,7 @@ Public Class F3DVisorSIG
 
             ' Remove the active tin 
             If Index = m_activeTin Then
-                m_activeTin = 0
+                m_activeTin = If(m_allTins.Count > 0, 1, 0)
                 AbrirTin()
             End If
 
@@ -784,8 +788,8 @@ Public Class F3DVisorSIG
     End Structure
 
     Public Overloads Sub Dispose()
-        Dispose(True)
         CerrarComponentes()
+        Dispose(True)
 
         GC.SuppressFinalize(Me)
     End Sub
