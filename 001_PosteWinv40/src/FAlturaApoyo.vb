@@ -19,7 +19,7 @@ Public Class FAlturaApoyo
         ' alturaAnterior starts at -1, meaning no height has been accepted yet. A remembered
         ' height is reused only while it is inside the new range. Otherwise the midpoint is shown,
         ' e.g. 6 and 20 give 13.
-        If alturaAnterior <> -1 AndAlso alturaAnterior >= minAlturaApoyos AndAlso alturaAnterior <= maxAlturaApoyos Then
+        If alturaAnterior <> -1 AndAlso alturaAnterior >= Me.minAlturaApoyos AndAlso alturaAnterior <= Me.maxAlturaApoyos Then
             TBAlturaApoyos.Text = alturaAnterior
         Else
             TBAlturaApoyos.Text = (Me.minAlturaApoyos + Me.maxAlturaApoyos) / 2
