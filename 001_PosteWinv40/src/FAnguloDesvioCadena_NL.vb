@@ -2,7 +2,7 @@ Option Compare Text
 
 Public Class FAnguloDesvioCadena_NL
     Private parametrosDeCalculoNL As CParametrosDeCalculoNL
-    Private esPrimeraVez As Boolean
+    Private esPrimeraVez As Boolean = True
 
     Private posZonaActual As Integer
     Private angulosDesvioTmp As CAnguloDesvioCadenaNL()
@@ -361,7 +361,7 @@ Public Class FAnguloDesvioCadena_NL
                 End If
             End If
 
-            If angulosDesvioTmp(posZonaActual).GetCondicionDeClima IsNot Nothing Then
+            If angulosDesvioTmp(posZonaActual).GetCondicionCable <> ETipoCondicionesCable.NO_DEFINIDO Then
                 CBCondCable.Text = CONDICIONES_CABLE_NL(angulosDesvioTmp(posZonaActual).GetCondicionCable)
             Else
                 ' This assumes CONDICIONES_CABLE_NL is not empty.
