@@ -68,10 +68,10 @@ Public Class FAnguloProteccion_NL
 
   Private Sub ValidarCaracter(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TBAngulo.KeyPress
 
-    If (e.KeyChar = ".") Then
+    If (e.KeyChar = "." Or e.KeyChar = ",") Then
 
-      ' Both '.' and ',' are entered as a comma, so either key gives the same decimal separator.
-      e.KeyChar = CChar(",")
+      ' Both '.' and ',' are entered as the regional decimal separator, so either key gives the same decimal separator.
+      e.KeyChar = CChar(System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
 
     ElseIf e.KeyChar <> "," And e.KeyChar <> "-" And _
           e.KeyChar <> vbBack And Not Char.IsNumber(e.KeyChar) Then
