@@ -1,6 +1,6 @@
 Public Class FCalculosDistancias_NL
 
-   Private esPrimeraVez As Boolean
+   Private esPrimeraVez As Boolean = True
    Private calculosDistanciasNL As MClases_Genericas_NL.CCalculoDistanciasNL
 
    Public Sub New()
