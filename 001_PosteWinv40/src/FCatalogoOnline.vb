@@ -3,7 +3,7 @@ Option Compare Text
 ''' Option Compare Text makes every "=" and "&lt;&gt;" between strings in this file ignore case.
 ''' </summary>
 Public Class FCatalogoOnline
-    Dim esPrimeraVez As Boolean = False
+    Dim esPrimeraVez As Boolean = True
     Dim catalogItems As New ArrayList
     Dim boundboxRetrieveThread As Threading.Thread
     Dim previewThread As Threading.Thread
@@ -248,6 +248,7 @@ Public Class FCatalogoOnline
 
         For i As Integer = 0 To items.Count - 1
             Dim Item As CCatalogoItemOnline = CType(items(i), CCatalogoItemOnline)
+            added = Nothing
             If Item IsNot Nothing Then
                 ' After these checks, Title is never Nothing for any item visited.
                 ' ObtenerItemDelCatalogoValido relies on that when it calls Title.ToLower.
@@ -442,7 +443,10 @@ Public Class FCatalogoOnline
     End Sub
 
     Public Sub ActualizarExtents(ByVal boundBox As CExtensionOnlineSIG)
-        Control.CheckForIllegalCrossThreadCalls = False
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of CExtensionOnlineSIG)(AddressOf ActualizarExtents), boundBox)
+            Return
+        End If
         If Not boundBox Is Nothing Then
             Me.TBMinX.Text = boundBox.MinX.ToString(System.Globalization.CultureInfo.InvariantCulture)
             ' Uses InvariantCulture, the same format the WMS request uses. A missing box shows
@@ -453,7 +457,6 @@ Public Class FCatalogoOnline
         Else
             Me.ActualizarExtents("Sin datos")
         End If
-        Control.CheckForIllegalCrossThreadCalls = True
     End Sub
 
     Public Function CrearImagenWFS(ByVal gml As String) As String
@@ -524,14 +527,16 @@ Public Class FCatalogoOnline
     End Sub
 
     Public Sub VisualizarImagenPrevia(ByVal img As Bitmap)
-        Control.CheckForIllegalCrossThreadCalls = False
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of Bitmap)(AddressOf VisualizarImagenPrevia), img)
+            Return
+        End If
         If img Is Nothing Then
             Me.ResetPreviewPicture()
         Else
             Me.PBImagenPrevia.Image = CType(img, Image)
             Me.LVistaPrevia.Visible = False
         End If
-        Control.CheckForIllegalCrossThreadCalls = True
     End Sub
 
     Public Function GetPathDestino() As String
@@ -585,17 +590,17 @@ Public Class FCatalogoOnline
 
     ''' <summary>
     ''' Each Abort has its own Try, so a failure on the first thread does not skip the second. Only
-    ''' threads in the exact Running state are aborted.
+    ''' threads that are still alive are aborted.
     ''' </summary>
     Private Sub FinalizarHilos()
         Try
-            If Me.previewThread IsNot Nothing AndAlso Me.previewThread.ThreadState = Threading.ThreadState.Running Then
+            If Me.previewThread IsNot Nothing AndAlso Me.previewThread.IsAlive Then
                 previewThread.Abort()
             End If
         Catch
         End Try
         Try
-            If Me.boundboxRetrieveThread IsNot Nothing AndAlso Me.boundboxRetrieveThread.ThreadState = Threading.ThreadState.Running Then
+            If Me.boundboxRetrieveThread IsNot Nothing AndAlso Me.boundboxRetrieveThread.IsAlive Then
                 boundboxRetrieveThread.Abort()
             End If
         Catch
