@@ -11,6 +11,11 @@ Public Class FComprobacionesCalculoLinea
     ''' GetExistenErrores returns it.
     ''' </summary>
     Private existenErrores As Boolean = False
+    ''' <summary>
+    ''' Bold italic font for the highlighted texts. Made once: the text box keeps using the font it
+    ''' is given, so it must not be disposed while the box shows the text.
+    ''' </summary>
+    Private fuenteResaltado As Font
 
     Public Sub New()
 
@@ -107,7 +112,7 @@ Public Class FComprobacionesCalculoLinea
 
                 valorCalculado = General.CalcularContrapeso(apoyoAnterior, cadenaDesviadaMax, apoyoAnterior.GetCatenariaIZQ(-2).GetIndexZona)
 
-                If valorCalculado > 0 OrElse valorCalculado = Double.NaN Then strParaElErrorPropio = strParaElErrorPropio & vbTab & vbTab & String.Format("Poner contrapeso a {0} (Kg).", valorCalculado) & vbCrLf Else strParaElErrorPropio = strParaElErrorPropio & vbTab & vbTab & "Revisar condiciones de cálculo para otras posibles soluciones." & vbCrLf
+                If valorCalculado > 0 OrElse Double.IsNaN(valorCalculado) Then strParaElErrorPropio = strParaElErrorPropio & vbTab & vbTab & String.Format("Poner contrapeso a {0} (Kg).", valorCalculado) & vbCrLf Else strParaElErrorPropio = strParaElErrorPropio & vbTab & vbTab & "Revisar condiciones de cálculo para otras posibles soluciones." & vbCrLf
 
                 strParaElErrorPropio = strParaElErrorPropio & vbCrLf
 
@@ -311,7 +316,8 @@ Public Class FComprobacionesCalculoLinea
     Private Sub DarFormatoAlTexto(ByVal str As String, ByRef colorTexto As System.Drawing.Color, Optional ByVal todaLaLinea As Boolean = False)
 
         Dim primerBusqueda As Integer = -1
-        Dim tipoFuente As Font = New Font(RTBComprobaciones.Font, FontStyle.Bold Or FontStyle.Italic)
+        If fuenteResaltado Is Nothing Then fuenteResaltado = New Font(RTBComprobaciones.Font, FontStyle.Bold Or FontStyle.Italic)
+        Dim tipoFuente As Font = fuenteResaltado
         Try
             If Not todaLaLinea Then
 
@@ -390,12 +396,13 @@ Public Class FComprobacionesCalculoLinea
 
     Private Sub BExportar_Click(sender As System.Object, e As System.EventArgs) Handles BExportar.Click
 
-        Dim fichero As New SaveFileDialog
+        Using fichero As New SaveFileDialog
         fichero.DefaultExt = "*.rtf"
         fichero.FileName = String.Format("Comprobaciones cálculo línea {0}", General.GetNombreProyecto)
         fichero.Filter = "RTF Files|*.rtf"
         ' SaveFile with only a path writes the content as RTF, which keeps the colours and fonts.
         If fichero.ShowDialog = Windows.Forms.DialogResult.OK Then RTBComprobaciones.SaveFile(fichero.FileName)
+        End Using
 
 
     End Sub
