@@ -7,7 +7,7 @@ Imports MClases_Genericas_NL
 ''' <remarks></remarks>
 Public Class FCondicionesClimaFluenciaYCarga_NL
 
-    Private esPrimeraVez As Boolean
+    Private esPrimeraVez As Boolean = True
 
     ''' <summary>
     ''' Indexed by the same zone position as the tabs and the DataSet tables.
