@@ -9,7 +9,7 @@ Imports MClases_Genericas_NL
 ''' no object yet.
 ''' </summary>
 Public Class FCondicionesClima_NL
-    Private esPrimeraVez As Boolean
+    Private esPrimeraVez As Boolean = True
     Private condicionesClimas As CCondicionesClimaNL
     Private parametrosDeCalculoNL As CParametrosDeCalculoNL
 
@@ -624,10 +624,10 @@ Public Class FCondicionesClima_NL
     Private Function CamposNumericosCorrectos() As Boolean
         If Not DGVClima.CurrentRow Is Nothing Then
             'Hacemos un ciclo por cada columna de la grilla y verificamos que los campos sean numéricos
-            For i As Integer = 3 To DGVClima.Columns.Count - 2
+            For i As Integer = 1 To DGVClima.Columns.Count - 2
                 'Verificando los campos numéricos
                 If Not IsNumeric(DGVClima.CurrentRow.Cells(i).Value.ToString) Then
-                    If i = DGVClima.Columns.Count - 1 Then
+                    If i = DGVClima.Columns.Count - 2 Then
                         MsgBox(String.Format("El campo '{0}' ha de ser tipo numérico.", DGVClima.Columns.Item(i).HeaderText), MsgBoxStyle.Critical, "Dato erróneo")
                         DGVClima.CurrentRow.Cells(i).Selected = True
                     Else
