@@ -51,8 +51,8 @@ Public Class FCondicionesFlechaMinima
     End Sub
 
     Private Sub Guardar()
-        ' CDbl throws on a non-numeric field, so this relies on ValidarNumerico having kept every
-        ' field numeric.
+        ' CDbl throws on a non-numeric field, so BAceptar_Click checks every field is numeric
+        ' before calling this.
         condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA(0).SetTemperatura(CDbl(TBTemperaturaZonaA.Text))
         condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA(0).SetViento(CDbl(TBVientoZonaA.Text))
         condFlechaMinima.GetListaTraccionOFlechasOTendidoOAngDesvCadZonaA(0).SetHielo(CDbl(TBHieloZonaA.Text))
@@ -71,6 +71,12 @@ Public Class FCondicionesFlechaMinima
     End Sub
 
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
+        For Each tb As TextBox In New TextBox() {TBTemperaturaZonaA, TBVientoZonaA, TBHieloZonaA, TBTemperaturaZonaB, TBVientoZonaB, TBHieloZonaB, TBTemperaturaZonaC, TBVientoZonaC, TBHieloZonaC, TBTemperaturaZonaU, TBVientoZonaU, TBHieloZonaU}
+            If Not IsNumeric(tb.Text) Then
+                MsgBox("El campo modificado no admite dicho valor, introduce un valor numérico.", MsgBoxStyle.Critical, "Valor inválido")
+                Exit Sub
+            End If
+        Next
         Guardar()
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
