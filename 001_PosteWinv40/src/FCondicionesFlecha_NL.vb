@@ -4,7 +4,7 @@ Public Class FCondicionesFlecha_NL
 
     Private parametrosDeCalculoNL As CParametrosDeCalculoNL
     Private listaFlechas As List(Of CCondicionesFlechaNL)
-    Private esPrimeraVez As Boolean
+    Private esPrimeraVez As Boolean = True
     Private posZonaActual As Integer
 
 
