@@ -238,9 +238,9 @@ Partial Public Class FCondicionesHipotesisDeCalculo
         TBZCAMH3H.Text = hipotesis.GetListaHipotesisZonaC(1).GetCondicion3H.GetHielo
         TBZCAMH3HT.Text = hipotesis.GetListaHipotesisZonaC(1).GetCondicion3H.GetHT
         TBZCAMH3Cond.Text = hipotesis.GetListaHipotesisZonaC(1).GetCondicion3H.GetCond
-        ' Unlike the other three zones, zone C assigns no Enabled to condition 4 at index 1. This
-        ' box therefore keeps its current Enabled state whatever rlat is.
+        ' rlat lock for condition 4 at index 1 in zone C.
         CBZCAMH4.Checked = hipotesis.GetListaHipotesisZonaC(1).GetCondicion4H.GetActivo
+        CBZCAMH4.Enabled = Not rlat
         TBZCAMH4T.Text = hipotesis.GetListaHipotesisZonaC(1).GetCondicion4H.GetTemperatura
         TBZCAMH4V.Text = hipotesis.GetListaHipotesisZonaC(1).GetCondicion4H.GetViento
         TBZCAMH4H.Text = hipotesis.GetListaHipotesisZonaC(1).GetCondicion4H.GetHielo
