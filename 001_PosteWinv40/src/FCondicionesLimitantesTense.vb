@@ -401,7 +401,7 @@ Public Class FCondicionesLimitantesTense
                     OrdenarLimite(filaActual)
                 End If
             Else
-                If filaActual > 0 Then
+                If filaActual >= 0 Then
                     ' Example: row 1 is cleared and rows 2 and 3 are filled. Row 2 moves to row 1,
                     ' row 3 moves to row 2, and row 3 is left empty.
                     For i As Integer = filaActual + 1 To DGVZonaActual.Rows.Count - 1
