@@ -117,9 +117,9 @@ Public Class FCondicionesTendidos
 
     Private Function EsNecesarioValidarTupla() As Boolean
         ' A row needs validation as soon as any one of its three value cells holds something.
-        If Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(1).Value) Or
-       Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(2).Value) Or
-       Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(3).Value) Then
+        If Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(1).Value)) Or
+       Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(2).Value)) Or
+       Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(3).Value)) Then
             Return True
         Else
             Return False
