@@ -290,7 +290,7 @@ Public Class FCondicionesTraccionMaxima
                     OrdenarLimite(filaActual)
                 End If
             Else
-                If filaActual > 0 Then
+                If filaActual >= 0 Then
                     For i As Integer = filaActual + 1 To DGVZonaActual.Rows.Count - 1
                         If Not String.IsNullOrEmpty(DGVZonaActual.Rows(i).Cells(1).Value) Then
                             IntercambiarFilas(i, filaActual)
