@@ -49,6 +49,15 @@ Public Class FCondicionesViento
     End Sub
 
     Private Sub BAceptar_Click(sender As Object, e As EventArgs) Handles BAceptar.Click
+        For Each tb As TextBox In {TBSobreCargaConductoresMin, TBSobreCargaConductoresMax, TBCondSobreCargaConductoresEnabled, _
+                                   TBSobreCargaAisladores, TBSobreCargaSupPlanas, TBSobreCargaSupCilindricas}
+            If Not IsNumeric(tb.Text) Then
+                MsgBox("El campo modificado no admite dicho valor, introduce un valor numérico.", MsgBoxStyle.Critical, "Valor inválido")
+                tb.Focus()
+                tb.SelectAll()
+                Exit Sub
+            End If
+        Next
         Guardar()
         DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
