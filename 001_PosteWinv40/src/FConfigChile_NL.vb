@@ -88,10 +88,10 @@ Public Class FConfigChile_NL
             Next
             Me.TCControlZonas.SelectedIndex = 0
             Me.BContinuar.Enabled = True
+            Me.ActualizarTabPage()
         Else
             Me.BContinuar.Enabled = False
         End If
-        Me.ActualizarTabPage()
 
         ' Attached only after the radio buttons are set from configChile, so loading does not fire
         ' the handler. It is removed on closing so reopening the dialog does not attach it twice.
@@ -101,6 +101,8 @@ Public Class FConfigChile_NL
 
     Public Sub ActualizarTabPage()
         Dim habilitarCondiciones As Boolean
+        ' With no zones there is no tab; the radio buttons still call this.
+        If Me.TCControlZonas.SelectedIndex < 0 Then Exit Sub
 
         Me.posZonaActual = Me.TCControlZonas.SelectedIndex
 
@@ -230,7 +232,9 @@ Public Class FConfigChile_NL
         If TCControlZonas.SelectedIndex < 0 Then Exit Sub
         ' Save before refreshing: posZonaActual still holds the tab being left, and
         ' ActualizarTabPage moves it to the new tab.
-        Me.GuardarTabPage()
+        If Not Me.configChile.GetEsCondicionSegunReglamento() Then
+            Me.GuardarTabPage()
+        End If
         Me.ActualizarTabPage()
     End Sub
 End Class
