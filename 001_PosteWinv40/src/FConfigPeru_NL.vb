@@ -137,6 +137,8 @@ Public Class FConfigPeru_NL
 
     Public Sub ActualizarTabPage()
 
+        If TCControlZonas.SelectedIndex < 0 Then Return
+
         ' Set first because the climate loader reads the list for posZonaActual.
         posZonaActual = TCControlZonas.SelectedIndex
 
@@ -376,9 +378,21 @@ Public Class FConfigPeru_NL
 
 
     Private Sub CBGradoConstBoC_CheckedChanged(sender As Object, e As EventArgs)
-        ' The flag is written before refreshing because ActualizarTabPage enables the grade B/C
-        ' combos from the stored condition, not from the checkbox.
-        condicionesClonado.Item(posZonaActual).aplicarGradoBC = CBGradoConstBoC.Checked
+        ' ActualizarTabPage sets the box from the stored flag when it shows a zone: that is not a
+        ' change by the user, and the combos are still being loaded.
+        If CBGradoConstBoC.Checked = condicionesClonado.Item(posZonaActual).aplicarGradoBC Then Exit Sub
+        With condicionesClonado.Item(posZonaActual)
+            Dim climaGradoBC As MClases_Genericas_NL.CCondicionClimaNL = .condClimaGradoBC
+            Dim cableGradoBC As MClases_Genericas_NL.ETipoCondicionesCable = .condCableGradoBC
+            ' The choices made on this tab are kept before ActualizarTabPage reloads the combos.
+            ' GuardarTabPage also writes the new flag.
+            GuardarTabPage()
+            If CBGradoConstBoC.Checked Then
+                ' The grade B/C combos were empty while unchecked: the stored choice is kept.
+                .condClimaGradoBC = climaGradoBC
+                .condCableGradoBC = cableGradoBC
+            End If
+        End With
         ActualizarTabPage()
     End Sub
 End Class
