@@ -75,10 +75,10 @@ Public Class FConfirmarApoyosElegidos
         Dim length As Integer = 0
 
         While strEncontrado >= 0
-            line = Me.RTBComprobaciones.GetLineFromCharIndex(strEncontrado)
+            line = Me.RTBComprobaciones.Text.Substring(0, strEncontrado).Count(Function(c) c = ChrW(10))
 
             If line < Me.RTBComprobaciones.Lines.Count Then
-                start = Me.RTBComprobaciones.GetFirstCharIndexFromLine(line)
+                start = Me.RTBComprobaciones.Text.LastIndexOf(ChrW(10), strEncontrado) + 1
                 length = Me.RTBComprobaciones.Lines(line).Count
                 Me.RTBComprobaciones.SelectionStart = start
                 Me.RTBComprobaciones.SelectionLength = length
