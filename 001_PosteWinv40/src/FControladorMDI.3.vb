@@ -421,6 +421,7 @@ Partial Public Class FControladorMDI
             ' continues from wherever the check left off. It is closed below on both the valid and
             ' the invalid path.
             Dim reader As StreamReader = New StreamReader(dialog.FileName)
+            Try
             If EsFicheroCorrectoAIPP(reader) Then
                 CerrarTodasLasVentanas()
                 VisibilidadProgresoBarraEstado(True)
@@ -437,7 +438,9 @@ Partial Public Class FControladorMDI
             Else
                 MsgBox("NO se trata de un archivo importación de planos.", MsgBoxStyle.Critical, "Error apertura archivo")
             End If
+            Finally
             reader.Close()
+            End Try
         End If
     End Sub
 
