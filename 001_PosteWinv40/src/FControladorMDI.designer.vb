@@ -921,7 +921,7 @@ Partial Class FControladorMDI
         Me.MenuApp.BackColor = System.Drawing.SystemColors.Control
         Me.MenuApp.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BArchivo, Me.BVer, Me.BIntroducirDatos, Me.BCalculos, Me.BGenerarInformes, Me.BConfiguracion, Me.BVentanas, Me.BAyuda})
         Me.MenuApp.Location = New System.Drawing.Point(0, 0)
-        Me.MenuApp.MdiWindowListItem = Me.BVentanasNL
+        Me.MenuApp.MdiWindowListItem = Me.BVentanas
         Me.MenuApp.Name = "MenuApp"
         Me.MenuApp.Padding = New System.Windows.Forms.Padding(6, 3, 0, 3)
         Me.MenuApp.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
