@@ -1,7 +1,7 @@
 Option Compare Text
 Imports MClases_Genericas
 Public Class FCoordenadasTrazadoSIG
-    Private esPrimeraVez As Boolean = False
+    Private esPrimeraVez As Boolean = True
     Private eliminandoCoordenada As Boolean = False
 
     Public Sub New()
@@ -57,8 +57,8 @@ Public Class FCoordenadasTrazadoSIG
     End Sub
 
     Private Sub BAgregarNuevoPunto_Click(sender As System.Object, e As System.EventArgs) Handles BAgregarNuevoPunto.Click
-        ' The new row goes directly after the current one.
-        Dim iFilaInsertada = DGVCoordendasUTM.CurrentRow.Index + 1
+        ' The new row goes directly after the current one, or at the end when there is none.
+        Dim iFilaInsertada = If(DGVCoordendasUTM.CurrentRow Is Nothing, DGVCoordendasUTM.Rows.Count, DGVCoordendasUTM.CurrentRow.Index + 1)
 
         DSCoordenadas.Tables.Item(0).Rows.InsertAt(DSCoordenadas.Tables.Item(0).NewRow, iFilaInsertada)
 
