@@ -88,6 +88,7 @@ Public Partial Class FCrearShapeFileSIG
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
         ' Trimmed before the duplicate check, so the caller reads the same name that was checked.
         Me.TBNombre.Text = Trim(Me.TBNombre.Text)
+        If String.IsNullOrEmpty(Me.TBNombre.Text) Then Exit Sub
 
         If FSIG.ExisteCapa(Me.TBNombre.Text) Then
             MsgBox(String.Format("Ya existe una capa con dicha denominación ({0})", Me.TBNombre.Text), MsgBoxStyle.Critical, "")
