@@ -275,11 +275,11 @@ Partial Public Class FCriteriosCargasEstructuras_NL
         ' With no tipo, both values are cleared and locked.
         If String.IsNullOrEmpty(tipoAjuste) Then
             celdaValor1.Value = ""
-            ColorearCelda(celdaValor2, celdaValor2.ReadOnly)
+            ColorearCelda(celdaValor1, True)
             celdaValor1.ReadOnly = True
 
             celdaValor2.Value = ""
-            ColorearCelda(celdaValor2, False)
+            ColorearCelda(celdaValor2, True)
             celdaValor2.ReadOnly = True
         Else
             ' Value1 is set to 0 only when it was locked before, so an existing value survives a
@@ -288,6 +288,7 @@ Partial Public Class FCriteriosCargasEstructuras_NL
                 celdaValor1.Value = 0
             End If
             celdaValor1.ReadOnly = False
+            ColorearCelda(celdaValor1, False)
 
             Dim esAjusteCoefOHilo As Boolean = tipoAjuste.Equals(TIPO_AJUSTE_CRITERIOS_CARGAS(0))
 
