@@ -64,7 +64,8 @@ Partial Public Class FCriteriosCargasEstructuras_NL
                 ' Else. It is then checked like types C and D.
                 Select Case Array.IndexOf(TIPO_AJUSTE_CRITERIOS_CARGAS, DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex).Value)
                     Case 0 'Tipo 'A'
-                        If DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 1).Value <= 0 Then
+                        If String.IsNullOrEmpty(Convert.ToString(DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 1).Value)) OrElse _
+                            DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 1).Value <= 0 Then
                             MsgBox(String.Format("El campo '{0}' requiere insertar un valor en '{1}'", DGVCargasEstructuras.Columns(nColIndex).HeaderText, _
                                                  DGVCargasEstructuras.Columns(nColIndex + 1).HeaderText), _
                                                  MsgBoxStyle.Critical + MsgBoxStyle.ApplicationModal, "Conflicto en campos")
@@ -72,13 +73,15 @@ Partial Public Class FCriteriosCargasEstructuras_NL
                             Return False
                         End If
                     Case 1 'Tipo 'B'
-                        If DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 1).Value <= 0 Then
+                        If String.IsNullOrEmpty(Convert.ToString(DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 1).Value)) OrElse _
+                            DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 1).Value <= 0 Then
                             MsgBox(String.Format("El campo '{0}' requiere insertar un valor en '{1}' y en '{2}'", DGVCargasEstructuras.Columns(nColIndex).HeaderText, _
                                        DGVCargasEstructuras.Columns(nColIndex + 1).HeaderText, DGVCargasEstructuras.Columns(nColIndex + 2).HeaderText), _
                                        MsgBoxStyle.Critical + MsgBoxStyle.ApplicationModal, "Conflicto en campos")
                             DGVCargasEstructuras.CurrentRow.Cells(nColIndex + 1).Selected = True
                             Return False
-                        ElseIf DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 2).Value <= 0 OrElse _
+                        ElseIf String.IsNullOrEmpty(Convert.ToString(DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 2).Value)) OrElse _
+                            DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 2).Value <= 0 OrElse _
                             DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 2).Value > 3 Then
                             MsgBox(String.Format("El campo '{0}' admite un máxima de 3 roturas. Verifique que sea un valor positivo.", _
                                                  DGVCargasEstructuras.Columns(nColIndex + 2).HeaderText), _
@@ -89,7 +92,10 @@ Partial Public Class FCriteriosCargasEstructuras_NL
                     Case Else 'Tipo "C" y "D"
                         ' For C and D it is enough that one of the two holds: a positive value, or
                         ' a break count other than zero.
-                        If DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 1).Value <= 0 AndAlso DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 2).Value = 0 Then
+                        If (String.IsNullOrEmpty(Convert.ToString(DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 1).Value)) OrElse _
+                            DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 1).Value <= 0) AndAlso _
+                           (String.IsNullOrEmpty(Convert.ToString(DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 2).Value)) OrElse _
+                            DGVCargasEstructuras.Rows(posFilaActual).Cells(nColIndex + 2).Value = 0) Then
                             MsgBox(String.Format("El campo '{0}' requiere insertar un valor en '{1}' y/ó en '{2}'", DGVCargasEstructuras.Columns(nColIndex).HeaderText, _
                                             DGVCargasEstructuras.Columns(nColIndex + 1).HeaderText, DGVCargasEstructuras.Columns(nColIndex + 2).HeaderText), _
                                             MsgBoxStyle.Critical + MsgBoxStyle.ApplicationModal, "Conflicto en campos")
@@ -140,7 +146,7 @@ Partial Public Class FCriteriosCargasEstructuras_NL
         If e.ColumnIndex = 10 Then
             ' Column 10 holds the support types as a comma-separated list. They are split to
             ' preselect them in the dialog and joined again with "," on OK.
-            If FSeleccionarTipoApoyoEnCargaEstructura.ShowDialog(parametrosDeCalculoNL, Split(DGVCargasEstructuras.CurrentCell.Value, ",")) = System.Windows.Forms.DialogResult.OK Then
+            If FSeleccionarTipoApoyoEnCargaEstructura.ShowDialog(parametrosDeCalculoNL, Split(Convert.ToString(DGVCargasEstructuras.CurrentCell.Value), ",")) = System.Windows.Forms.DialogResult.OK Then
                 DGVCargasEstructuras.CurrentCell.Value = FSeleccionarTipoApoyoEnCargaEstructura.GetStringSplitTiposTorresSeleccionados(",")
             End If
         End If
