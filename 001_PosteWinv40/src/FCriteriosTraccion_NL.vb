@@ -5,7 +5,7 @@ Imports MVisorPostes_v6
 Imports MFuncionesGenericasWinForms
 
 Public Class FCriteriosTraccion_NL
-    Private esPrimeraVez As Boolean
+    Private esPrimeraVez As Boolean = True
     Private listadoTracciones As List(Of List(Of CCriterioTraccionNL))
     Private eliminandoTraccion As Boolean 'Indica al RowValidating no hacer nada
     Private posZonaActual As Integer 'Controla cual ha sido la última zona activa
@@ -400,6 +400,8 @@ Public Class FCriteriosTraccion_NL
             ' Si se establece CausesValidation a False antes de que se produzca el evento RowValidating,
             ' entonces, la validación no se produce y no hay cambio de fila al pulsar ESCAPE.
             DGVTraccion.CausesValidation = False
+            ' Validation is switched back on once this key has been processed.
+            Me.BeginInvoke(New MethodInvoker(AddressOf RestaurarValidacionDGV))
 
             Return False
 
@@ -437,6 +439,11 @@ Public Class FCriteriosTraccion_NL
         Return True
 
     End Function
+
+    'Vuelve a activar la validación del DGVTraccion
+    Private Sub RestaurarValidacionDGV()
+        DGVTraccion.CausesValidation = True
+    End Sub
 
     'Verifica que los campos obligatorios contenga datos
     Private Function ExistenCamposObligatoriosVacios() As Boolean
