@@ -32,10 +32,10 @@ Public Class FDistanciaVano
 
         Me.TBDistanciaVanos.Text = (Me.minDistVano + Me.maxDistVano) / 2.0
 
-        ' Unqualified minDistVano and maxDistVano here are the unrounded parameters, not the
-        ' fields. A stored value of -1 or one outside that range falls back to the midpoint, e.g.
+        ' The check uses the rounded fields, the same bounds used to accept the value. A stored
+        ' value of -1 or one outside that range falls back to the midpoint, e.g.
         ' 30 and 90 give 60.
-        If Me.distanciaVanoAnterior = -1.0 OrElse Me.distanciaVanoAnterior < minDistVano OrElse Me.distanciaVanoAnterior > maxDistVano Then
+        If Me.distanciaVanoAnterior = -1.0 OrElse Me.distanciaVanoAnterior < Me.minDistVano OrElse Me.distanciaVanoAnterior > Me.maxDistVano Then
             Me.TBDistanciaVanos.Text = (Me.minDistVano + Me.maxDistVano) / 2.0
         Else
             Me.TBDistanciaVanos.Text = Me.distanciaVanoAnterior
