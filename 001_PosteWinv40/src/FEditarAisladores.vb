@@ -341,10 +341,10 @@ Partial Public Class FEditarAisladores
             If columnIndex = (DGVTablaAisladores.Columns.Count - 1) Then
                 If rowIndex <> (DGVTablaAisladores.Rows.Count - 1) Then
                     Try
-                        ' Cells(0) is the hidden ID column. Moving there, or a move refused by row
-                        ' validation, throws, and the empty Catch leaves the current cell where it
-                        ' was.
-                        DGVTablaAisladores.CurrentCell = DGVTablaAisladores.Rows(rowIndex + 1).Cells(0)
+                        ' Cells(0) is the hidden ID column, so the move goes to Cells(1). A move
+                        ' refused by row validation throws, and the empty Catch leaves the current
+                        ' cell where it was.
+                        DGVTablaAisladores.CurrentCell = DGVTablaAisladores.Rows(rowIndex + 1).Cells(1)
                     Catch
                     End Try
                 End If
