@@ -98,11 +98,11 @@ Partial Public Class FEditarApoyo
                         posCantonIterado += 1
                     End While
                 End If
-            End If
-            If Not numeroCablesOK Then
-                MsgBox("El número de cables no se corresponde con el cantón de la derecha.", MsgBoxStyle.Critical, "Error en número de cables.")
-            Else
-                If Not VerificaPosicionCablesHiloTierra() Then numeroCablesOK = False
+                If Not numeroCablesOK Then
+                    MsgBox("El número de cables no se corresponde con el cantón de la derecha.", MsgBoxStyle.Critical, "Error en número de cables.")
+                Else
+                    If Not VerificaPosicionCablesHiloTierra() Then numeroCablesOK = False
+                End If
             End If
         End If
         Return numeroCablesOK
@@ -184,7 +184,7 @@ Partial Public Class FEditarApoyo
                     anguloDerecho += angulo0Izqdo
                     ' A row passes when its rounded sum equals the deviation rounded to two
                     ' decimals, or is off by exactly one hundredth.
-                    If Math.Round(anguloDerecho, 2) = angulo0Derecho Or Math.Round(anguloDerecho, 2) + 0.01 = angulo0Derecho Or Math.Round(anguloDerecho, 2) - 0.01 = angulo0Derecho Then
+                    If Math.Round(Math.Abs(Math.Round(anguloDerecho, 2) - angulo0Derecho), 2) <= 0.01 Then
                         i += 1
                     Else
                         puntoOK = False     'El último bloque del cantón no se acaba debido a que no se producen cambios en el campo de texto que contiene al ángulo.
