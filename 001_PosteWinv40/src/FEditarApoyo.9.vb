@@ -128,6 +128,7 @@ Partial Public Class FEditarApoyo
         Else
             imgApoyoPerfil.FillRectangle(fondoPerfil, 0, 0, PBImgApoyoPerfil.Width, PBImgApoyoPerfil.Height)
         End If
+        If e Is Nothing Then imgApoyoPerfil.Dispose()
     End Sub
     Private Sub ActualizarImagenPlanta(Optional ByVal sender As Object = Nothing, Optional ByVal e As PaintEventArgs = Nothing)
         If e Is Nothing Then
@@ -141,6 +142,7 @@ Partial Public Class FEditarApoyo
         Else
             imgApoyoPlanta.FillRectangle(fondoPlanta, 0, 0, PBImgApoyoPlanta.Width, PBImgApoyoPlanta.Height)
         End If
+        If e Is Nothing Then imgApoyoPlanta.Dispose()
     End Sub
     Private rellenandoNiveles As Boolean
     Private Sub NivelCambiado(ByVal sender As Object, ByVal e As EventArgs)
@@ -507,11 +509,11 @@ Partial Public Class FEditarApoyo
     End Function
 
     Private Sub PBImagenApoyoPerfil_Click(sender As Object, e As EventArgs) Handles PBImgApoyoPerfil.Click
-        If Not MConfiguracionEjecutable.General.GetHayQueCalcularCantones Then FImagenApoyo.ShowDialog(True, apoyoClonado, CInt(DUDNivel.Text) - 1)
+        If Not MConfiguracionEjecutable.General.GetHayQueCalcularCantones AndAlso Not String.IsNullOrEmpty(DUDNivel.Text) Then FImagenApoyo.ShowDialog(True, apoyoClonado, CInt(DUDNivel.Text) - 1)
     End Sub
 
     Private Sub PBImagenApoyoPlanta_Click(sender As Object, e As EventArgs) Handles PBImgApoyoPlanta.Click 'Ventana INFO
-        If Not MConfiguracionEjecutable.General.GetHayQueCalcularCantones Then FImagenApoyo.ShowDialog(False, apoyoClonado, CInt(DUDNivel.Text) - 1)
+        If Not MConfiguracionEjecutable.General.GetHayQueCalcularCantones AndAlso Not String.IsNullOrEmpty(DUDNivel.Text) Then FImagenApoyo.ShowDialog(False, apoyoClonado, CInt(DUDNivel.Text) - 1)
     End Sub
 
     Private Sub ModificarAbaniqueoAutomatico(sender As Object, e As EventArgs)
