@@ -42,6 +42,7 @@ Public Class FEditarConductor_NL
     esModoSoloLectura = False
     AsignarEnabledATextBox()
     ResetearCampos()
+    id = 0
     Me.listaDenominacion = listaDenominacion
     Return MyBase.ShowDialog()
   End Function
