@@ -147,7 +147,7 @@ Partial Public Class FEditarCruzamiento
         Else
             BEliminarNodoBorder2.Enabled = False
         End If
-        CalcularDistanciaAlPuntoOrigenYAngulo(DGVBorder1)
+        CalcularDistanciaAlPuntoOrigenYAngulo(DGVBorder2)
         ComprobarErroresEnDGV()
         hayValoresCeldasIncorrectas = False
         eliminandoNodo = False
