@@ -53,7 +53,7 @@ Partial Public Class FEditarCruzamiento
             Select Case CBTiposCruzamiento.SelectedIndex
                 Case 0 'Cruz_aereo
                     If ControlErrores.GetError(LMaxSepCondEjeApoyoLinElect) = "" AndAlso ControlErrores.GetError(LAlturaMinimaExistenteLinElect) = "" _
-                            AndAlso ControlErrores.GetError(LAlturaMaximaExistenteLinElect) = "" AndAlso ControlErrores.GetError(LDistMinVertHiloTierraLinElect) = "" Then
+                            AndAlso ControlErrores.GetError(LAlturaMaximaExistenteLinElect) = "" Then
                         ' Earth wire fields only count for cable type index 0, and the second
                         ' wire's separation only when there are 2 wires.
                         If CBTipoCableLineaExistenteLinElect.SelectedIndex = 0 Then
