@@ -267,21 +267,20 @@ Partial Public Class FEditarCruzamiento
                 Case 1 'Telecomunicación por cable aéreo existente
 
                     If String.IsNullOrEmpty(Me.TBAlturaMaxLinTelecomunicacion.Text) OrElse Me.TBAlturaMaxLinTelecomunicacion.Text = 0 Then
-                        ControlErrores.SetError(LAlturaMaxLinTelecomunicacion, String.Format("El campo '{0}' ha de ser tipo numérico positivo.", LAlturaMaximaExistenteLinElect.Text))
+                        ControlErrores.SetError(LAlturaMaxLinTelecomunicacion, String.Format("El campo '{0}' ha de ser tipo numérico positivo.", LAlturaMaxLinTelecomunicacion.Text))
                     Else
                         ControlErrores.SetError(LAlturaMaxLinTelecomunicacion, "")
                     End If
 
                     If String.IsNullOrEmpty(Me.TBAlturaMinLinTelecomunicacion.Text) OrElse Me.TBAlturaMinLinTelecomunicacion.Text = 0 Then
-                        ControlErrores.SetError(LAlturaMinLinTelecomunicacion, String.Format("El campo '{0}' ha de ser tipo numérico positivo.", LAlturaMinimaExistenteLinElect.Text))
+                        ControlErrores.SetError(LAlturaMinLinTelecomunicacion, String.Format("El campo '{0}' ha de ser tipo numérico positivo.", LAlturaMinLinTelecomunicacion.Text))
                     Else
                         ControlErrores.SetError(LAlturaMinLinTelecomunicacion, "")
                     End If
 
-                    ' And evaluates both sides, so both heights are converted even when the
-                    ' maximum already has an error. Empty text in either box throws and ends in
-                    ' the Catch block.
-                    If ControlErrores.GetError(LAlturaMaxLinTelecomunicacion) = "" And CDbl(TBAlturaMaxLinTelecomunicacion.Text) <= CDbl(TBAlturaMinLinTelecomunicacion.Text) Then
+                    ' AndAlso skips the conversion when the maximum already has an error. Empty
+                    ' text in the minimum box still throws and ends in the Catch block.
+                    If ControlErrores.GetError(LAlturaMaxLinTelecomunicacion) = "" AndAlso CDbl(TBAlturaMaxLinTelecomunicacion.Text) <= CDbl(TBAlturaMinLinTelecomunicacion.Text) Then
                         ControlErrores.SetError(LAlturaMaxLinTelecomunicacion, "La altura máxima del cable existente ha de ser superior a la altura mínima.")
                     End If
 
@@ -294,13 +293,13 @@ Partial Public Class FEditarCruzamiento
 
                 Case 6 'Teleférico, funicular o cinta sin fin
                     If String.IsNullOrEmpty(Me.TBAlturaMaxTeleferico.Text) OrElse Me.TBAlturaMaxTeleferico.Text = 0 Then
-                        ControlErrores.SetError(LAlturaMaxTeleferico, String.Format("El campo '{0}' ha de ser tipo numérico positivo.", LAlturaMaximaExistenteLinElect.Text))
+                        ControlErrores.SetError(LAlturaMaxTeleferico, String.Format("El campo '{0}' ha de ser tipo numérico positivo.", LAlturaMaxTeleferico.Text))
                     Else
                         ControlErrores.SetError(LAlturaMaxTeleferico, "")
                     End If
 
                     If String.IsNullOrEmpty(Me.TBAlturaMinTeleferico.Text) OrElse Me.TBAlturaMinTeleferico.Text = 0 Then
-                        ControlErrores.SetError(LAlturaMinTeleferico, String.Format("El campo '{0}' ha de ser tipo numérico positivo.", LAlturaMinimaExistenteLinElect.Text))
+                        ControlErrores.SetError(LAlturaMinTeleferico, String.Format("El campo '{0}' ha de ser tipo numérico positivo.", LAlturaMinTeleferico.Text))
                     Else
                         ControlErrores.SetError(LAlturaMinTeleferico, "")
                     End If
