@@ -82,6 +82,7 @@ Partial Public Class FEditarCruzamiento
                         RemoveHandler TBSegundoPuntoCruzGen.TextChanged, AddressOf CampoModificado
                         ' The second point is distance plus width, e.g. 20 + 15 = 35. The handler
                         ' is detached so the write does not recompute the width from the points.
+                        If Not String.IsNullOrEmpty(TBAnchuraCruzEnTrazado.Text) Then _
                         TBSegundoPuntoCruzGen.Text = CDbl(TBDistOrigen.Text) + CDbl(TBAnchuraCruzEnTrazado.Text)
                         AddHandler TBSegundoPuntoCruzGen.TextChanged, AddressOf CampoModificado
 
@@ -93,12 +94,13 @@ Partial Public Class FEditarCruzamiento
                         ' Otherwise it may go up to distance plus width, e.g. 20 + 15 = 35.
                         ' BPrimerPuntoCruzGen uses this as its upper bound.
                         If CDbl(sender.Text) = 0 Then valorMaximoDistOrigenCruzGen = longitudPlanta _
-                        Else valorMaximoDistOrigenCruzGen = CDbl(TBDistOrigen.Text) + CDbl(sender.Text)
+                        Else If Not String.IsNullOrEmpty(TBDistOrigen.Text) Then valorMaximoDistOrigenCruzGen = CDbl(TBDistOrigen.Text) + CDbl(sender.Text)
 
                         contenidoAnchuraTmpCruzGen = sender.Text
 
                         If Not TBDistOrigen Is Nothing Then
                             RemoveHandler TBSegundoPuntoCruzGen.TextChanged, AddressOf CampoModificado
+                            If Not String.IsNullOrEmpty(TBDistOrigen.Text) Then _
                             TBSegundoPuntoCruzGen.Text = CDbl(TBDistOrigen.Text) + CDbl(sender.Text)
                             AddHandler TBSegundoPuntoCruzGen.TextChanged, AddressOf CampoModificado
 
