@@ -377,6 +377,7 @@ Partial Friend Class FEditarPuntosTopograficos
                 For Each zona As MClases_Genericas_NL.CZonaNL In MConfiguracionEjecutable.General.GetParametrosDeCalculo().GetZonasNL() 'Llegará aqúi sólo si el modo de trabajo es NL.
                     celdaZona.Items.Add(zona.GetDenominacion())
                 Next
+                If celdaZona.Items.Count > 0 Then celdaZona.Value = celdaZona.Items(0).ToString() 'Escribimos el primer elemento ubicado en la parte superior del combobox.
             Else
                 'Habitual: Añadimos la cota y la zona obligatoria.
                 celdaZona.Items.Add(MFuncionesGenericas.CalcularTextoZonaSegunCota(0)) : celdaZona.Items.Add(MConfiguracion.ZONAS_COTA(3))
