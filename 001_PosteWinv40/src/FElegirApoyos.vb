@@ -84,13 +84,15 @@ Public Class FElegirApoyos
         'Hay algun apoyo de algun tipo que vaya con crucetas seleccionados en el arbol?
         If ApoyoElegidoEnFamiliaTiposCrucetas = True Then
             'SI
+            If CBTiposCrucetas.Visible = False Then
+                If datosTemporalesApoyoElegido IsNot Nothing Then
+                    CBTiposCrucetas.Text = datosTemporalesApoyoElegido.GetTipoCruceta
+                Else
+                    CBTiposCrucetas.SelectedIndex = 0
+                End If
+            End If
             LTiposCrucetas.Visible = True
             CBTiposCrucetas.Visible = True
-            If datosTemporalesApoyoElegido IsNot Nothing Then
-                CBTiposCrucetas.Text = datosTemporalesApoyoElegido.GetTipoCruceta
-            Else
-                CBTiposCrucetas.SelectedIndex = 0
-            End If
         Else
             'NO
             LTiposCrucetas.Visible = False
@@ -167,7 +169,7 @@ Public Class FElegirApoyos
             ' TIPOS_FUNDACION_4_PATAS.
             CBTiposFund4P.SelectedIndex = datosTemporalesApoyoElegido.GetTipoFundacion4p
         Else
-            LBSeriesDisponibles.SelectedIndex = 0
+            If LBSeriesDisponibles.Items.Count > 0 Then LBSeriesDisponibles.SelectedIndex = 0
             RBBusquedaPorPeso.Checked = True
             CBTiposFund4P.SelectedIndex = 0
         End If
