@@ -99,10 +99,9 @@ Public Class FElegirTipoPlanoAGenerar
         If Not BCancelar.Focused Then
             If sender Is TBDistanciaTramos Then
                 If Not IsNumeric(sender.Text) Then
-                    ' Text that is not a number resets both the stored gap and the box to the
+                    ' Text that is not a number resets the box to the
                     ' initial default.
-                    DESP_X_APOYO_ANG_PLANO_GEN = DESP_X_APOYO_ANG_PLANO_GEN_INICIAL
-                    TBDistanciaTramos.Text = DESP_X_APOYO_ANG_PLANO_GEN
+                    TBDistanciaTramos.Text = DESP_X_APOYO_ANG_PLANO_GEN_INICIAL
                 End If
             ElseIf sender Is TBCotaInicial Then
                 If Not IsNumeric(sender.Text) Then
