@@ -105,8 +105,13 @@ Public Class FGenerarPlanos
     Private Sub ReDibujarTodo()
         'Borrar todo lo que hay en el plano y volver a dibujarlo
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-        EliminarTodo()
-        DibujarTodo()
+        Me.Enabled = False
+        Try
+            EliminarTodo()
+            DibujarTodo()
+        Finally
+            Me.Enabled = True
+        End Try
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 
@@ -166,7 +171,7 @@ Public Class FGenerarPlanos
         ' Cargar el tipo de linea
         If (System.IO.File.Exists("TipoLinea.lin")) Then
             Try
-                Dim Archivo As New System.IO.StreamReader("TipoLinea.lin")
+                Using Archivo As New System.IO.StreamReader("TipoLinea.lin")
                 Dim Dato1, Dato2 As String
                 Dim Datos() As String
                 Dato2 = ""
@@ -191,6 +196,7 @@ Public Class FGenerarPlanos
                     Dato2 = Archivo.ReadLine
                 End While
                 Archivo.Close()
+                End Using
             Catch ex As Exception
             End Try
         End If
@@ -272,13 +278,14 @@ Public Class FGenerarPlanos
             apoyo.GetEntidadApoyo.SetColor(colorInicial)
             If (Not apoyo.GetCabezaApoyo Is Nothing) Then
                 For Each linea As MClases_Genericas.CPolilinea In apoyo.GetCabezaApoyo
+                    Dim colorInicialLinea As Integer = linea.GetColor
                     linea.SetColor(7)
                     ' DibujarEntidadPerfil takes a ByRef CEntidadBase, so derived-typed values go
                     ' through the base-typed local cosa and are assigned back.
                     cosa = linea
                     DibujarEntidadPerfil(cosa)
                     linea = cosa
-                    linea.SetColor(colorInicial)
+                    linea.SetColor(colorInicialLinea)
                 Next
             End If
 
@@ -799,8 +806,8 @@ Public Class FGenerarPlanos
 
     Private Function DibujarEntidadPlanta(ByRef entityPlanta As MClases_Genericas.CEntidadBase) As Integer
         Dim idEntidad As Integer = -1
-        ' The entity's linetype becomes current and stays current after return, for whatever is
-        ' drawn next.
+        ' The entity's linetype becomes current while it is drawn; Continuous is current again
+        ' after return.
         PlanoGUI.SetCurLinetypeByName(entityPlanta.GetTipoLinea)
         '1º instrucción que se debe ejecutar siempre. 
         'EL COLOR SE ESTABLECE EN CADA FUNCION (SE ASIGNA EL COLOR DE LA ENTIDAD)
@@ -870,6 +877,7 @@ Public Class FGenerarPlanos
             End If
         End If
 
+        PlanoGUI.SetCurLinetypeByName("Continuous")
         ' Returns −1 for types this switch does not handle, points and ellipses among them.
         ' CrearBloques keeps only ids above 0.
         Return idEntidad
@@ -1486,7 +1494,7 @@ Public Class FGenerarPlanos
                 Else : strCondicion = strCondicion & "+" & Math.Round(condicion.GetViento, 1) & "V"
                 End If
             End If
-            Return strCondicion.Replace("0,", ".")
+            Return strCondicion.Replace(",", ".")
         Else : Return ""
         End If
     End Function
