@@ -124,7 +124,7 @@ Partial Public Class FGenerarPlanosEnTramos
         ' line types.
         If System.IO.File.Exists("TipoLinea.lin") Then
             Try
-                Dim lector As New IO.StreamReader("TipoLinea.lin")
+                Using lector As New IO.StreamReader("TipoLinea.lin")
                 Dim linea, descripcion As String
                 Dim lineaListado As String()
 
@@ -154,6 +154,7 @@ Partial Public Class FGenerarPlanosEnTramos
                     linea = lector.ReadLine 'AVANZAMOS DE LA LINEA_DESCRIPCION A LA LINEA_LINE_OPCIONES
                 End While
                 lector.Close()
+                End Using
             Catch
             End Try
         End If
