@@ -108,8 +108,8 @@ Partial Public Class FGenerarPlanosEnTramos
             Case "[ARC]"
                 Dim arco As CArco = CType(entityPerfil, CArco)
                 bandera = PlanoGUI.AddArcCSE(CoordenadaXSegunEscala(arco.GetCentro.GetX + desplazamientoX), CoordenadaZSegunEscala(arco.GetCentro.GetZ), 0,
-                                             CoordenadaXSegunEscala(arco.GetPuntoInicio.GetX), CoordenadaZSegunEscala(arco.GetPuntoInicio.GetZ),
-                                             CoordenadaXSegunEscala(arco.GetPuntoFinal.GetX), CoordenadaZSegunEscala(arco.GetPuntoFinal.GetZ), -1)
+                                             CoordenadaXSegunEscala(arco.GetPuntoInicio.GetX + desplazamientoX), CoordenadaZSegunEscala(arco.GetPuntoInicio.GetZ),
+                                             CoordenadaXSegunEscala(arco.GetPuntoFinal.GetX + desplazamientoX), CoordenadaZSegunEscala(arco.GetPuntoFinal.GetZ), -1)
             Case "[ELLIPSE]"
                 Dim elipse As CElipse = CType(entityPerfil, CElipse)
                 bandera = PlanoGUI.AddEllipse(CoordenadaXSegunEscala(elipse.GetCentro.GetX + desplazamientoX), CoordenadaZSegunEscala(elipse.GetCentro.GetZ), 0,
@@ -286,7 +286,6 @@ Partial Public Class FGenerarPlanosEnTramos
                 ' The current section ends here. The next one restarts at the same terrain point,
                 ' already shifted by the new offset.
                 PlanoGUI.EntityPutColor(PlanoGUI.AddPolyline(0, False), P3DColorLinea.ROJO)
-                PlanoGUI.SetCurLinetypeByName("Continuous")
                 PlanoGUI.ClearVertices()
                 ' The last trace point starts no new section.
                 If pto IsNot General.GetTrazadoPerfil.Last Then
@@ -294,6 +293,7 @@ Partial Public Class FGenerarPlanosEnTramos
                 End If
             End If
         Next
+        PlanoGUI.SetCurLinetypeByName("Continuous")
     End Sub
 
     Private Sub CrearCapas()
