@@ -191,10 +191,13 @@ Partial Public Class FGenerarPlanosEnTramos
             Case "[INSERT]"
                 Dim tmp As CReferenciaBloque = entityPlanta
                 'Parametros idbloqueRef, InsX, InsY, InsZ, Escala, angulo_rotacion
-                idEntity = PlanoGUI.AddInsBlock(PlanoGUI.BlockGetID(ObtenerBloqueSegunNombre(tmp.GetNombreBloque()).getId), CoordenadaXSegunEscala((tmp.GetPuntoInserccion.GetX)), CoordenadaYSegunEscala(tmp.GetPuntoInserccion().GetY() + desplazamiento), 0, 1, tmp.GetAnguloRotacion())
-                PlanoGUI.InsBlockPutScaleX(idEntity, tmp.GetEscala().GetX())
-                PlanoGUI.InsBlockPutScaleY(idEntity, tmp.GetEscala().GetY())
-                PlanoGUI.InsBlockPutScaleZ(idEntity, tmp.GetEscala().GetZ())
+                Dim bloque As Object = ObtenerBloqueSegunNombre(tmp.GetNombreBloque())
+                If bloque IsNot Nothing Then
+                    idEntity = PlanoGUI.AddInsBlock(PlanoGUI.BlockGetID(bloque.getId), CoordenadaXSegunEscala((tmp.GetPuntoInserccion.GetX)), CoordenadaYSegunEscala(tmp.GetPuntoInserccion().GetY() + desplazamiento), 0, 1, tmp.GetAnguloRotacion())
+                    PlanoGUI.InsBlockPutScaleX(idEntity, tmp.GetEscala().GetX())
+                    PlanoGUI.InsBlockPutScaleY(idEntity, tmp.GetEscala().GetY())
+                    PlanoGUI.InsBlockPutScaleZ(idEntity, tmp.GetEscala().GetZ())
+                End If
         End Select
 
         ' Colours 248 and 249 are drawn as colour 7. Every other colour is copied unchanged.
