@@ -36,7 +36,7 @@ Partial Public Class FGenerarPlanosEnTramos
             ' vano is ignored.
             If posApoyo = 0 Then   'distancia desde origen
                 '''--------------------------------------------------------------------- distancia de vano
-                Me.PlanoGUI.AddMText(.GetDistanciaOrigen(), 0, .GetPrimerNodo.GetX(), puntoBase.GetY() - 7.5 - 1.3, 0, 7, 0)
+                Me.PlanoGUI.AddMText(.GetDistanciaOrigen(), 0, .GetPrimerNodo.GetX() + desplazamientoX, puntoBase.GetY() - 7.5 - 1.3, 0, 7, 0)
             Else
                 '''--------------------------------------------------------------------- distancia de vano
                 Me.PlanoGUI.AddMText(Math.Round(vano, 2), 0, .GetPrimerNodo.GetX() + desplazamientoX, puntoBase.GetY() - 7.5 - 1.3, 0, 7, 0)
