@@ -410,7 +410,7 @@ Partial Public Class FGenerarPlanosEnTramos
                                                                                             7, _
                                                                                             0))
 
-                                        PlanoGUI.BlockAddEntity(numFilas, PlanoGUI.AddMText($"Tramo {k}-{k + 1}", _
+                                        PlanoGUI.BlockAddEntity(numFilas, PlanoGUI.AddMText($"Tramo {MConfiguracionEjecutable.General.GetListadoApoyos().Item(k - 1).GetDenominacion()}-{MConfiguracionEjecutable.General.GetListadoApoyos().Item(k).GetDenominacion()}", _
                                                                                             0, _
                                                                                             posicionMarcador.GetX() + ((numColumnas - 1) * 23), _
                                                                                             posicionMarcador.GetY() - (5) - 1.3, _
@@ -552,7 +552,7 @@ Partial Public Class FGenerarPlanosEnTramos
         PlanoGUI.SetCurLayerByName("Guitarra__ptw_")
         ' One marker is placed for each whole kilometre up to the last support's X. For example,
         ' 3750 gives 3 markers, at 1000, 2000 and 3000, and an X under 1000 gives none.
-        numRegsTmp = System.Math.Truncate(CDbl(MConfiguracionEjecutable.General.GetListadoApoyos.Last.GetPrimerNodo.GetX() / 1000))
+        numRegsTmp = If(MConfiguracionEjecutable.General.GetListadoApoyos.Count > 0, System.Math.Truncate(CDbl(MConfiguracionEjecutable.General.GetListadoApoyos.Last.GetPrimerNodo.GetX() / 1000)), 0)
         ' Assigning Nothing to a Double sets it to 0.
         auxPosicionX = Nothing
         For i = 1 To numRegsTmp
