@@ -6,7 +6,7 @@ Option Strict On
 ''' </summary>
 Public Class FInsertarServidorSIG
 
-    Private esPrimeraVez As Boolean = False
+    Private esPrimeraVez As Boolean = True
 
     ''' <summary>
     ''' Constructor del formulario.
