@@ -98,8 +98,8 @@ Public Class FKCatenaria
                     tbZonaModificada = Me.TBZonaC
             End Select
 
-            Dim tempMaxima As Double = Double.MinValue, cargaMaxima As Double
-            Dim cargaAux As Double
+            Dim tempMaxima As Double = Double.MinValue, cargaMaxima As Double = 0
+            Dim cargaAux As Double = 0
 
             For I As Integer = 0 To listadoFlechasOTendidosOAngDesvCad.Length - 1
                 If listadoFlechasOTendidosOAngDesvCad(I) IsNot Nothing Then
