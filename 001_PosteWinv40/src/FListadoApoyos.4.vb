@@ -401,7 +401,7 @@ Partial Public Class FListadoApoyos
     Private Sub DGVApoyos_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVApoyos.RowLeave
         If celdaFuncionApoyo IsNot Nothing Then
             'Se ha modificado la celda (sale) y posteriormente no se ha modificado otra celda distinta del TipoFuncionApoyo
-            RemoveHandler celdaFuncionApoyo.TextChanged, AddressOf ActualizarDatosAlCambiarDeFuncion
+            RemoveHandler celdaFuncionApoyo.SelectedIndexChanged, AddressOf ActualizarDatosAlCambiarDeFuncion
         End If
     End Sub
 
