@@ -129,6 +129,10 @@ Partial Public Class FListadoApoyos
             Me.imgApoyoPerfil.FillRectangle(Me.fondoPerfil, 0, 0, Me.PBImgApoyoPerfil.Width, Me.PBImgApoyoPerfil.Height)
         End If
 
+        If e Is Nothing Then
+            Me.imgApoyoPerfil.Dispose()
+        End If
+
     End Sub
 
 #End Region
