@@ -698,7 +698,9 @@ Public Class FListadoCantones
             backcolor = colores(e.Index)
             ' This tests the Selected flag among the other state bits.
             If e.State = (e.State Or DrawItemState.Selected) Then
-                e.Graphics.FillRectangle(New SolidBrush(MConfiguracion.COLOR_CABLE_SELECCIONADO_LISTADO_CANTONES), e.Bounds)
+                Using selBrush As New SolidBrush(MConfiguracion.COLOR_CABLE_SELECCIONADO_LISTADO_CANTONES)
+                    e.Graphics.FillRectangle(selBrush, e.Bounds)
+                End Using
             End If
 
             ' Pintar el texto del cable
