@@ -760,7 +760,9 @@ Public Class FListadoCantonesNL
 
 
             If CBool(e.State And DrawItemState.Selected) Then
-                e.Graphics.FillRectangle(New SolidBrush(COLOR_CABLE_SELECCIONADO_LISTADO_CANTONES), e.Bounds)
+                Using brSel As New SolidBrush(COLOR_CABLE_SELECCIONADO_LISTADO_CANTONES)
+                    e.Graphics.FillRectangle(brSel, e.Bounds)
+                End Using
             End If
 
             Dim br As New SolidBrush(colorFuncion__)
