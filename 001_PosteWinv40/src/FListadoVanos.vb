@@ -548,7 +548,10 @@ Public Class FListadoVanos
                 Me.DGVVanos.CurrentCell = Me.DGVVanos.Rows(posFila).Cells(posColumna + 1)
             End If
 
-        Catch
+        Catch ex As InvalidOperationException
+            ' The grid refused to leave a row that failed its check, which has shown its own message.
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
 
         Return True 'Return true para evitar el sonido de error (bip)
