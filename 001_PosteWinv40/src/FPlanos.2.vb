@@ -117,7 +117,7 @@ Partial Public Class FPlanos
         'LineaA
         If System.IO.File.Exists("TipoLinea.lin") Then
             Try
-                Dim Archivo As New System.IO.StreamReader("TipoLinea.lin")
+                Using Archivo As New System.IO.StreamReader("TipoLinea.lin")
                 Dim borde() As String
                 Dim ColorLinea As String = ""
                 Dim DatosTipoLinea As String = ""
@@ -148,6 +148,7 @@ Partial Public Class FPlanos
                 Loop
 
                 Archivo.Close()
+                End Using
             Catch
                 'si hay algún problema abriendo el archivo, se ignora
             End Try
@@ -322,6 +323,7 @@ Partial Public Class FPlanos
             Case MClases_Genericas.EModoTrabajo.BorrarReplanteo
                 Perfil.BorrarReplanteo()
                 CambiarModoTrabajo(MClases_Genericas.EModoTrabajo.Ninguno)
+                Exit Sub
 
             Case MClases_Genericas.EModoTrabajo.BorrarCatenaria
                 FControladorMDI.AsignarTextoBarraEstado("Eliminar catenaria.")
