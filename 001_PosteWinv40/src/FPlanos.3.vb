@@ -83,8 +83,9 @@ Partial Public Class FPlanos
                 End If
             Case EModoTrabajo.MoverApoyoConCambioAlturaNormal
                 If posicionApoyoPlanta <> -1 And CoordenadaXEnMoverApoyoPlanta <> Coordenada_X_Real_Planta Then
-                    Perfil.MoverApoyoConCatenariasTangentesAlTerreno(posicionApoyoPlanta, Coordenada_X_Real_Planta - CoordenadaXEnMoverApoyoPlanta, False, True)
-                    CoordenadaXEnMoverApoyoPlanta = Coordenada_X_Real_Planta
+                    If Perfil.MoverApoyoConCatenariasTangentesAlTerreno(posicionApoyoPlanta, Coordenada_X_Real_Planta - CoordenadaXEnMoverApoyoPlanta, False, True) = True Then
+                        CoordenadaXEnMoverApoyoPlanta = Coordenada_X_Real_Planta
+                    End If
                 End If
         End Select
 
@@ -370,6 +371,9 @@ Partial Public Class FPlanos
                     Case EModoTrabajo.SeleccionarLineaEnPlanta, EModoTrabajo.SeleccionarDistanciaEnPerfil, EModoTrabajo.SeleccionarCruzamientoACopiar
                         ' Right click in any selection mode cancels it, handing Nothing for the
                         ' crossing. In other modes it returns to Ninguno.
+                        If modoTrabajo = EModoTrabajo.SeleccionarLineaEnPlanta Then
+                            listaNodosTmpEntidadSeleccionada.Clear()
+                        End If
                         cruzSeleccionadoACopiar = Nothing
                         RestaurarCondicionesEditCruzamiento()
                     Case Else
