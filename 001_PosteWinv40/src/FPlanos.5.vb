@@ -388,7 +388,7 @@ Partial Public Class FPlanos
         End If
         ' Scales the control's distance factor by true length over reported length, so later
         ' measurements on this drawing use the corrected length.
-        planoSeleccionado.PutDistScale(planoSeleccionado.GetDistScale * ah / e.dist)
+        If e.dist <> 0 Then planoSeleccionado.PutDistScale(planoSeleccionado.GetDistScale * ah / e.dist)
     End Sub
 
     Private Sub BZoomMouse_Click(sender As System.Object, e As System.EventArgs) Handles BZoomMouse.Click
