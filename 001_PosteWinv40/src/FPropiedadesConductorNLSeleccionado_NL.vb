@@ -46,6 +46,7 @@ Public Class FPropiedadesConductorNLSeleccionado_NL
 
         Me.esNuevo = esNuevo
         Me.conductorNLEnLinea = conductorNLEnLinea
+        Dim esLinealOriginal As Boolean = conductorNLEnLinea.GetEsLineal()
 
         RellenarComboBox()
 
@@ -61,7 +62,11 @@ Public Class FPropiedadesConductorNLSeleccionado_NL
         ' loading therefore never calls SetEsLineal on the conductor.
         AddHandler RBLineal.CheckedChanged, AddressOf actualizarPropiedadesSegunLineal
 
-        Return Me.ShowDialog
+        Dim resultado As DialogResult = Me.ShowDialog
+        If resultado <> Windows.Forms.DialogResult.OK Then
+            Me.conductorNLEnLinea.SetEsLineal(esLinealOriginal)
+        End If
+        Return resultado
 
     End Function
 
@@ -235,7 +240,7 @@ Public Class FPropiedadesConductorNLSeleccionado_NL
                 RBNoLineal.Enabled = True
             End If
 
-            If conductorNLEnLinea.GetEsLineal Then
+            If RBLineal.Checked Then
 
                 ' In linear mode, the layer-specific coefficients are shown as zero, and the
                 ' inner-wire fields are zeroed as well.
@@ -314,7 +319,7 @@ Public Class FPropiedadesConductorNLSeleccionado_NL
             End If
 
             ' The stress-strain graph is only offered for non-linear conductors.
-            BGrafica.Enabled = Not conductorNLEnLinea.GetEsLineal()
+            BGrafica.Enabled = Not RBLineal.Checked
 
             ' The aluminium compression choice only applies to non-linear conductors.
             GBAluminio.Visible = RBNoLineal.Checked
@@ -418,8 +423,8 @@ Public Class FPropiedadesConductorNLSeleccionado_NL
     End Sub
 
     ''' <summary>
-    ''' This stores the new mode on the conductor straight away, before Aceptar. The refill below
-    ''' reads GetEsLineal from the conductor, so the store must come first.
+    ''' This stores the new mode on the conductor straight away, before Aceptar. ShowDialog puts
+    ''' the original mode back when the dialog is not accepted.
     ''' </summary>
     Private Sub actualizarPropiedadesSegunLineal(ByVal sender As Object, ByVal e As System.EventArgs)
         conductorNLEnLinea.SetEsLineal(RBLineal.Checked)
