@@ -139,7 +139,8 @@ Partial Public Class FPropiedadesConductorSeleccionado
 
     Private Function CompruebaInputTextBox(ByRef textBoxControl As TextBox) As Boolean
         'Se comprueba que los textbox editables solo adopten valores distintos de vacíos o 0.
-        If Not textBoxControl.Enabled Or (textBoxControl.Enabled And Convert.ToDouble(textBoxControl.Text) <> 0) Then 'Solo SI están habilitados (solo funcionará SI textBoxControl.Enabled NO está siendo modificado en código) han de adoptar valores != 0.
+        Dim valorTexto As Double
+        If Not textBoxControl.Enabled OrElse (Double.TryParse(textBoxControl.Text, valorTexto) AndAlso valorTexto <> 0) Then 'Solo SI están habilitados (solo funcionará SI textBoxControl.Enabled NO está siendo modificado en código) han de adoptar valores != 0.
             Return True
         Else
             Return False
