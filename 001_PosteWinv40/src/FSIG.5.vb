@@ -465,10 +465,14 @@ Partial Public Class FSIG
                 archivoShape.StartEditingShapes(True, Me)
                 formaEliminada = Nothing
 
+                ' Deleting from the highest index down keeps the remaining indices valid.
+                Array.Sort(CType(seleccionados, Array))
+                Array.Reverse(CType(seleccionados, Array))
+
                 For Each shapeIDObject In seleccionados
                     shapeID = CInt(shapeIDObject)
-                    formaEliminada = archivoShape.Shape(seleccionados(0))
-                    If archivoShape.EditDeleteShape(seleccionados(0)) = True Then
+                    formaEliminada = archivoShape.Shape(shapeID)
+                    If archivoShape.EditDeleteShape(shapeID) = True Then
                         shapeFileEliminar.shapesEliminadosTmp.Add(formaEliminada)
                         shapeEliminado = True
                     Else
