@@ -150,7 +150,7 @@ Partial Public Class FSIG
                 Next
             End If
 
-            Dim grid(grids.Count) As MapWinGIS.Grid
+            Dim grid(grids.Count - 1) As MapWinGIS.Grid
             Dim cont As Integer = 0
             ' Grids go into the array in the dictionary's key enumeration order.
             For Each itemGrid As Integer In grids.Keys
