@@ -73,9 +73,9 @@ Partial Public Class FSIG
                             b.SetEntidadBorder1(b.GetEntidadBorder2())
                             b.SetEntidadBorder2(tmp)
                         End If
-                        ' This moves the stored origin distance from the axis back to the near
-                        ' border. For example, 120 with a half width of 5 becomes 115.
-                        b.SetDistanciaPuntoOrigen(b.GetDistanciaPuntoOrigen() - anchura)
+                        ' This sets the stored origin distance to the near border, the nearer of
+                        ' the two offset borders along the route.
+                        b.SetDistanciaPuntoOrigen(MFuncionesGenericas.MinDouble(p0Planta, p1Planta))
                         ' This is the span the crossing takes along the route, not the crossing
                         ' width. When the crossing is oblique it is larger: borders at 115 and 127
                         ' give 12, even for a width of 10.
@@ -140,11 +140,11 @@ Partial Public Class FSIG
         Try
             eliminado = EliminarFicheroFisicamente(ruta)
             ' And is used instead of AndAlso so that every delete is still attempted after one
-            ' fails. The result is True only if all four files existed and were deleted, so a
-            ' shapefile with no .prj returns False.
+            ' fails. The result is True only if the three main files existed and were deleted,
+            ' and the .prj, when present, was deleted too.
             eliminado = eliminado And EliminarFicheroFisicamente(IO.Path.ChangeExtension(ruta, MConfiguracion.EXTENSIONES_FICH_SHP_SIG(1)))
             eliminado = eliminado And EliminarFicheroFisicamente(IO.Path.ChangeExtension(ruta, MConfiguracion.EXTENSIONES_FICH_SHP_SIG(2)))
-            eliminado = eliminado And EliminarFicheroFisicamente(IO.Path.ChangeExtension(ruta, "prj"))
+            eliminado = eliminado And (Not IO.File.Exists(IO.Path.ChangeExtension(ruta, "prj")) OrElse EliminarFicheroFisicamente(IO.Path.ChangeExtension(ruta, "prj")))
         Catch ex As Exception
             'Do nothing. No se han podido borrar los ficheros, pero continuaremos....
         End Try
@@ -235,8 +235,8 @@ Partial Public Class FSIG
                 Case DialogResult.Yes, DialogResult.No
                     'Quitamos la capa. Sólo con Yes se borran además los ficheros
                     nombreShapeFile = shp.shapeFile.Filename
-                    shapeFiles.Remove(shp)
                     If (leyenda.Layers.Remove(leyenda.SelectedLayer)) Then
+                        shapeFiles.Remove(shp)
                         If (resultado = Windows.Forms.DialogResult.Yes AndAlso Not EliminarShapeFileFisicamente(nombreShapeFile)) Then
                             'Tenemos la opción de indicar a la capa existente un shapfile ya creado. NO se elimina el shape.
                             MsgBox("Algunos de los archivos asociados al shapefile no ha podido ser borrado. El programa continuará .... ", MsgBoxStyle.Critical, "Error en borrado de fichero")
