@@ -558,7 +558,7 @@ Public Class FSeleccionarCables_NL
     '********************************************************************
     Private Sub DGVConductoresEnLinea_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGVCablesEnLinea.CellDoubleClick
         If (Not Me.DGVCablesEnLinea.CurrentRow Is Nothing) Then
-            If (FPropiedadesConductorNLSeleccionado_NL.ShowDialog(ObtenerCableEnLinea(Me.DGVCablesEnLinea.CurrentRow.Cells(0).Value, Me.DGVCablesEnLinea.CurrentRow.Cells(1).Value), False)) Then
+            If (FPropiedadesConductorNLSeleccionado_NL.ShowDialog(ObtenerCableEnLinea(Me.DGVCablesEnLinea.CurrentRow.Cells(0).Value, Me.DGVCablesEnLinea.CurrentRow.Cells(1).Value), False) = DialogResult.OK) Then
                 hayQueCalcularCantones = True
             End If
         End If
@@ -643,7 +643,7 @@ Public Class FSeleccionarCables_NL
     '********************************************************************
     Private Sub BEditCableEnLinea_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BEditCableEnLinea.Click
         If (Not Me.DGVCablesEnLinea.CurrentRow Is Nothing) Then
-            If (FPropiedadesConductorNLSeleccionado_NL.ShowDialog(ObtenerCableEnLinea(Me.DGVCablesEnLinea.CurrentRow.Cells(0).Value, Me.DGVCablesEnLinea.CurrentRow.Cells(1).Value), False)) Then
+            If (FPropiedadesConductorNLSeleccionado_NL.ShowDialog(ObtenerCableEnLinea(Me.DGVCablesEnLinea.CurrentRow.Cells(0).Value, Me.DGVCablesEnLinea.CurrentRow.Cells(1).Value), False) = DialogResult.OK) Then
                 hayQueCalcularCantones = True
             End If
         End If
