@@ -470,6 +470,7 @@ Public Class FSeleccionarConductores
                     End While
                     If encontrado Then
                         IntercambiarConductoresEnLinea(i, j)
+                        IntercambiarConductoresEnLineaDGV(i, j)
                     End If
                 End If
                 i += 1
