@@ -78,6 +78,8 @@ Public Class FShapeFileCruzamientosSIG
     End Sub
 
     Private Sub FShapeFileCruzamientos_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Closing without OK also puts back the saved values, unless Cancel already did.
+        If Me.DialogResult <> Windows.Forms.DialogResult.OK AndAlso tipoCruzamientoTmp.Count > 0 Then RestaurarTiposCruzamientoTmp()
         FormFade(Me, "out")
     End Sub
 
