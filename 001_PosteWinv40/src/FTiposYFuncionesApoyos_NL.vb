@@ -2,7 +2,7 @@ Option Compare Text
 
 Public Class FTiposYFuncionesApoyos_NL
 
-    Private esPrimeraVez As Boolean
+    Private esPrimeraVez As Boolean = True
     Private listaTiposYFuncionesApoyos As List(Of CTipoFuncionApoyoNL)
     Private parametrosDeCalculoNL As CParametrosDeCalculoNL
     Private eliminandoTipoApoyos As Boolean
@@ -248,11 +248,7 @@ Public Class FTiposYFuncionesApoyos_NL
         Dim numEliminadosAnteriores As Integer
 
         'Se cuentan los tipos eliminados que estaban en una posición anterior o igual a la indicada.
-        For Each posEliminado As Integer In listaPosTiposFuncionesApoyosEliminados
-            If posTipoFuncion >= posEliminado Then
-                numEliminadosAnteriores += 1
-            End If
-        Next
+        numEliminadosAnteriores = GetPosOriginalTipoFuncion(posTipoFuncion) - posTipoFuncion
 
         'Se miran si hay apoyos en la estructura que estén asignados a dicho tipo de función (ya que el apoyo contiene su index).
         For Each apoyo As CApoyo In MConfiguracionEjecutable.General.GetListadoApoyos
@@ -279,6 +275,17 @@ Public Class FTiposYFuncionesApoyos_NL
         'Si no está aplicado a ningún apoyo ni asignado a ninguna carga, es seguro eliminar.
         Return False
 
+    End Function
+
+    Private Function GetPosOriginalTipoFuncion(ByVal posTipoFuncion As Integer) As Integer
+        Dim posOriginal As Integer = posTipoFuncion
+
+        'Se recorren las eliminaciones desde la más reciente para recuperar la posición original.
+        For k As Integer = listaPosTiposFuncionesApoyosEliminados.Count - 1 To 0 Step -1
+            If posOriginal >= listaPosTiposFuncionesApoyosEliminados(k) Then posOriginal += 1
+        Next
+
+        Return posOriginal
     End Function
 
 #End Region
@@ -541,6 +548,7 @@ Public Class FTiposYFuncionesApoyos_NL
         'Foco en el primer apoyo.
         If DGVTiposApoyos.CurrentCell IsNot Nothing Then
             DGVTiposApoyos.CurrentCell = DGVTiposApoyos.Rows(0).Cells(0)
+            DGVApoyos_RowEnter(DGVTiposApoyos, New DataGridViewCellEventArgs(0, 0))
             DGVTiposApoyos.BeginEdit(False)
         End If
 
@@ -570,13 +578,14 @@ Public Class FTiposYFuncionesApoyos_NL
 
     ''' <summary>
     ''' A type used by the first or last apoyo cannot have its 'Inicio-Fin de línea' changed. The
-    ''' row index is compared to the apoyo index directly, with no deletion offset. This runs on
+    ''' row index is mapped back through the deletions before comparing it to the apoyo index. This runs on
     ''' every row paint, so it follows the current rows.
     ''' </summary>
     Private Sub VerificarReadOnlyFinDeLinea(ByVal rowIndex As Integer)
+        Dim posOriginal As Integer = GetPosOriginalTipoFuncion(rowIndex)
 
-        If MConfiguracionEjecutable.General.GetListadoApoyos.Count > 0 AndAlso (MConfiguracionEjecutable.General.GetListadoApoyos(0).GetIndexTipoYFuncionApoyoNL = rowIndex OrElse _
-           MConfiguracionEjecutable.General.GetListadoApoyos(MConfiguracionEjecutable.General.GetListadoApoyos.Count - 1).GetIndexTipoYFuncionApoyoNL = rowIndex) Then
+        If MConfiguracionEjecutable.General.GetListadoApoyos.Count > 0 AndAlso (MConfiguracionEjecutable.General.GetListadoApoyos(0).GetIndexTipoYFuncionApoyoNL = posOriginal OrElse _
+           MConfiguracionEjecutable.General.GetListadoApoyos(MConfiguracionEjecutable.General.GetListadoApoyos.Count - 1).GetIndexTipoYFuncionApoyoNL = posOriginal) Then
             Dim cell As DataGridViewCell = DGVTiposApoyos.Rows(rowIndex).Cells(2)
             cell.Style.BackColor = Color.LightGray
             cell.Style.ForeColor = Color.DarkGray
