@@ -306,10 +306,13 @@ Public Class FVisorInformeApoyos
                 ' This equals (no cable image) OrElse (a support is selected). The profile is
                 ' drawn in both cases and is skipped only when a cable image exists and no support
                 ' is selected.
-                ImagenPerfilNivel = If(Not (ImagenCircunferenciaCables IsNot Nothing _
-                                            AndAlso Not .GetHayApoyoSeleccionado) _
-                                       , MFuncionesGenericas.ImageToByte(crearImagenPerfilApoyo(apoyo)) _
-                                       , Nothing)
+                ImagenPerfilNivel = Nothing
+                If Not (ImagenCircunferenciaCables IsNot Nothing _
+                        AndAlso Not .GetHayApoyoSeleccionado) Then
+                    Using imgPerfil As Image = crearImagenPerfilApoyo(apoyo)
+                        ImagenPerfilNivel = MFuncionesGenericas.ImageToByte(imgPerfil)
+                    End Using
+                End If
 
                 ' Every value goes on its own line inside one text field, so adding or moving a
                 ' line shifts every value after it. The & conversion formats numbers with the
@@ -761,6 +764,7 @@ Public Class FVisorInformeApoyos
                                                      , 5 _
                                                      , COLOR_LINEA_NOMENCLATURA_IMG_APOYOS_INF_APOYOS _
                                                      , COLOR_FUENTE_NOMENCLATURA_IMG_PERFIL_INF_APOYOS)
+        g.Dispose()
 
         'Salgo de la función
         Return img
