@@ -105,8 +105,10 @@ Public Class FVisorInformeApoyosEspeciales
                     ' It is passed as the first cable number of the sketch, so numbering in the
                     ' sketches continues from one level to the next. The same image bytes are
                     ' stored in every row of the level.
-                    Dim imagen As Byte() = _
-                    ImageToByte(crearImagenPlantaSegunNivel(apoyo, nivel, signo))
+                    Dim imagen As Byte()
+                    Using imagenNivel As Image = crearImagenPlantaSegunNivel(apoyo, nivel, signo)
+                        imagen = ImageToByte(imagenNivel)
+                    End Using
 
                     Dim nivelAlgunCableRelleno As Boolean = False
 
@@ -428,6 +430,7 @@ Public Class FVisorInformeApoyosEspeciales
         MFuncionesGenericas.DibujarImagenPlantaNivel(graphicImagen, apoyo, imagenPlantaODesnivel.Width, imagenPlantaODesnivel.Height, _
                                                      60, nivelSeleccionado, True, COLOR_FONDO_IMG_INF_AP_ESP, numCableInicial, _
                                                      2, 8, COLOR_LINEA_PLANTA, COLOR_LINEA_PLANTA, COLOR_LINEA_PLANTA, COLOR_LINEA_PLANTA)
+        graphicImagen.Dispose()
         Return imagenPlantaODesnivel
     End Function
 End Class
