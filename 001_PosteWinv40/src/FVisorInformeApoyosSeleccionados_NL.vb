@@ -87,6 +87,7 @@ Public Class FVisorInformeApoyosSeleccionados_NL
 
             FControladorMDI.InformeCargado()
         End SyncLock
+        Cursor = Cursors.Default
     End Sub
 
     ''' <summary>
