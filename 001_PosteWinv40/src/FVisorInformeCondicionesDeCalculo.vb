@@ -396,7 +396,7 @@ Public Class FVisorInformeCondicionesDeCalculo
                 End If
             End If
 
-            Return cadenaCond.Replace("0,", ".")
+            Return cadenaCond.Replace(",", ".")
         End If
 
         Return ""
