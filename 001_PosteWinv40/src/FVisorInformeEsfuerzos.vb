@@ -193,8 +193,6 @@ Public Class FVisorInformeEsfuerzos
                                 ' coefficient of 1.5 instead of the configured abnormal one.
                                 tHIPOTESIS &= Math.Round(If(MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetAplicarRLAT() And j = 2, _
                                                             1.5, MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetCoeficienteSeguridadApoyos.GetCoefHipAnormal), 3) & vbNewLine
-                                tHIPOTESIS &= Math.Round(If(MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetAplicarRLAT() And j = 2, _
-                                                            1.5, MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetCoeficienteSeguridadApoyos.GetCoefHipAnormal), 3) & vbNewLine
                         End Select
 
                         ' Conditions exist for four hypotheses only. 4ªB (j = 4) takes the active
@@ -317,8 +315,6 @@ Public Class FVisorInformeEsfuerzos
                                     tHIPOTESIS &= Math.Round(MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetCoeficienteSeguridadApoyos.GetCoefHipNormalSegReforzada, 3) & vbNewLine
                                 End If
                             Case Else
-                                tHIPOTESIS &= Math.Round(If(MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetAplicarRLAT() AndAlso num = 2, _
-                                            1.5, MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetCoeficienteSeguridadApoyos.GetCoefHipAnormal), 3) & vbNewLine
                                 tHIPOTESIS &= Math.Round(If(MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetAplicarRLAT() AndAlso num = 2, _
                                             1.5, MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetCoeficienteSeguridadApoyos.GetCoefHipAnormal), 3) & vbNewLine
                         End Select
