@@ -163,9 +163,9 @@ Public Class FVisorInformeEsfuerzos_NL
         Dim bytePerfilCabeza As Byte() = Nothing
 
         Dim i As Integer
-        ' Both bounds are Byte, so every pole index reaching this loop must lie between 0 and 255.
-        Dim posApoyoIni As Byte
-        Dim posApoyoFin As Byte
+        ' Both bounds are Integer, so an empty list gives an end of -1 and the loop does not run.
+        Dim posApoyoIni As Integer
+        Dim posApoyoFin As Integer
 
         ' The whole document is built as one string and written in a single step at the end.
         Dim informe As String = ""
@@ -232,7 +232,9 @@ Public Class FVisorInformeEsfuerzos_NL
             If bytePerfilTendido Is Nothing OrElse apoyo.GetHayApoyoSeleccionado Then
                 ' The bitmap is drawn at 265 x 204 and scaled by the img height or width
                 ' attributes where it is used.
-                bytePerfilCabeza = MFuncionesGenericas.ImageToByte(CrearImagenPerfilApoyo(apoyo))
+                Using imagenPerfil As Image = CrearImagenPerfilApoyo(apoyo)
+                    bytePerfilCabeza = MFuncionesGenericas.ImageToByte(imagenPerfil)
+                End Using
             Else
                 bytePerfilCabeza = Nothing
             End If
@@ -597,6 +599,8 @@ Public Class FVisorInformeEsfuerzos_NL
 
         MFuncionesGenericas.DibujarImagenPerfilNivel(g, apoyo, imagenDetallesGeometria.Width, imagenDetallesGeometria.Height, -1, MConfiguracion.COLOR_FONDO_IMAGEN_PERFIL_INF_APOYOS, 1, 8, 5, MConfiguracion.COLOR_LINEA_NOMENCLATURA_IMG_APOYOS_INF_APOYOS, MConfiguracion.COLOR_FUENTE_NOMENCLATURA_IMG_PERFIL_INF_APOYOS)
 
+        g.Dispose()
+
         Return imagenDetallesGeometria
 
     End Function
@@ -670,8 +674,8 @@ Public Class FVisorInformeEsfuerzos_NL
         cabecera &= "<tr class=""warning""><th colspan=""3"">Terreno</th><th colspan=""2"">Monolítica</th><th colspan=""3"">TetraBloque</th><th colspan=""3"">Totales</th></tr>"
 
         cabecera &= "<tr class=""warning""><th>K (kg/cm³ )</th>"
-        cabecera &= "<th>α (º)</th>"
-        cabecera &= "<th>σ (kg/cm²)</th>"
+        cabecera &= "<th>&alpha; (º)</th>"
+        cabecera &= "<th>&sigma; (kg/cm²)</th>"
         cabecera &= "<th>a</th>"
         cabecera &= "<th>h</th>"
         cabecera &= "<th>b</th>"
