@@ -496,7 +496,7 @@ Public Class FVisorInformeFlechasYTensiones
         With DSInformeFlechasYTensiones.Tables(0).Rows
             ' Page header row: captions for supports, span, ruling span and Cs, empty tense cells,
             ' one condition label per sag column, and the zone caption in the last column.
-            ' Replace("0,", ".") turns each "0," into ".", so "+0,3V" prints as "+.3V"; it only
+            ' Replace("+0,", "+.") turns each "+0," into "+.", so "+0,3V" prints as "+.3V"; it only
             ' finds a match where the culture writes a comma decimal separator.
             .Add(New Object() {"A. Ini." & vbNewLine & vbNewLine & vbNewLine & vbNewLine & vbNewLine & vbNewLine & vbNewLine & vbNewLine & "A. Fin. ", _
                                vbNewLine & "Vano ", _
@@ -516,18 +516,18 @@ Public Class FVisorInformeFlechasYTensiones
                                "", _
                                vbNewLine & "Cs", _
                                "F", _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(0)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(1)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(2)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(3)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(4)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(5)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(6)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(7)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(8)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(9)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(10)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(11)).Replace("0,", "."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(0)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(1)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(2)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(3)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(4)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(5)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(6)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(7)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(8)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(9)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(10)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(11)).Replace("+0,", "+."), _
                                "", _
                                "CONDICIONES    EN    ZONA     " & ZONAS_COTA(posZona)})
         End With
@@ -558,18 +558,18 @@ Public Class FVisorInformeFlechasYTensiones
                                "", _
                                vbNewLine & "Cs", _
                                "", _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(0)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(1)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(2)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(3)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(4)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(5)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(6)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(7)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(8)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(9)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(10)).Replace("0,", "."), _
-                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(11)).Replace("0,", "."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(0)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(1)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(2)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(3)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(4)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(5)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(6)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(7)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(8)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(9)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(10)).Replace("+0,", "+."), _
+                               vbNewLine & CabeceraColumnaTendido(condicionTendidoSegunZona(11)).Replace("+0,", "+."), _
                                vbNewLine & "ZONA " & UCase(ZONAS_COTA(posZona)), _
                                "CONDICIONES    EN    ZONA     " & ZONAS_COTA(posZona)})
         End With
