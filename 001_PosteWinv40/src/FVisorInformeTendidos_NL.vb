@@ -205,6 +205,7 @@ Public Class FVisorInformeTendidos_NL
                 ' Only non-linear conductors emit the condition title; for linear ones esInicial
                 ' is False, so a table opens only when the zone changes.
                 Dim esInicial As Boolean = If(.GetEsLineal = True, False, True)
+                Dim tablaInicialPasada As Int32 = contTablas + 1
 
                 For Each canton In MConfiguracionEjecutable.General.GetListadoCantonesNL()
                     'Comprobamos si estamos en la misma Zonas.
@@ -219,7 +220,7 @@ Public Class FVisorInformeTendidos_NL
                     If esInicial = True OrElse posZona <> ultimaPosZona Then
                         ' This only closes a table left open by a zone change inside a pass; the
                         ' table open at the end of a pass is closed after the section loop.
-                        If ultimaPosZona <> -1 AndAlso ultimaPosZona <> posZona Then datos &= "</tbody></table>" 'Comprobamos si estamos pintando por primera vez
+                        If Not esInicial AndAlso ultimaPosZona <> -1 AndAlso ultimaPosZona <> posZona Then datos &= "</tbody></table></div>" 'Comprobamos si estamos pintando por primera vez
 
                         ' contTablas keeps counting across all passes, so the ids Tabla_N and
                         ' tituloTabla_N stay unique for the export links and for
@@ -373,8 +374,8 @@ Public Class FVisorInformeTendidos_NL
                 Next
                 datos &= "</tbody></table>"
                 datos &= "</div>"
-                ' Runs once per pass with the last table number of that pass.
-                datos &= "<script type=""text/javascript"">centrarTituloEnTabla('tituloTabla_" & CStr(contTablas) & "','Tabla_" & CStr(contTablas) & "');</script>"
+                ' Runs once per pass with the first table number of that pass, the one with the title.
+                datos &= "<script type=""text/javascript"">centrarTituloEnTabla('tituloTabla_" & CStr(tablaInicialPasada) & "','Tabla_" & CStr(tablaInicialPasada) & "');</script>"
             Next
 
 
