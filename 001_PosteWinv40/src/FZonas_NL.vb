@@ -8,7 +8,7 @@ Imports MClases_Genericas_NL
 Public Class FZonas_NL
 
 #Region "Atributos Privados"
-    Private esPrimeraVez As Boolean
+    Private esPrimeraVez As Boolean = True
     Private listaZonas As List(Of CZonaNL)
     Private parametrosDeCalculoNL As CParametrosDeCalculoNL
     Private eliminandoZona As Boolean
