@@ -119,7 +119,7 @@ Module MAbaniqueo
                 posicionesEjeZ(i) = conductoresCated1(i).GetZ + prof * Math.Tan(angulo(i))
                 ' The same evaluation is repeated after the loop and at mid-span, so all three
                 ' must be kept identical.
-                posicionesEjeX(i) = kCatenaria(i) * Math.Cosh(((prof * Math.Cos(angulo(i)) - posicionesEjeZ(i) * (Math.Sin(angulo(i))) - conductoresCated1(i).GetZ * (Math.Sin(angulo(i))) + constantesTrasladoCatenarias(i))) / kCatenaria(i)) + teta(i)
+                posicionesEjeX(i) = kCatenaria(i) * Math.Cosh(((prof * Math.Cos(angulo(i)) + posicionesEjeZ(i) * (Math.Sin(angulo(i))) - conductoresCated1(i).GetZ * (Math.Sin(angulo(i))) + constantesTrasladoCatenarias(i))) / kCatenaria(i)) + teta(i)
 
             Next
 
@@ -146,7 +146,7 @@ Module MAbaniqueo
         For i = 0 To conductores - 1
 
             posicionesEjeZ(i) = conductoresCated1(i).GetZ + prof * Math.Tan(angulo(i))
-            posicionesEjeX(i) = kCatenaria(i) * Math.Cosh(((prof * Math.Cos(angulo(i)) - posicionesEjeZ(i) * (Math.Sin(angulo(i))) - conductoresCated1(i).GetZ * (Math.Sin(angulo(i))) + constantesTrasladoCatenarias(i))) / kCatenaria(i)) + teta(i)
+            posicionesEjeX(i) = kCatenaria(i) * Math.Cosh(((prof * Math.Cos(angulo(i)) + posicionesEjeZ(i) * (Math.Sin(angulo(i))) - conductoresCated1(i).GetZ * (Math.Sin(angulo(i))) + constantesTrasladoCatenarias(i))) / kCatenaria(i)) + teta(i)
 
         Next
 
@@ -173,7 +173,7 @@ Module MAbaniqueo
         For i = 0 To conductores - 1
 
             posicionesEjeZ(i) = conductoresCated1(i).GetZ + prof * Math.Tan(angulo(i))
-            posicionesEjeX(i) = kCatenaria(i) * Math.Cosh(((prof * Math.Cos(angulo(i)) - posicionesEjeZ(i) * (Math.Sin(angulo(i))) - conductoresCated1(i).GetZ * (Math.Sin(angulo(i))) + constantesTrasladoCatenarias(i))) / kCatenaria(i)) + teta(i)
+            posicionesEjeX(i) = kCatenaria(i) * Math.Cosh(((prof * Math.Cos(angulo(i)) + posicionesEjeZ(i) * (Math.Sin(angulo(i))) - conductoresCated1(i).GetZ * (Math.Sin(angulo(i))) + constantesTrasladoCatenarias(i))) / kCatenaria(i)) + teta(i)
 
         Next
 
