@@ -26,10 +26,11 @@ Partial Public Module MClases_Genericas
             Dim condicionViento As Double
             Dim condicion As CCondicionTraccionOFlechasOTendidoOAngDesvCad
 
-            ' The zone comes from the left catenary, not from the zona argument. Indices 0, 1 and
+            ' The zone comes from the left catenary, or from the right one when there is no left
+            ' catenary, not from the zona argument. Indices 0, 1 and
             ' 2 select zones A, B and C, and any other value selects U. The zona argument is used
             ' only for the ice and overload calculations.
-            Select Case apoyo.GetCatenariaIZQ(-2).GetIndexZona
+            Select Case If(apoyo.GetCatenariaIZQ(-2), apoyo.GetCatenariaDER(-2)).GetIndexZona
                 Case 0
                     condicion = General.GetParametrosDeCalculo.GetCondicionesAngDesvioCadena.GetListaCondTenseAngDesvZonaA
                     condicionViento = General.GetParametrosDeCalculo.GetCondicionesAngDesvioCadena.GetCondicionVientoZonaA
@@ -145,7 +146,7 @@ Partial Public Module MClases_Genericas
             Dim vano2 As Double = 1
             Dim condicionViento As Double
             Dim condicion As CCondicionTraccionOFlechasOTendidoOAngDesvCad
-            Select Case apoyo.GetCatenariaIZQ(-2).GetIndexZona
+            Select Case If(apoyo.GetCatenariaIZQ(-2), apoyo.GetCatenariaDER(-2)).GetIndexZona
                 Case 0
                     condicion = General.GetParametrosDeCalculo.GetCondicionesAngDesvioCadena.GetListaCondTenseAngDesvZonaA
                     condicionViento = General.GetParametrosDeCalculo.GetCondicionesAngDesvioCadena.GetCondicionVientoZonaA
