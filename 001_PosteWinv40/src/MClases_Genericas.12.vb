@@ -469,6 +469,7 @@ Partial Public Module MClases_Genericas
             SetIDHATCH(-1)
             puntoInicial = Nothing
             puntoFinal = Nothing
+            listaPuntos.Clear()
 
         End Sub
         Public Overrides Function Clonar() As Object
@@ -595,7 +596,7 @@ Partial Public Module MClases_Genericas
             Return puntoFinal
         End Function
         Public Sub SetPuntoFinal(ByRef PuntoFinal As CPunto)
-            puntoFinal = PuntoFinal
+            Me.puntoFinal = PuntoFinal
         End Sub
         Public Overrides Sub VaciaEntidad()
             MyBase.VaciaEntidad()
@@ -690,7 +691,7 @@ Partial Public Module MClases_Genericas
             Return anguloObliquo
         End Function
         Public Sub SetAnguloObliquo(ByVal AnguloObliquo As Double)
-            anguloObliquo = AnguloObliquo
+            Me.anguloObliquo = AnguloObliquo
         End Sub
         Public Overrides Sub VaciaEntidad()
             SetID(-1)
