@@ -472,7 +472,7 @@ Partial Public Module MClases_Genericas
                 ' from the NL table; otherwise the default constant is stored as the function
                 ' itself.
                 indexTipoFuncionNL = MConfiguracion.INDEX_FUNCION_APOYO_DEFAULT
-                funcion = MConfiguracionEjecutable.General.GetParametrosDeCalculo().GetTiposYFuncionesApoyosNL(funcion).GetFuncion()
+                funcion = MConfiguracionEjecutable.General.GetParametrosDeCalculo().GetTiposYFuncionesApoyosNL(indexTipoFuncionNL).GetFuncion()
             Else
                 funcion = MConfiguracion.INDEX_FUNCION_APOYO_DEFAULT
             End If
