@@ -297,18 +297,17 @@ Partial Public Module MClases_Genericas
 
         ''' <summary>
         ''' Only special poles are checked, and only points on a 180º crossarm (pos 1). Left means
-        ''' negative X. Every cable point is read without a Nothing check on its special-pole
-        ''' fields.
+        ''' negative X. A cable point with no special-pole fields is skipped.
         ''' </summary>
         Public Function ExistePuntoCableContraLinea(ByVal sentidoIzquierdo As Boolean)
             If EsApoyoEspecial() Then
                 If sentidoIzquierdo Then
                     For Each pc In vectorPuntosCable
-                        If pc.GetCamposApoyoEspecial.GetPosCruceta = 1 AndAlso pc.GetX < 0 Then Return True
+                        If pc.GetCamposApoyoEspecial IsNot Nothing AndAlso pc.GetCamposApoyoEspecial.GetPosCruceta = 1 AndAlso pc.GetX < 0 Then Return True
                     Next
                 Else
                     For Each pc In vectorPuntosCable
-                        If pc.GetCamposApoyoEspecial.GetPosCruceta = 1 AndAlso pc.GetX > 0 Then Return True
+                        If pc.GetCamposApoyoEspecial IsNot Nothing AndAlso pc.GetCamposApoyoEspecial.GetPosCruceta = 1 AndAlso pc.GetX > 0 Then Return True
                     Next
                 End If
             End If
@@ -445,6 +444,7 @@ Partial Public Module MClases_Genericas
             Dim cant As Integer = 0
             If EsApoyoEspecial() Then
                 For i As Integer = 0 To vectorPuntosCable.Count - 1
+                    If vectorPuntosCable(i).GetCamposApoyoEspecial() Is Nothing Then Continue For
                     If vectorPuntosCable(i).GetCamposApoyoEspecial().GetPosConductorAnterior <> -1 Then cant += 1
                     If vectorPuntosCable(i).GetCamposApoyoEspecial().GetposConductorPosterior <> -1 Then cant += 1
                     If vectorPuntosCable(i).GetCamposApoyoEspecial().GetPosConductorDerivacion <> -1 Then cant += 1
