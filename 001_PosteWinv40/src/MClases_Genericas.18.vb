@@ -379,8 +379,9 @@ Partial Public Module MClases_Genericas
 
             clon.cumplirAnguloProteccion = cumplirAnguloProteccion
 
-            ' clon's head is not emptied first, so these polylines are added to any clon already
-            ' holds.
+            ' Emptied first so a reused clon does not keep head polylines from before.
+            clon.VaciarPolilineasCabezaApoyo()
+
             If Not cabezaApoyo Is Nothing Then
                 'Clono by copy para clon el apoyo
                 For Each polilinea As CPolilinea In cabezaApoyo
