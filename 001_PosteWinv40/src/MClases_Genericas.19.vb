@@ -431,7 +431,6 @@ Partial Module MClases_Genericas
                 If puntoCableAux.GetIndexTipo = 0 AndAlso vectorPuntosCable(index).GetAnguloDesvioCadena > retorno Then
                     retorno = vectorPuntosCable(index).GetAnguloDesvioCadena
                 End If
-                index += 1
             Next
 
             Return retorno
@@ -493,7 +492,6 @@ Partial Module MClases_Genericas
                 If puntoCableAux.GetIndexTipo = 0 AndAlso puntoCableAux.GetDistanciaMinimaMasa > retorno Then
                     retorno = vectorPuntosCable(index).GetDistanciaMinimaMasa
                 End If
-                index += 1
             Next
 
             Return retorno
