@@ -439,8 +439,8 @@ Partial Public Module MClases_Genericas
             vanoIZQ = vano / 2
             vanoDer = vano / 2
             Me.vano = vano
-            puntoXMinIZQ = New CPunto(xReal - vanoIZQ, 0, Me.CalcularEjeZ(vanoIZQ))
-            puntoXMaxDER = New CPunto(xReal + vanoDer, 0, Me.CalcularEjeZ(vanoDer))
+            puntoXMinIZQ = New CPunto(xReal - vanoIZQ, 0, zReal + Me.CalcularEjeZ(vanoIZQ))
+            puntoXMaxDER = New CPunto(xReal + vanoDer, 0, zReal + Me.CalcularEjeZ(vanoDer))
             Me.color = 248
             Me.IDGUI = -1
             Me.zona = 0
@@ -866,10 +866,14 @@ Partial Public Module MClases_Genericas
         ''' <remarks></remarks>
         Public Sub CrearLineaYTextoAlturaMinima(ByRef primerNodo As CPunto, ByVal alturaMinima As Double)
             ' The line and text are created on the first call only. Later calls restyle and
-            ' reposition the same objects.
+            ' reposition the same objects, and the text takes the current height.
             If lineaAlturaMinima Is Nothing Then
                 lineaAlturaMinima = New CLinea("[LINE]")
+            End If
+            If textoAlturaMinima Is Nothing Then
                 textoAlturaMinima = New CMTexto("[MTEXT]", CStr(Math.Round(alturaMinima, 2)))
+            Else
+                textoAlturaMinima.SetTexto(CStr(Math.Round(alturaMinima, 2)))
             End If
             lineaAlturaMinima.SetPuntoInicial(primerNodo)
             lineaAlturaMinima.SetAltura(alturaMinima)
