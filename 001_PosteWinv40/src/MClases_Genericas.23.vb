@@ -380,10 +380,14 @@ Partial Public Module MClases_Genericas
             If (clon.condTendidosPlanos Is Nothing) Then
                 ReDim clon.condTendidosPlanos(11)
             End If
-            ' Assumes all 12 source entries are non-null. Each slot gets a fresh clone, so clon
+            ' A Nothing source entry becomes Nothing in clon. Each slot gets a fresh clone, so clon
             ' shares no entry with this instance, and whatever clon held before is dropped.
             For i = 0 To 11
-                clon.condTendidosPlanos(i) = Me.condTendidosPlanos(i).Clonar()
+                If (Me.condTendidosPlanos(i) Is Nothing) Then
+                    clon.condTendidosPlanos(i) = Nothing
+                Else
+                    clon.condTendidosPlanos(i) = Me.condTendidosPlanos(i).Clonar()
+                End If
             Next
 
 
