@@ -637,7 +637,7 @@ Partial Public Module MClases_Genericas
             Else
                 ' Values are copied into the CEsfuerzos objects the clone already holds, which the
                 ' non-NL constructor creates.
-                For i As Int32 = 0 To 3
+                For i As Int32 = 0 To Me.esfuerzos.Length - 1
                     Me.esfuerzos(i).Clonar(clon.esfuerzos(i))
                 Next
             End If
