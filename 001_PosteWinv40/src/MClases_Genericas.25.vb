@@ -325,6 +325,7 @@ Partial Public Module MClases_Genericas
         End Sub
         Public Overloads Function Clonar(ByRef clon As CContraPeso) As CContraPeso
             MyBase.Clonar(clon)
+            clon.esCilindrico = esCilindrico
             Return clon
         End Function
         Public Overloads Function Clonar() As CContraPeso
