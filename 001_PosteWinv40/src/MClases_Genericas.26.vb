@@ -75,13 +75,13 @@ Partial Public Module MClases_Genericas
                                     Next
                                 ElseIf Not GeometryNodes.ChildNodes Is Nothing AndAlso GeometryNodes.ChildNodes(0).Name.ToLower().Contains("polygon") Then
                                     Tipo = MapWinGIS.ShpfileType.SHP_POLYGON
-                                    ' Each LinearRing found overwrites Coordenadas, so only the
-                                    ' last ring in the polygon is kept.
+                                    ' Only the first LinearRing found, the outer boundary, is
+                                    ' kept.
                                     For Each Polygon As XmlNode In GeometryNodes.ChildNodes(0).ChildNodes
                                         For Each Ring As XmlNode In Polygon.ChildNodes
                                             If Ring.Name.ToLower().Contains("linearring") Then
                                                 For Each PND As XmlNode In Ring.ChildNodes
-                                                    If PND.Name.Contains("coordinates") Then
+                                                    If PND.Name.Contains("coordinates") AndAlso Coordenadas = "" Then
                                                         Coordenadas = PND.InnerText
                                                     End If
                                                 Next
@@ -133,6 +133,10 @@ Partial Public Module MClases_Genericas
 
                 Return Result
             Catch ex As Exception
+                If Result IsNot Nothing Then
+                    Result.StopEditingShapes(False, True)
+                    Result.Close()
+                End If
                 Return Nothing
             End Try
         End Function
