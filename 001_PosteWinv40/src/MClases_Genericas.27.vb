@@ -36,13 +36,13 @@ Partial Public Module MClases_Genericas
                         ElseIf miNode.Name.ToLower = "srs" Then
                             ' The SRS is stored in lowercase with "init=" removed, so
                             ' "init=EPSG:4326" is kept as "epsg:4326".
-                            If Not miItemOnline.SupportedSRSes.Contains(miNode.InnerText) Then
+                            If Not miItemOnline.SupportedSRSes.Contains(miNode.InnerText.ToLower.Replace("init=", "")) Then
                                 'No nos interesan los SRS duplicados!
                                 miItemOnline.SupportedSRSes.Add(miNode.InnerText.ToLower.Replace("init=", ""))
                             End If
                         ElseIf miNode.Name.ToLower = "crs" Then
                             'No nos interesan los SRS duplicados!
-                            If Not miItemOnline.SupportedSRSes.Contains(miNode.InnerText) Then
+                            If Not miItemOnline.SupportedSRSes.Contains(miNode.InnerText.ToLower) Then
                                 miItemOnline.SupportedSRSes.Add(miNode.InnerText.ToLower)
                             End If
                         ElseIf miNode.Name.ToLower = "abstract" Then
@@ -53,10 +53,10 @@ Partial Public Module MClases_Genericas
                             'Los atributos son dos en el caso del ejemplo del 2008:
                             ' minScale="" y maxScale="720000"
                             If miNode.Attributes.Count > 1 And Not miNode.Attributes("min") Is Nothing Then
-                                Double.TryParse(miNode.Attributes("min").InnerText, miItemOnline.ScaleHintMin)
+                                Double.TryParse(miNode.Attributes("min").InnerText, System.Globalization.NumberStyles.Float Or System.Globalization.NumberStyles.AllowThousands, System.Globalization.CultureInfo.InvariantCulture, miItemOnline.ScaleHintMin)
                             End If
                             If miNode.Attributes.Count > 1 And Not miNode.Attributes("max") Is Nothing Then
-                                Double.TryParse(miNode.Attributes("max").InnerText, miItemOnline.ScaleHintMax)
+                                Double.TryParse(miNode.Attributes("max").InnerText, System.Globalization.NumberStyles.Float Or System.Globalization.NumberStyles.AllowThousands, System.Globalization.CultureInfo.InvariantCulture, miItemOnline.ScaleHintMax)
                             End If
                         ElseIf miNode.Name.ToLower.Contains("boundingbox") Then
                             'Los atributos son minx="10052.4" miny="-1450.97" maxx="21067.3" maxy="11165.4"
@@ -184,10 +184,10 @@ Partial Public Module MClases_Genericas
             'bucamos el que nos interesa
             Dim listadoNodos As XmlNodeList = miXML.GetElementsByTagName(nodoABucar)
             If listadoNodos.Count > 0 Then
-                ' The String result is converted to Double using the current culture after dots
-                ' are changed to commas. For example, "1.5" becomes "1,5", which reads as 1.5
-                ' under a culture that uses a comma as the decimal separator.
-                Return Trim(listadoNodos.Item(0).InnerText.Replace(".", ","))
+                ' The text is converted to Double using the invariant culture after commas
+                ' are changed to dots. For example, "1,5" becomes "1.5", which reads as 1.5
+                ' under any current culture.
+                Return Double.Parse(Trim(listadoNodos.Item(0).InnerText.Replace(",", ".")), System.Globalization.CultureInfo.InvariantCulture)
             End If
             Return 0
         End Function
@@ -609,7 +609,7 @@ Partial Public Module MClases_Genericas
         Public Overrides Sub VaciaEntidad()
             SetID(-1)
             SetIDHATCH(-1)
-            Me.nombreBloque = 0
+            Me.nombreBloque = ""
             puntoInserccion = Nothing
             escala = Nothing
             anguloRotacion = 0
@@ -626,8 +626,8 @@ Partial Public Module MClases_Genericas
             'Propias
 
             clon.nombreBloque = nombreBloque
-            puntoInserccion.CopiarDe(clon.puntoInserccion)
-            escala.CopiarDe(clon.escala)
+            clon.puntoInserccion.CopiarDe(puntoInserccion)
+            clon.escala.CopiarDe(escala)
             clon.anguloRotacion = anguloRotacion
             Return clon
         End Function
