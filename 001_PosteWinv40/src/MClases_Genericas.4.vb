@@ -182,6 +182,7 @@ Partial Public Module MClases_Genericas
             '
             'realizo la seleccion del apoyo en cada apoyo para la propuesta en curso
             retornoComprobacion = vbNewLine & vbNewLine & "COMPROBACIONES :" & vbNewLine & vbNewLine
+            Try
             For Each apoyo As MClases_Genericas.CApoyo In listadoApoyos
                 '
                 apoyoEnEleccion += 1
@@ -219,6 +220,10 @@ Partial Public Module MClases_Genericas
                     retornoComprobacion &= vbNewLine
                 End If
             Next
+            Finally
+                'ASEGURO EL FIN DE LA ESPERA AUNQUE LA SELECCION SE INTERRUMPA
+                apoyoEnEleccion = listadoApoyos.Count
+            End Try
             '
             'OCULTO LOS ÍTEMS DE PROGRESO DE LA BARRA DE ESTADO GLOBAL DE LA APLICACIÓN
             FControladorMDI.VisibilidadProgresoBarraEstado(False)
