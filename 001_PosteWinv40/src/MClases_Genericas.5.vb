@@ -58,12 +58,18 @@ Partial Public Module MClases_Genericas
 
             ' The file layout is three Int16 header values, then the stress table, then one
             ' capacity array per sign. For 3 zones and 4 points the file must hold 6 + 4 * (69 + 3
-            ' + 3) = 306 bytes. A shorter file makes BinaryReader throw EndOfStreamException
-            ' before the reader is disposed.
-            NumEsfZonas = fichero.ReadInt16
-            NumPuntosCable = fichero.ReadInt16
-            ' NumValorAux is read so that the stream position stays on the table that follows.
-            NumValorAux = fichero.ReadInt16
+            ' + 3) = 306 bytes. A shorter file makes BinaryReader throw EndOfStreamException,
+            ' and the reader is disposed before the exception leaves this function.
+            Try
+                NumEsfZonas = fichero.ReadInt16
+                NumPuntosCable = fichero.ReadInt16
+                ' NumValorAux is read so that the stream position stays on the table that follows.
+                NumValorAux = fichero.ReadInt16
+            Catch
+                fichero.Dispose()
+                fich_lectura.Close()
+                Throw
+            End Try
 
             Dim VelocidadViento As Double = MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetVelocidadViento
 
@@ -89,6 +95,7 @@ Partial Public Module MClases_Genericas
             ' The file stores the stress table column by column: for each of the NumPuntosCable *
             ' 5 + 3 columns it holds one Single per zone. With 4 cable points and 3 zones that is
             ' 23 columns and 69 values. Swapping the two loops below would transpose the table.
+            Try
             ReDim Esfuerzo_Permanente_tot_mas(NumEsfZonas - 1, NumPuntosCable * 5 + 2)
 
             For Jj = 0 To NumPuntosCable * 5 + 2
@@ -113,8 +120,10 @@ Partial Public Module MClases_Genericas
 
             ' All reads finish here, so the file is released before the configuration is queried.
             ' Disposing the reader already closes the stream.
-            fichero.Dispose()
-            fich_lectura.Close()
+            Finally
+                fichero.Dispose()
+                fich_lectura.Close()
+            End Try
 
             'Seleccionar hipótesis a cumplir
             Select Case numero_zonas_izq
