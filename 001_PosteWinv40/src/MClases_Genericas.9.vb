@@ -225,7 +225,7 @@ Partial Public Module MClases_Genericas
                                     ' place of the support's own function.
                                     hipotesisAux = ObtenerCondicionHipotesis(IndexCanton, 3, auxHipotesis)
 
-                                    If editable.GetPosConductorAnterior <> -1 Then
+                                    If editable.GetPosConductorAnterior <> -1 AndAlso Not apoyo.GetCatenariaIZQ(-2) Is Nothing Then
                                         conductor = listadoConductoresEnLinea(editable.GetPosConductorAnterior)
                                         Angulo = GradosARadianes(editable.GetAnguloAnteriorSex, True)
                                         catenaria = apoyo.GetCatenariaIZQ(-2)
@@ -233,9 +233,9 @@ Partial Public Module MClases_Genericas
                                         If i = 0 Then NumConductores = datosGenerales.GetNumConductoresFase Else NumConductores = 1
 
                                         TenseAux = CalcularTense(Hipotesis.GetTemperatura, Hipotesis.GetViento,
-                                                                 Hipotesis.GetHielo, IndexCanton, editable.GetVanoDerivacion,
+                                                                 Hipotesis.GetHielo, IndexCanton, editable.GetVanoAnterior,
                                                                  ListadoCantones.Item(catenaria.GetPosicionCanton).GetVanoRegulacion,
-                                                                 editable.GetDesnivelDerivacion, conductor, AutoRotura, ListadoCantones.Item(catenaria.GetPosicionCanton))
+                                                                 editable.GetDesnivelAnterior, conductor, AutoRotura, ListadoCantones.Item(catenaria.GetPosicionCanton))
 
                                         ' Positive longitudinal components are summed in
                                         ' FuerzaTrabajoTransversalIzq1 and negative ones in
@@ -261,7 +261,7 @@ Partial Public Module MClases_Genericas
 
                                     End If
 
-                                    If editable.GetposConductorPosterior <> -1 Then
+                                    If editable.GetposConductorPosterior <> -1 AndAlso Not apoyo.GetCatenariaDER(-2) Is Nothing Then
                                         conductor = listadoConductoresEnLinea(editable.GetposConductorPosterior)
                                         Angulo = GradosARadianes(editable.GetAnguloPosteriorSex, True)
                                         catenaria = apoyo.GetCatenariaDER(-2)
@@ -269,9 +269,9 @@ Partial Public Module MClases_Genericas
                                         If i = 0 Then NumConductores = datosGenerales.GetNumConductoresFase Else NumConductores = 1
 
                                         TenseAux = CalcularTense(Hipotesis.GetTemperatura, Hipotesis.GetViento,
-                                                                 Hipotesis.GetHielo, IndexCanton, editable.GetVanoDerivacion,
+                                                                 Hipotesis.GetHielo, IndexCanton, editable.GetVanoPosterior,
                                                                  ListadoCantones.Item(catenaria.GetPosicionCanton).GetVanoRegulacion,
-                                                                 editable.GetDesnivelDerivacion, conductor, AutoRotura, ListadoCantones.Item(catenaria.GetPosicionCanton))
+                                                                 editable.GetDesnivelPosterior, conductor, AutoRotura, ListadoCantones.Item(catenaria.GetPosicionCanton))
 
                                         EsfuerzoL = TenseAux * Cos(Angulo)
                                         If EsfuerzoL > 0 Then
@@ -440,14 +440,14 @@ Partial Public Module MClases_Genericas
                                         vaa = editable.GetVanoPosterior
                                         If conductor.GetIndexFuncionCable = 0 Then
                                             TenseAux = BetaFactorCond * CalcularTense(Hipotesis.GetTemperatura, Hipotesis.GetViento,
-                                                                                      Hipotesis.GetHielo, IndexCanton, editable.GetVanoAnterior,
+                                                                                      Hipotesis.GetHielo, IndexCanton, editable.GetVanoPosterior,
                                                                                       ListadoCantones.Item(catenaria.GetPosicionCanton).GetVanoRegulacion,
-                                                                                      editable.GetDesnivelAnterior, conductor, AutoRotura, ListadoCantones.Item(catenaria.GetPosicionCanton))
+                                                                                      editable.GetDesnivelPosterior, conductor, AutoRotura, ListadoCantones.Item(catenaria.GetPosicionCanton))
                                         Else
                                             TenseAux = BetaFactorHt * CalcularTense(Hipotesis.GetTemperatura, Hipotesis.GetViento,
-                                                                                    Hipotesis.GetHielo, IndexCanton, editable.GetVanoAnterior,
+                                                                                    Hipotesis.GetHielo, IndexCanton, editable.GetVanoPosterior,
                                                                                     ListadoCantones.Item(catenaria.GetPosicionCanton).GetVanoRegulacion,
-                                                                                    editable.GetDesnivelAnterior, conductor, AutoRotura, ListadoCantones.Item(catenaria.GetPosicionCanton))
+                                                                                    editable.GetDesnivelPosterior, conductor, AutoRotura, ListadoCantones.Item(catenaria.GetPosicionCanton))
                                         End If
 
                                         vc = conductor.CalcularViento(MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetVelocidadViento, conductor.CalcularHielo(IndexCanton))
@@ -469,9 +469,9 @@ Partial Public Module MClases_Genericas
                                         End If
                                         If conductor.GetIndexFuncionCable = 0 Then NumConductores = datosGenerales.GetNumConductoresFase Else NumConductores = 1
                                         If conductor.GetIndexFuncionCable = 0 Then
-                                            TenseAux = BetaFactorCond * CalcularTense(Hipotesis.GetTemperatura, Hipotesis.GetViento, Hipotesis.GetHielo, IndexCanton, editable.GetVanoAnterior, ListadoCantones.Item(catenaria.GetPosicionCanton).GetVanoRegulacion, editable.GetDesnivelAnterior, conductor, AutoRotura, ListadoCantones.Item(catenaria.GetPosicionCanton))
+                                            TenseAux = BetaFactorCond * CalcularTense(Hipotesis.GetTemperatura, Hipotesis.GetViento, Hipotesis.GetHielo, IndexCanton, editable.GetVanoDerivacion, ListadoCantones.Item(catenaria.GetPosicionCanton).GetVanoRegulacion, editable.GetDesnivelDerivacion, conductor, AutoRotura, ListadoCantones.Item(catenaria.GetPosicionCanton))
                                         Else
-                                            TenseAux = BetaFactorHt * CalcularTense(Hipotesis.GetTemperatura, Hipotesis.GetViento, Hipotesis.GetHielo, IndexCanton, editable.GetVanoAnterior, ListadoCantones.Item(catenaria.GetPosicionCanton).GetVanoRegulacion, editable.GetDesnivelAnterior, conductor, AutoRotura, ListadoCantones.Item(catenaria.GetPosicionCanton))
+                                            TenseAux = BetaFactorHt * CalcularTense(Hipotesis.GetTemperatura, Hipotesis.GetViento, Hipotesis.GetHielo, IndexCanton, editable.GetVanoDerivacion, ListadoCantones.Item(catenaria.GetPosicionCanton).GetVanoRegulacion, editable.GetDesnivelDerivacion, conductor, AutoRotura, ListadoCantones.Item(catenaria.GetPosicionCanton))
                                         End If
 
 
