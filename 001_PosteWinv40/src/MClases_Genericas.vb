@@ -524,9 +524,13 @@ Partial Public Module MClases_Genericas
                 Next
             Next
             For i As Integer = posInicialApoyo + 1 To posFinalApoyo
-                For j = 0 To listadoApoyos.Item(i).CantidadDeCatenariasIZQ() - 1
-                    listadoApoyos.Item(i).GetCatenariaIZQ(-2).SetPosicionCanton(posCanton)
-                Next
+                If listadoApoyos.Item(i).GetCatenariasIZQ() IsNot Nothing Then
+                    For Each catenaria As CCatenaria In listadoApoyos.Item(i).GetCatenariasIZQ()
+                        If Not catenaria Is Nothing Then
+                            catenaria.SetPosicionCanton(posCanton)
+                        End If
+                    Next
+                End If
             Next
         End Sub
 
