@@ -335,7 +335,7 @@ Partial Public Module MClases_Genericas_NL
                                         esfuerzoViento_ZIQ_Trans = distanciaVanosIZQ / 2.0 * vientoUnitarioA * Cos(2 * seccionA + AnguloViento) * Cos(seccionA + AnguloApoyo) * If(seccionA + AnguloApoyo = 0, 1, Sign(seccionA + AnguloApoyo))
                                         esfuerzoViento_ZIQ_Long = distanciaVanosIZQ / 2.0 * vientoUnitarioA * Cos(2 * seccionA + AnguloViento) * Sin(seccionA + AnguloApoyo)
                                         esfuerzoViento_ZDER_Trans = distanciaVanosDER / 2.0 * vientoUnitarioP * Cos(AnguloViento) * Cos(seccionA - AnguloApoyo) * If(seccionA - AnguloApoyo = 0, 1, Sign(seccionA - AnguloApoyo))
-                                        esfuerzoViento_ZDER_Long = distanciaVanosDER / 2.0 * vientoUnitarioP * Cos(AnguloViento) * Sin(seccionA - AnguloApoyo)
+                                        esfuerzoViento_ZDER_Long = -(distanciaVanosDER / 2.0) * vientoUnitarioP * Cos(AnguloViento) * Sin(seccionA - AnguloApoyo)
 
                                 End Select
 
