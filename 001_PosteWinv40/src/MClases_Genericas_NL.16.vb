@@ -342,7 +342,7 @@ Partial Public Module MClases_Genericas_NL
                 auxCondicionSeAplica = True
             End If
             ' When both zones impose a maximum angle, the smaller one is kept.
-            If zonas(1) >= 0 AndAlso parametrosCalculoNL.GetAnguloDesvioCadenaNL()(zonas(1)).EsCondicionAnguloMaximo AndAlso parametrosCalculoNL.GetAnguloDesvioCadenaNL()(zonas(1)).GetAnguloMaximo < anguloMaximo Then
+            If zonas(1) >= 0 AndAlso parametrosCalculoNL.GetAnguloDesvioCadenaNL()(zonas(1)).EsCondicionAnguloMaximo AndAlso (Not auxCondicionSeAplica OrElse parametrosCalculoNL.GetAnguloDesvioCadenaNL()(zonas(1)).GetAnguloMaximo < anguloMaximo) Then
                 anguloMaximo = parametrosCalculoNL.GetAnguloDesvioCadenaNL()(zonas(1)).GetAnguloMaximo
                 auxCondicionSeAplica = True
             End If
