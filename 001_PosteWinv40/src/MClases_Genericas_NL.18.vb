@@ -271,7 +271,7 @@ Partial Public Module MClases_Genericas_NL
             For Each anguloDesvioCadena As CAnguloDesvioCadenaNL In anguloDesvioCadenaNL
                 clon.anguloDesvioCadenaNL.Add(anguloDesvioCadena.Clonar)
             Next
-            For i As Integer = 0 To clon.visualizacionFlechasCatenariasNL.Count - 1
+            For i As Integer = 0 To clon.anguloDesvioCadenaNL.Count - 1
                 If Not clon.GetAnguloDesvioCadenaNL()(i).GetCondicionDeClima Is Nothing Then
                     clon.GetAnguloDesvioCadenaNL()(i).SetCondicionDeClima(clon.GetCondicionClimaNLSegunZona(i, clon.anguloDesvioCadenaNL(i).GetCondicionDeClima.GetDescripcion))
                 End If
