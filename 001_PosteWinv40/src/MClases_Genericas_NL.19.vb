@@ -794,9 +794,9 @@ Partial Public Module MClases_Genericas_NL
         Public Function CalcularTenseCriterio(ByRef conductorNL As CConductorNL) As Double
 
             Select Case tipoTense
-                Case ETiposDeTense.MAXIMA_CTE_CATENARIA
-                    Return tense
                 Case ETiposDeTense.MAXIMA_TENSION
+                    Return tense
+                Case ETiposDeTense.MAXIMA_CTE_CATENARIA
                     ' The value is multiplied by the conductor's overload under this condition's
                     ' climate, with wind always included. The diameter cut-off comes from the
                     ' global calculation parameters, not from any stored climate set. Example: 500

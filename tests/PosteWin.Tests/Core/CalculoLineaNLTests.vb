@@ -32,7 +32,8 @@ Public Class CalculoLineaNLTests
         Assert.Equal(ETiposDeTense.PORCENTAJE_CARGA_ROTURA, condicion.GetTipoTense)
         Assert.Equal(TENSE_TENDIDO, condicion.CalcularTenseCriterio(conductor), 6)
 
-        ' Un criterio de constante de catenaria máxima da esa constante tal cual; uno de otro cable no entra.
+        ' Un criterio de constante de catenaria máxima da esa constante por la sobrecarga del cable en su clima;
+        ' uno de otro cable no entra.
         general.GetCriteriosTraccionNL(0)(0).SetCargaRotura(0)
         general.GetCriteriosTraccionNL(0)(0).SetMaximaCteCatenaria(1200)
         Dim otro As New CCriterioTraccionNL()
@@ -42,7 +43,8 @@ Public Class CalculoLineaNLTests
         general.ObtenerCondicionesConductoresEnLineaEnCantonesNL()
         condicion = general.GetListadoCantonesNL.Single().GetListadoCondicionesCablesEnLinea.Single()
         Assert.Equal(ETiposDeTense.MAXIMA_CTE_CATENARIA, condicion.GetTipoTense)
-        Assert.Equal(1200.0, condicion.CalcularTenseCriterio(conductor))
+        Dim sobrecarga As Double = conductor.CalcularSobreCarga(general.GetParametrosDeCalculo().GetCondicionesClimasNL().GetValorCorteDiametroCable(), condicion.GetCondicionClima)
+        Assert.Equal(1200.0 * sobrecarga, condicion.CalcularTenseCriterio(conductor), 6)
     End Sub
 
 End Class
