@@ -697,7 +697,7 @@ Partial Public Module MClases_Genericas_NL
                 Case Else
                     df = 400 + (tensionNominal - 11) * 10
             End Select
-            Return (df / 1000) * GetIncrementoDistancia(cota, tensionNominal)
+            Return (df / 1000) * MaxDouble(1, GetIncrementoDistancia(cota, tensionNominal))
         End Function
 
         Private Function GetDistanciaHorValor2(ByVal indexZona As Integer, ByVal tensionNominal As Double, ByVal seccion As Double, ByVal flecha As Double) As Double
