@@ -211,7 +211,7 @@ Partial Public Module MClases_Genericas_NL
 
 
                 ' Every requirement must hold at once. Dm is compared here with the distance to
-                ' mass, while the diagnostic below compares it with the minimum distance.
+                ' mass, and the diagnostic below compares it with the same value.
                 sql = "`Tipo Armado`=" & "'" & apoyo.GetTextArmado() &
                     "' AND `V Máxima`>=" & Str(esfuerzoVerticalMaximo).Replace(",", ".") &
                     " AND `Nº hilos de tierra`>=" & datosGenerales.GetNumPredCablesTierra() &
@@ -317,7 +317,7 @@ Partial Public Module MClases_Genericas_NL
                     End If
 
 
-                    sql = sqlFamilias & " AND " & "Dm>=" & Str(Dm).Replace(",", ".")
+                    sql = sqlFamilias & " AND " & "Dm>=" & Str(DMasa).Replace(",", ".")
                     FilaDTComprobacion = MSGBDElegirApoyos.EjecutarConsultaEnMemoria("TABLA SELECCION", sql, "")
 
                     If FilaDTComprobacion.Count() = 0 Then
