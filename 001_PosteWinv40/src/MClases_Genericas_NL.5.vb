@@ -69,6 +69,7 @@ Partial Public Module MClases_Genericas_NL
                 posZonaSegunCanton = parametrosCalculoNL.GetPosicionZonaNL(criterioZona)
 
                 vEsfuerzosCaptados = CType(apoyo.GetVectorPuntosCable(0).GetEsfuerzosNL.Item(criterioZona), List(Of CEsfuerzosNL))
+                Dim posEsfuerzo As Integer = 0
 
                 For Each esfuerzosOriginal As CEsfuerzosNL In vEsfuerzosCaptados
 
@@ -122,7 +123,7 @@ Partial Public Module MClases_Genericas_NL
                             esfuerzoLongitudinal = 0.0
                             esfuerzoTransversal = 0.0
                             For i = 0 To UBound(apoyo.GetVectorPuntosCable)
-                                esfuerzosDefinitivos = CType(apoyo.GetVectorPuntosCable(i).GetEsfuerzosNL.Item(criterioZona), List(Of CEsfuerzosNL)).Item(0)
+                                esfuerzosDefinitivos = CType(apoyo.GetVectorPuntosCable(i).GetEsfuerzosNL.Item(criterioZona), List(Of CEsfuerzosNL)).Item(posEsfuerzo)
                                 esfuerzoVertical += -esfuerzosDefinitivos.GetEsfuerzoVertical
                                 esfuerzoTransversal += esfuerzosDefinitivos.GetEsfuerzoTransversal
                                 esfuerzoLongitudinal += esfuerzosDefinitivos.GetEsfuerzoLongitudinal
@@ -143,7 +144,7 @@ Partial Public Module MClases_Genericas_NL
 
                         Else
                             For i = 0 To UBound(apoyo.GetVectorPuntosCable)
-                                esfuerzosDefinitivos = CType(apoyo.GetVectorPuntosCable(i).GetEsfuerzosNL.Item(criterioZona), List(Of CEsfuerzosNL)).Item(0)
+                                esfuerzosDefinitivos = CType(apoyo.GetVectorPuntosCable(i).GetEsfuerzosNL.Item(criterioZona), List(Of CEsfuerzosNL)).Item(posEsfuerzo)
                                 ' The vertical load is negated, so downward loads become negative.
                                 esfuerzoVertical = -esfuerzosDefinitivos.GetEsfuerzoVertical
                                 ' Any vertical load lighter than 500 downward, including an
@@ -188,6 +189,7 @@ Partial Public Module MClases_Genericas_NL
                     ' k advances once per zone and load case pair over all zones, so porcentajes
                     ' needs at least that many entries or the index goes out of range.
                     k += 1
+                    posEsfuerzo += 1
                 Next
 
             Next
