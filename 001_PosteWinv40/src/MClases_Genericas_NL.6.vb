@@ -72,9 +72,9 @@ Partial Public Module MClases_Genericas_NL
                 ' skipped.
                 tenseCalculado = (-parAux1 + (parAux1 ^ 2 - parAux2) ^ 0.5) / c
                 'Hay que encontrar la menor tense posible y esa guardarla como la más desfavorable.
-                If tenseCalculado < CondCableenCanton.CalcularTenseCriterio(conductorNL) Then
-                    ' Each span's root is tested only against the criterion tension, so a later
-                    ' qualifying span replaces the value kept from an earlier one.
+                If tenseCalculado > 0 AndAlso tenseCalculado < CondCableenCanton.CalcularTenseCriterio(conductorNL) AndAlso (tense = 0 OrElse tenseCalculado < tense) Then
+                    ' Each span's root is tested against the criterion tension and against the
+                    ' smallest value kept from an earlier qualifying span.
                     tense = tenseCalculado
                 End If
 
@@ -461,7 +461,11 @@ Partial Public Module MClases_Genericas_NL
                                         Case ETipoCondicionesCable.INICIAL
 
                                             'Calcular la tense a las condiciones de fluencia lenta a partir de las condiciones iniciales
+                                            Dim condicionesAux = condicionMasDesfavorable.condiciones
+                                            Dim esConCoefAux = condicionMasDesfavorable.esConCoeficienteSeguridad
                                             tenseFluenciaLentaCriterio = CalcularTense(condicionesClimaFluenciaCarga.GetTemperatura, ETipoCondicionesCable.INICIAL, posZona, vano, vanoRegulacion, desnivel, sc2, conductorNL, condicionMasDesfavorable, cantonNL, tenseIntCalc, tenseExtCalc, epsilonFluencia)
+                                            condicionMasDesfavorable.condiciones = condicionesAux
+                                            condicionMasDesfavorable.esConCoeficienteSeguridad = esConCoefAux
 
                                             ' Carries the creep-state tension and strain from the
                                             ' recursion to the final temperature and overload.
@@ -864,8 +868,8 @@ Partial Public Module MClases_Genericas_NL
 
 
                                     ' The after-load tension at the maximum after-load climate is
-                                    ' split into wire tensions at temperaturaFinal to get its
-                                    ' strain. It is then carried to the final state and bounded by
+                                    ' split into wire tensions at that climate's temperature to get
+                                    ' its strain. It is then carried to the final state and bounded by
                                     ' the reference tension, as in the other cases. A failed split
                                     ' returns -1 for the whole calculation.
                                     Case ETipoCondicionesCable.FIN_DE_CARGA
@@ -884,7 +888,7 @@ Partial Public Module MClases_Genericas_NL
 
 
                                         If CalcularTenseInternosExternos(tense,
-                                                                           temperaturaFinal,
+                                                                           condClimaCargaMaxima.GetTemperatura(),
                                                                            conductorNL,
                                                                            epsilonCarga,
                                                                            tenseIntCalc,
