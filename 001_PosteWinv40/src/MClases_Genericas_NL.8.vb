@@ -383,7 +383,7 @@ Partial Public Module MClases_Genericas_NL
                             ' False the method returns -1.
                             If tensionFinal > tensionCurva Then
                                 T2 = T1
-                                If CalcularTenseInternosExternos(T1, temperaturaFinal, conductorNL, epsilon2, T3int, T3ext) Then
+                                If CalcularTenseInternosExternos(T1, temperaturaCreep, conductorNL, epsilon2, T3int, T3ext) Then
                                     ' The loads converted at the top are divided by 0.981, the
                                     ' kgf-to-daN ratio, before being passed on.
                                     tensionFinal = ResolverEcuacionCambioCondicionesInicial(conductorNL, sobrecargaMax / 0.981, temperaturaCreep, T1, sobreCargaFinal / 0.981, temperaturaFinal, vanoRegulacion, epsilon2, T3int, T3ext)
@@ -410,7 +410,7 @@ Partial Public Module MClases_Genericas_NL
         ''' <summary>
         ''' Carries a known state (T1, epsilon1, temp1) to temp2 and a new load along the linear
         ''' elastic line of both layers, with no creep curve. Returns the total tension, or -1 if
-        ''' the last solve run does not converge. T2EXT and T2INT receive the outer and inner
+        ''' the layer split of T1 fails or the last solve run does not converge. T2EXT and T2INT receive the outer and inner
         ''' shares. Strains are in percent.
         ''' </summary>
         Private Function ResolverEcuacionCambioCondicionesDespuesCarga(ByVal T1 As Double, ByVal epsilon1 As Double, ByVal temp1 As Double, ByVal conductornl As CConductorNL, ByVal temp2 As Double, ByVal sobrecargainicial As Double, ByVal sobrecargafinal As Double, ByVal vanoRegulacion As Double, ByRef T2EXT As Double, ByRef T2INT As Double) As Double
@@ -436,7 +436,9 @@ Partial Public Module MClases_Genericas_NL
             Dim conductor As CConductorNL
             ' Q3INT and Q3EXT are read below as the inner and outer shares of T1; they get no
             ' other assignment in this method.
-            CalcularTenseInternosExternos(T1, temp1, conductornl, epsilon1, Q3INT, Q3EXT)
+            If Not CalcularTenseInternosExternos(T1, temp1, conductornl, epsilon1, Q3INT, Q3EXT) Then
+                Return -1
+            End If
             conductor = conductornl
             Do Until EncontradoValorEcuacionCambioCondicionesHC
                 DefHCEXT = JMaxima - ProductoCoefDilTermHC * (temp2 - temp1)
