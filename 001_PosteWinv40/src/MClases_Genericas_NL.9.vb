@@ -86,6 +86,8 @@ Partial Module MClases_Genericas_NL
                         ' loop.
                         sigueiterando = True
                     End If
+                Else
+                    Exit Do
                 End If
 
 
@@ -151,8 +153,10 @@ Partial Module MClases_Genericas_NL
             Next
 
             'reutilizo las variables para recuperar temperatura y sobrecarga
-            temperaturainicial = condicionclimaproxima.GetTemperatura
-            sobrecargainicial = conductorNL.CalcularSobreCarga(corte, condicionclimaproxima, True)
+            If condicionclimaproxima IsNot Nothing Then
+                temperaturainicial = condicionclimaproxima.GetTemperatura
+                sobrecargainicial = conductorNL.CalcularSobreCarga(corte, condicionclimaproxima, True)
+            End If
 
             '--------> Calculo la tensedespuesde la sobrecarga de viento mas alejada de la curva de vanos (si se da el caso)
             'Datos iniciales
@@ -182,6 +186,8 @@ Partial Module MClases_Genericas_NL
                             tenseinicialajustada = tenseinicialajustada + (tenseinicialvieja - tensefinalregulacion) / 2
                         End If
                     End If
+                Else
+                    Exit Do
                 End If
             Loop While Not seguirenbucle
 
