@@ -12,11 +12,12 @@ Module MExportarDataGridView
     Private Function Exportar_DGV_a_CSV(ByVal strExportFileName As String, ByRef dgv As DataGridView,
                                         Optional ByVal escribirTituloColumnas As Boolean = True,
                                         Optional ByVal delimitador As String = ";", Optional ByVal titulosColumnas() As String = Nothing) As Boolean
+        Dim writer As System.IO.StreamWriter = Nothing
         Try
             '-- Exportamos por filas todas las columnas del DataGridView.
 
             'Definimos writer para todas las operaciones 
-            Dim writer As System.IO.StreamWriter = New System.IO.StreamWriter(File.Create(strExportFileName), System.Text.Encoding.GetEncoding("Windows-1252"))
+            writer = New System.IO.StreamWriter(File.Create(strExportFileName), System.Text.Encoding.GetEncoding("Windows-1252"))
             'Indice columnas
             Dim lastColumnaIndice As Integer = dgv.Columns.Count - 1
             'Almacena las filas a escribir
@@ -31,7 +32,7 @@ Module MExportarDataGridView
                         linea &= Replace(dgv.Columns(filaColumnas).HeaderText, delimitador, "") & If(filaColumnas < lastColumnaIndice, delimitador, "")
                     Else
                         ' titulosColumnas needs at least one entry per grid column. A shorter
-                        ' array throws, and the catch returns False without a message.
+                        ' array throws, and the catch shows the error and returns False.
                         linea &= Replace(titulosColumnas(filaColumnas), delimitador, "") & If(filaColumnas < lastColumnaIndice, delimitador, "")
                     End If
                 Next
@@ -60,6 +61,8 @@ Module MExportarDataGridView
 
             Return True
         Catch ex As Exception
+            If writer IsNot Nothing Then writer.Close()
+            MessageBox.Show(ex.Message)
             Return False
         End Try
 
