@@ -18,12 +18,15 @@ Partial Public Module MFuncionesGenericas
         ByVal colorFondo As Integer(), ByVal grosorLinea As Integer, _
         ByVal tamanioTexto As Integer, ByVal radioCirculo As Integer)
 
-        grafico.FillRectangle(New SolidBrush(Color.FromArgb(colorFondo(0), colorFondo(1), colorFondo(2))), _
-                              0, 0, ancho, alto)
+        Using brochaFondo As New SolidBrush(Color.FromArgb(colorFondo(0), colorFondo(1), colorFondo(2)))
+            grafico.FillRectangle(brochaFondo, _
+                                  0, 0, ancho, alto)
+        End Using
         If apoyo.GetVectorPuntosCable.Count > 0 Then
 
             Dim fuente As New Font("Times New Roman", tamanioTexto)
             Dim fbrush As New SolidBrush(Color.Black)
+            Dim lapizPerfil As New Pen(COLOR_LINEA_PERFIL, grosorLinea)
 
             Dim altoCirculo As Integer = 2 * radioCirculo
 
@@ -86,7 +89,7 @@ Partial Public Module MFuncionesGenericas
 
             'Dibujar puntos del cable
 
-            grafico.DrawLine(New Pen(COLOR_LINEA_PERFIL, grosorLinea), ancho \ 2, alturaLineaContraEditada, ancho \ 2, altoDisponible)
+            grafico.DrawLine(lapizPerfil, ancho \ 2, alturaLineaContraEditada, ancho \ 2, altoDisponible)
 
             Dim alturaNivel As Double
             Dim miPuntoCable As CPuntoCable
@@ -116,7 +119,7 @@ Partial Public Module MFuncionesGenericas
                     ' crossarm is not on the left; then it goes on a diagonal instead.
                     If Not apoyo.EsApoyoEspecial OrElse apoyo.GetVectorPuntosCable(indiceCable).GetCamposApoyoEspecial.GetPosCruceta = ECruceta.Izquierda Then '0
 
-                        grafico.DrawLine(New Pen(COLOR_LINEA_PERFIL, grosorLinea), ancho \ 2, alturaNivel, posCruceta + miPuntoCable.GetX * anchoCable, alturaNivel)
+                        grafico.DrawLine(lapizPerfil, ancho \ 2, alturaNivel, posCruceta + miPuntoCable.GetX * anchoCable, alturaNivel)
 
                         If nivelSeleccionado = miPuntoCable.GetNivel Then
                             grafico.FillEllipse(COLOR_CONDUCTOR_EN_LINEA, New Rectangle(CInt(posCruceta + miPuntoCable.GetX * anchoCable) - radioCirculo, alturaNivel - radioCirculo, altoCirculo, altoCirculo))
@@ -131,7 +134,7 @@ Partial Public Module MFuncionesGenericas
                     Else
                         ' At -45 degrees cos is 0.707 and sin is -0.707, so positive X goes right
                         ' and up on screen; an offset of 100 px lands at (+71, -71).
-                        grafico.DrawLine(New Pen(COLOR_LINEA_PERFIL, grosorLinea), ancho \ 2, alturaNivel, ancho \ 2 + CInt(miPuntoCable.GetX * (anchoCable \ 2) * Cos(1 * (-(PI / 4)))), alturaNivel + (miPuntoCable.GetX * (anchoCable \ 2) * Sin(1 * (-(PI / 4)))))
+                        grafico.DrawLine(lapizPerfil, ancho \ 2, alturaNivel, ancho \ 2 + CInt(miPuntoCable.GetX * (anchoCable / 2) * Cos(1 * (-(PI / 4)))), alturaNivel + (miPuntoCable.GetX * (anchoCable / 2) * Sin(1 * (-(PI / 4)))))
 
                         If nivelSeleccionado = miPuntoCable.GetNivel Then
                             grafico.FillEllipse(COLOR_CONDUCTOR_EN_LINEA, New Rectangle(ancho \ 2 + CInt(miPuntoCable.GetX * anchoCable / 2 * Cos(1 * (-(PI / 4)))) - radioCirculo, CInt(alturaNivel + miPuntoCable.GetX * anchoCable / 2 * Sin(1 * (-(PI / 4)))) - radioCirculo, altoCirculo, altoCirculo))
@@ -159,14 +162,17 @@ Partial Public Module MFuncionesGenericas
 
                     ' The arrow sits at the right edge, from 12.5/14 to 13.5/14 of the width, with
                     ' head strokes alto/48 above and below.
-                    grafico.DrawLine(New Pen(COLOR_LINEA_PERFIL, grosorLinea), 12.5 * ancho / 14, alturaFlecha, 13.5 * (ancho / 14), alturaFlecha)
-                    grafico.DrawLine(New Pen(COLOR_LINEA_PERFIL, grosorLinea), 12.5 * ancho / 14, alturaFlecha, 12.9 * (ancho / 14), alturaFlecha - alto / 48)
-                    grafico.DrawLine(New Pen(COLOR_LINEA_PERFIL, grosorLinea), 12.5 * ancho / 14, alturaFlecha, 12.9 * (ancho / 14), alturaFlecha + alto / 48)
+                    grafico.DrawLine(lapizPerfil, 12.5 * ancho / 14, alturaFlecha, 13.5 * (ancho / 14), alturaFlecha)
+                    grafico.DrawLine(lapizPerfil, 12.5 * ancho / 14, alturaFlecha, 12.9 * (ancho / 14), alturaFlecha - alto / 48)
+                    grafico.DrawLine(lapizPerfil, 12.5 * ancho / 14, alturaFlecha, 12.9 * (ancho / 14), alturaFlecha + alto / 48)
 
                 End If
 
             Next
 
+            lapizPerfil.Dispose()
+            fbrush.Dispose()
+            fuente.Dispose()
         End If
     End Sub
 #End Region
