@@ -106,7 +106,7 @@ Partial Public Module MFuncionesGenericas
 
         If Not MConfiguracionEjecutable.General.GetConfiguracionGeneral().GetAnguloTipo_EsDesvio() Then
             'Pasar de comprendido a desvio
-            angulo = ComprendidoADesvio(MConfiguracionEjecutable.General.GetConfiguracionGeneral().GetAnguloMagnitud_EsSexagesimal(), angulo)
+            angulo = ComprendidoADesvio(True, angulo)
         End If
 
         Return angulo
