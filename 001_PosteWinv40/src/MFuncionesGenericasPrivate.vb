@@ -483,5 +483,13 @@ Partial Public Module MFuncionesGenericas
                 End If
             Next indApoyo
         End If
+        fontText.Dispose()
+        brushText.Dispose()
+        brushFondo.Dispose()
+        linePlanta.Dispose()
+        lineAnteriorCablePlanta.Dispose()
+        lineDerivacionCablePlanta.Dispose()
+        linePosteriorCablePlanta.Dispose()
+        strFormat.Dispose()
     End Sub
 End Module
