@@ -73,8 +73,9 @@ Module MFuncionesGenericas_NL
 					Dim rawImage() As Byte = Convert.FromBase64String(e.Uri.Substring(posicionPrimeraComa + 1, e.Uri.Length() - 1 - posicionPrimeraComa))
 					Try
 						If (tipoExportacion = MClases_Genericas_NL.TipoExportacion.PNG) Then
-							Dim image As Image = Image.FromStream(New MemoryStream(rawImage))
-							image.Save(dialog.FileName)
+							Using ms As New MemoryStream(rawImage), image As Image = Image.FromStream(ms)
+								image.Save(dialog.FileName)
+							End Using
 						Else
 							' ISO-8859-1 maps every byte to exactly one character, so accented
 							' report text survives and is written back in the same encoding.
@@ -134,6 +135,7 @@ Module MFuncionesGenericas_NL
 		' Starts a separate Excel instance, so Excel must be installed.
 		Dim xlApp As New Excel.Application
 
+		Try
 		xlWorkBook = xlApp.Workbooks.Add(misInmembers)
 		xlWorkSheet = CType(xlWorkBook.Sheets(1), Excel.Worksheet)
 
@@ -171,28 +173,24 @@ Module MFuncionesGenericas_NL
 				If (Not tr.Attributes("colspan") Is Nothing) Then
 					min = max
 					max = CByte(max + tr.Attributes("colspan").Value - 1)
-					xlWorkSheet.Range(xlWorkSheet.Cells(row, col + min), xlWorkSheet.Cells(row, col + max)).Merge()
-					' From the second row on, later cells move past the merge. E.g. cell 1 with
+					xlWorkSheet.Range(xlWorkSheet.Cells(row, col + min + auxiliar), xlWorkSheet.Cells(row, col + max + auxiliar)).Merge()
+					' Later cells move past the merge. E.g. cell 1 with
 					' colspan 2 merges columns 1 to 2 and min becomes 1, so cell 2 goes to column
 					' 3.
-					If row <> 1 Then
-						aparecio = True
-					End If
+					aparecio = True
 				End If
 				If (Not tr.Attributes("rowspan") Is Nothing) Then
 					' Only two rows are merged, whatever the rowspan value.
 					If row = 1 AndAlso col = tdNum.Count Then
 
-						' Changing the loop variable is harmless here because this is the row's
-						' last cell.
-						col = col + max
-						xlWorkSheet.Range(xlWorkSheet.Cells(row, col), xlWorkSheet.Cells(row + 1, col)).Merge()
+						' The row's last cell is merged in the column where its value is written.
+						xlWorkSheet.Range(xlWorkSheet.Cells(row, col + min + auxiliar), xlWorkSheet.Cells(row + 1, col + min + auxiliar)).Merge()
 					Else
 						ondaplus = ondaplus + 1
 						If (Not tr.Attributes("colspan") Is Nothing) Then
 							ondaplus = CByte(ondaplus + tr.Attributes("colspan").Value - 1)
 						End If
-						xlWorkSheet.Range(xlWorkSheet.Cells(row, col), xlWorkSheet.Cells(row + 1, col)).Merge()
+						xlWorkSheet.Range(xlWorkSheet.Cells(row, col + min + auxiliar), xlWorkSheet.Cells(row + 1, col + min + auxiliar)).Merge()
 					End If
 				End If
 
@@ -242,6 +240,7 @@ Module MFuncionesGenericas_NL
 		Next
 
 		' Styles the first maxFilas rows as headers, so th rows must come first.
+		If maxFilas > 0 Then
 		With xlWorkSheet.Range(xlWorkSheet.Cells(1, 1), xlWorkSheet.Cells(maxFilas, maxColumnas))
 			.Interior.Color = RGB(252, 248, 227)
 			.Borders.Color = RGB(160, 0, 0)
@@ -249,12 +248,18 @@ Module MFuncionesGenericas_NL
 			.HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter
 			.VerticalAlignment = Excel.XlVAlign.xlVAlignCenter
 		End With
+		End If
 
 		' Lets SaveAs overwrite without a prompt; the save dialog already asked.
 		xlApp.DisplayAlerts = False
 		xlWorkSheet.SaveAs(rutaFichero)
-		xlWorkBook.Close()
-		xlApp.Quit()
+		Finally
+			If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+			xlApp.Quit()
+			If xlWorkSheet IsNot Nothing AndAlso System.Runtime.InteropServices.Marshal.IsComObject(xlWorkSheet) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlWorkSheet)
+			If xlWorkBook IsNot Nothing AndAlso System.Runtime.InteropServices.Marshal.IsComObject(xlWorkBook) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlWorkBook)
+			If System.Runtime.InteropServices.Marshal.IsComObject(xlApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
+		End Try
 
 	End Sub
 
