@@ -39,7 +39,7 @@ Partial Module MPerfil
                 Case 5 'ferrocarril cremallera
                     ' This is about three quarters along the line: 8 points give 4 + 2, index 6;
                     ' 10 points give 7.5, rounded to index 8.
-                    punto = listaPuntos(listaPuntos.Count / 2 + listaPuntos.Count / 4).Clonar()
+                    punto = listaPuntos(Math.Min(CInt(listaPuntos.Count / 2 + listaPuntos.Count / 4), listaPuntos.Count - 1)).Clonar()
                     punto.SetX(punto.GetX + 1)
                     texto.SetAlineacion(3) 'justificado 
 
