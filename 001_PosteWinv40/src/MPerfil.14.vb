@@ -580,6 +580,13 @@ Partial Module MPerfil
                                     End If
                                 End If
 
+                                ' For a later catenary the pole to the right of the closing one is
+                                ' always recomputed.
+                                If Not Me.esPrimeraCatenariaEnTramo Then
+                                    Me.CalcularYDibujarAlturaMinimaCatenariasApoyo(Me.posUltimoApoyoCatenariaInsertada + 1, False, True, Nothing, 0, True)
+
+                                End If
+
 
                                 ' The closing pole is recomputed last, after all lifts and refits.
                                 Me.CalcularYDibujarAlturaMinimaCatenariasApoyo(Me.posUltimoApoyoCatenariaInsertada, True, True, Nothing, 0, True)
