@@ -40,7 +40,7 @@ Partial Module MPerfil
                     apoyo_anterior = MConfiguracionEjecutable.General.GetListadoApoyos().Item(posApoyo - 1)
                     If Not apoyo_anterior.EsApoyoEspecial Then
                         For i = 0 To apoyo_actual.GetVectorPuntosCable.Count - 1
-                            If Not vector_abaniqueo(i) = -1 Then
+                            If Not Array.IndexOf(apoyo_anterior.GetVectorAbaniqueo(), i) = -1 Then
                                 ' Uses the inverse of the previous support's fan vector: the index
                                 ' whose entry is i is the previous point that feeds point i of
                                 ' this support.
@@ -69,9 +69,11 @@ Partial Module MPerfil
             If Not MConfiguracionEjecutable.General.GetHayQueCalcularCantones Then
                 If Not apoyo_anterior.EsApoyoEspecial Then
                     For i = 0 To apoyo_anterior.GetVectorPuntosCable.Count - 1
-                        punto_cable = apoyo_actual.GetVectorPuntosCable()(apoyo_anterior.GetVectorAbaniqueo()(i))
-                        punto_cable.SetPosConductorAnterior(apoyo_anterior.GetVectorPuntosCable()(i).GetPosConductorPosterior)
-                        punto_cable.SetIndexTipo(apoyo_anterior.GetVectorPuntosCable()(i).GetIndexTipo)
+                        If Not apoyo_anterior.GetVectorAbaniqueo()(i) = -1 Then
+                            punto_cable = apoyo_actual.GetVectorPuntosCable()(apoyo_anterior.GetVectorAbaniqueo()(i))
+                            punto_cable.SetPosConductorAnterior(apoyo_anterior.GetVectorPuntosCable()(i).GetPosConductorPosterior)
+                            punto_cable.SetIndexTipo(apoyo_anterior.GetVectorPuntosCable()(i).GetIndexTipo)
+                        End If
                     Next
                 ElseIf Not apoyo_anterior Is Nothing AndAlso Not apoyo_anterior.GetCatenariaDER(-2) Is Nothing Then
                     'El apoyo anterior es especial
@@ -95,12 +97,14 @@ Partial Module MPerfil
                     End If
                 End If
                 If Not apoyo_posterior.EsApoyoEspecial Then
-                    For i = 0 To apoyo_posterior.GetVectorPuntosCable.Count - 1
+                    For i = 0 To apoyo_actual.GetVectorPuntosCable.Count - 1
+                        If Not apoyo_actual.GetVectorAbaniqueo()(i) = -1 Then
                         punto_cable = apoyo_actual.GetVectorPuntosCable()(i)
                         punto_cable.SetPosConductorPosterior(apoyo_posterior.GetVectorPuntosCable()(apoyo_actual.GetVectorAbaniqueo()(i)).GetPosConductorAnterior)
                         ' Runs after the previous-side assignment, so the type taken from the
                         ' following support overwrites the one copied from the previous support.
                         punto_cable.SetIndexTipo(apoyo_posterior.GetVectorPuntosCable()(apoyo_actual.GetVectorAbaniqueo()(i)).GetIndexTipo)
+                        End If
                     Next
                 ElseIf Not apoyo_posterior Is Nothing AndAlso Not apoyo_posterior.GetCatenariaIZQ(-2) Is Nothing Then
                     'El apoyo posterior es especial
