@@ -400,6 +400,12 @@ Partial Module MPerfil
 
                         EliminarApoyo(posApoyoIZQTramoInsertarCatenaria + 1)
 
+                    Else
+
+                        posApoyoDERTramoInsertarCatenaria = posApoyoDERTramoInsertarCatenaria - 1
+
+                        EliminarApoyo(posApoyoIZQTramoInsertarCatenaria + 1)
+
                     End If
 
                     ' Cleared so the next call starts from a fresh catenary.
