@@ -350,8 +350,8 @@ Partial Module MPerfil
 
             For i As Integer = 0 To apoyo.GetVectorPuntosCable.Length - 2
                 indexPuntoMasAlto = i
-                For j = j + 1 To apoyo.GetVectorPuntosCable.Length - 1
-                    If apoyo.GetVectorPuntosCable(j).GetY < apoyo.GetVectorPuntosCable(i).GetY Then
+                For j = i + 1 To apoyo.GetVectorPuntosCable.Length - 1
+                    If vectorPCO(j).GetY < vectorPCO(indexPuntoMasAlto).GetY Then
                         'Metemos el más alto arriba de tot
                         indexPuntoMasAlto = j
                     End If
