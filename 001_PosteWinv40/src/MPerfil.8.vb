@@ -71,7 +71,7 @@ Partial Module MPerfil
                         ModificarAlturaApoyoSIMODCatenarias(posApoyo, alturaOriginalApoyo, False, True)
                         ' A negative left minimum means the previous support was moved above, so
                         ' only then is its height restored.
-                        If alturaMinIZQ < 0 Then ModificarAlturaApoyoSIMODCatenarias(posApoyo - 1, alturaOriginalApoyoIZQ, False, True)
+                        If Math.Round(alturaMinIZQ, 2) < 0 Then ModificarAlturaApoyoSIMODCatenarias(posApoyo - 1, alturaOriginalApoyoIZQ, False, True)
                         ModificarAlturaApoyoSIMODCatenarias(posApoyo + 1, alturaOriginalApoyoDER, False, True)
                     End If
                 End If
@@ -83,8 +83,8 @@ Partial Module MPerfil
                     ' negative minimum were not moved and are left alone.
                     If MsgBox(msgErrorAlturasApoyosContiguos, MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.Cancel Then
                         FPlanos.GetPerfil.ModificarAlturaApoyoSIMODCatenarias(posApoyo, alturaOriginalApoyo, False, True)
-                        If alturaMinIZQ < 0 Then ModificarAlturaApoyoSIMODCatenarias(posApoyo - 1, alturaOriginalApoyoIZQ, False, True)
-                        If alturaMinDER < 0 Then FPlanos.GetPerfil.ModificarAlturaApoyoSIMODCatenarias(posApoyo + 1, alturaOriginalApoyoDER, False, True)
+                        If Math.Round(alturaMinIZQ, 2) < 0 Then ModificarAlturaApoyoSIMODCatenarias(posApoyo - 1, alturaOriginalApoyoIZQ, False, True)
+                        If Math.Round(alturaMinDER, 2) < 0 Then FPlanos.GetPerfil.ModificarAlturaApoyoSIMODCatenarias(posApoyo + 1, alturaOriginalApoyoDER, False, True)
                         ok = False
                     End If
                 End If
@@ -126,7 +126,7 @@ Partial Module MPerfil
                             DetectarColisionYCalcularAlturaMinimaCatenariaEnTramo(catenaria, ListaNodosTerreno, 0, posNodoInsertadoEnListaTerreno, alturaMinTMP, puntoAlturaMin, 0)
                             ' Keeps the lowest minimum height among the preferred catenaries of
                             ' this side.
-                            If alturaMinTMP < alturaMinARespetar Then alturaMinARespetar = alturaMinTMP : catenariaMin = catenaria : puntoAlturaMinimo = puntoAlturaMin
+                            If alturaMinTMP < alturaMinARespetar Then alturaMinARespetar = alturaMinTMP : catenariaMin = catenaria : puntoAlturaMinimo = puntoAlturaMin.Clonar
                         End If
                     Next
                     CrearOModificarAlturaMinimaCatenaria(catenariaMin, alturaMinARespetar, puntoAlturaMinimo, representar)
@@ -134,16 +134,16 @@ Partial Module MPerfil
                 End If
 
                 ' Reset so the left side's minimum does not carry over into the right side.
-                alturaMinARespetar = Double.MaxValue
+                alturaMinARespetar = Double.MaxValue : catenariaMin = apoyo.GetCatenariaDER(-2)
                 If calcularAltMinCatenariaDER Then
                     For Each catenaria In apoyo.GetCatenariasDER
                         If catenaria IsNot Nothing AndAlso catenaria.GetEsPreferente Then
                             DetectarColisionYCalcularAlturaMinimaCatenariaEnTramo(catenaria, ListaNodosTerreno, posNodoInsertadoEnListaTerreno, ListaNodosTerreno.Count - 1, alturaMinTMP, puntoAlturaMin, 0)
-                            If alturaMinTMP < alturaMinARespetar Then alturaMinARespetar = alturaMinTMP : catenariaMin = catenaria : puntoAlturaMinimo = puntoAlturaMin
+                            If alturaMinTMP < alturaMinARespetar Then alturaMinARespetar = alturaMinTMP : catenariaMin = catenaria : puntoAlturaMinimo = puntoAlturaMin.Clonar
                         End If
                     Next
-                    CrearOModificarAlturaMinimaCatenaria(apoyo.GetCatenariaDER(-2), alturaMinARespetar, puntoAlturaMin, representar)
-                    CrearOModificarPosicionTextoKCatenaria(apoyo.GetCatenariaDER(-2), representar)
+                    CrearOModificarAlturaMinimaCatenaria(catenariaMin, alturaMinARespetar, puntoAlturaMinimo, representar)
+                    CrearOModificarPosicionTextoKCatenaria(catenariaMin, representar)
                 End If
 
                 If limpiarLista Then ListaNodosTerreno.Clear()
