@@ -420,9 +420,9 @@ Partial Module MPerfil
         Private Sub ObtenerNNodosElipse(ByVal radioHorizontal As Double, ByVal radioVertical As Double, ByVal numeroNodos As Int32, ByRef listaNodos As List(Of MClases_Genericas.CPunto), ByRef centro As MClases_Genericas.CPunto, ByVal cuadrante As Byte)
 
             'Ecuacion cuadrática de la elipse con el cual buscaremos las coordenadas X reales
-            Dim a As Double = (radioVertical ^ 2)
-            Dim b As Double = -2 * (radioVertical ^ 2) * centro.GetZ
-            Dim c As Double = ((radioVertical ^ 2) * (centro.GetZ ^ 2)) - ((radioHorizontal ^ 2) * (radioVertical ^ 2))
+            Dim a As Double = (radioHorizontal ^ 4) / (radioVertical ^ 2)
+            Dim b As Double = -2 * a * centro.GetZ
+            Dim c As Double = (a * (centro.GetZ ^ 2)) - (radioHorizontal ^ 4)
 
             Dim incrementoCoordX, incrementoCoordZ As Double
             ' The 0.01 margin stops the loop before it adds a node almost on top of the end point
