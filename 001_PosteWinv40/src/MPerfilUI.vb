@@ -31,14 +31,18 @@ Partial Module MPerfil
                 'Antes de introducir el apoyo tengo que comprobar que el apoyo esta entre algún nodo que forma
                 'el perfil. Si no, tendré que introducir un nuevo nodo en esa posición y de esa manera ajustar
                 'el tamaño del perfil para que empiece y acabe en el mismo punto del terreno.
+                ' A node already at the support's X is used as it is: nothing is inserted, so False
+                ' tells the callers there is no node of theirs to remove afterwards.
+                If ListaNodosTramoApoyo(posNodoInsertado).GetX() = apoyo.GetPrimerNodo().GetX() Then Return False
                 If posNodoInsertado = 0 Then posNodoInsertado = posNodoInsertado + 1
                 nuevoNodo = Nothing
                 CalcularFormulaRecta(ListaNodosTramoApoyo.Item(posNodoInsertado - 1),
                                             ListaNodosTramoApoyo.Item(posNodoInsertado), m, n, False)
                 ' The new node lies on the straight line through the two bracketing nodes at the
-                ' support's X. It is inserted before the node at posNodoInsertado, and True is
-                ' returned whenever the support is not an angle support.
+                ' support's X. It is inserted in X order, and True is returned whenever a node was
+                ' inserted.
                 nuevoNodo = ObtenerPuntoDeLaRecta(m, n, apoyo.GetPrimerNodo().GetX(), New CPunto, False)
+                If ListaNodosTramoApoyo(posNodoInsertado).GetX() < apoyo.GetPrimerNodo().GetX() Then posNodoInsertado += 1
                 ListaNodosTramoApoyo.Insert(posNodoInsertado, nuevoNodo)
                 Return True
             Else '...si es de ángulo no hago nada, ya que si no hay nodo en el perfil, no introduzco el apoyo.
