@@ -60,7 +60,7 @@ Partial Module MPlanta
                     punto2.SetX(coordenadaX)
                     punto2.SetY(coordenadaY)
                     'nos quedamos con el punto comprendido en la alineacion
-                    InterpolarEntre2NodosEnPlanta(punto1, distanciaGUIPuntoOrigen - CoordenadaXSegunEscala(longitudAnterior), CalcularAnguloEntre2NodoRadDesvio(punto1, punto2, True), punto3, True)
+                    InterpolarEntre2NodosEnPlanta(punto1, distanciaGUIPuntoOrigen - longitudAnterior, CalcularAnguloEntre2NodoRadDesvio(punto1, punto2, True), punto3, True)
                 End If
                 ' punto3 is Static, so every call returns the same object. The next call
                 ' overwrites the point an earlier caller still holds, so copy it if it must be
@@ -210,7 +210,10 @@ Partial Module MPlanta
                             listaRet.Add(apoyo)
                         End If
                     Catch ex As Exception
-                        MsgBox("")
+                        ' A support whose check fails is reported and kept in the result, so the
+                        ' line checks show it instead of leaving it out.
+                        MsgBox(String.Format("No se ha podido comprobar el apoyo {0} con el cruzamiento: {1}", apoyo.GetDenominacion, ex.Message), MsgBoxStyle.Critical, "Error en cruzamientos.")
+                        listaRet.Add(apoyo)
                     End Try
                 Next
                 'comprobamos los de despues
@@ -271,10 +274,9 @@ Partial Module MPlanta
                                 ' Cogemos el punto intersección que esta entre los puntos de GUI
                                 If (puntoInterseccion1.GetY >= puntoA.GetY And puntoInterseccion1.GetY <= puntoB.GetY) OrElse _
                                 (puntoInterseccion2.GetY >= puntoA.GetY And puntoInterseccion2.GetY <= puntoB.GetY) Then
-                                    'Miramos si el que no esta comprendido entre los dos puntos de la interseccion, se encuentra contenido dentro de la circunferencia
-                                    If (((puntoCentro.GetX - puntoInterseccion1.GetX) ^ 2 + (puntoCentro.GetY - puntoInterseccion1.GetX) ^ 2) ^ 0.5 < radio) Or (((puntoCentro.GetX - puntoInterseccion2.GetX) ^ 2 + (puntoCentro.GetY - puntoInterseccion2.GetX) ^ 2) ^ 0.5 < radio) Then
-                                        resultado = True
-                                    End If
+                                    ' Both intersections lie on the circle, so one inside the segment
+                                    ' means the segment reaches the circle.
+                                    resultado = True
                                 End If
                             Else
                                 resultado = DetectarColisionCircunferenciaConInterseccionesExtremosPolilinea(puntoA, puntoB, puntoInterseccion1, puntoInterseccion2, i = 0)
@@ -320,10 +322,9 @@ Partial Module MPlanta
                                 End If
                                 If (puntoInterseccion1.GetX >= puntoA.GetX And puntoInterseccion1.GetX <= puntoB.GetX) OrElse _
                                 (puntoInterseccion2.GetX >= puntoA.GetX And puntoInterseccion2.GetX <= puntoB.GetX) Then
-                                    'Miramos si el punto entre los dos puntos de la interseccion, esta dentro de la circunferencia
-                                    If (((puntoCentro.GetX - puntoInterseccion1.GetX) ^ 2 + (puntoCentro.GetY - puntoInterseccion1.GetX) ^ 2) ^ 0.5 < radio) Or (((puntoCentro.GetX - puntoInterseccion2.GetX) ^ 2 + (puntoCentro.GetY - puntoInterseccion2.GetX) ^ 2) ^ 0.5 < radio) Then
-                                        resultado = True
-                                    End If
+                                    ' Both intersections lie on the circle, so one inside the segment
+                                    ' means the segment reaches the circle.
+                                    resultado = True
                                 End If
                             Else
                                 puntoInterseccion1.SetY(Math.Sqrt(Math.Pow(radio, 2) - Math.Pow(puntoInterseccion1.GetX - puntoCentro.GetX, 2)) + puntoCentro.GetY)
