@@ -122,11 +122,11 @@ Partial Module MPlanta
 
                             distanciaEntreApoyos = apoyo.CalcularDistanciaEntrePuntoCableYApoyo(i, -1)
                             distancia2Nodo2 = apoyoAdy.CalcularDistanciaEntrePuntoCableYApoyo(apoyo.GetVectorAbaniqueo()(i), -1)
-                            ' AndAlso binds tighter than OrElse. CInt rounds to the nearest
-                            ' integer, so any distance between -0.5 and 0.5 has sign 0. When the
+                            ' AndAlso binds tighter than OrElse. The signs are taken from the
+                            ' unrounded distances. When the
                             ' signs differ, or both distances are 0, this block and the lower one
                             ' both run.
-                            If distanciaEntreApoyos >= 0 AndAlso distancia2Nodo2 >= 0 OrElse Math.Sign(CInt(distanciaEntreApoyos)) <> Math.Sign(CInt(distancia2Nodo2)) Then
+                            If distanciaEntreApoyos >= 0 AndAlso distancia2Nodo2 >= 0 OrElse Math.Sign(distanciaEntreApoyos) <> Math.Sign(distancia2Nodo2) Then
                                 puntoNodo1Final.SetX(puntoNodo1Inicial.GetX() + (distanciaEntreApoyos + distancia1Nodo1) * Math.Cos(anguloTotalNodo1 + (Math.PI / 2)))
                                 puntoNodo1Final.SetY(puntoNodo1Inicial.GetY() + (distanciaEntreApoyos + distancia1Nodo1) * Math.Sin(anguloTotalNodo1 + (Math.PI / 2)))
                                 puntoNodo2Final.SetX(puntoNodo2Inicial.GetX() + (distancia2Nodo2 + distancia1Nodo2) * Math.Cos(anguloTotalNodo2 + (Math.PI / 2)))
@@ -199,7 +199,7 @@ Partial Module MPlanta
 
                             ' This block mirrors the upper one. The insulator offset is subtracted
                             ' instead of added, pushing the end points to the negative side.
-                            If distanciaEntreApoyos <= 0 AndAlso distancia2Nodo2 <= 0 OrElse Math.Sign(CInt(distanciaEntreApoyos)) <> Math.Sign(CInt(distancia2Nodo2)) Then
+                            If distanciaEntreApoyos <= 0 AndAlso distancia2Nodo2 <= 0 OrElse Math.Sign(distanciaEntreApoyos) <> Math.Sign(distancia2Nodo2) Then
                                 puntoNodo1Final.SetX(puntoNodo1Inicial.GetX() + (distanciaEntreApoyos - distancia1Nodo1) * Math.Cos(anguloTotalNodo1 + (Math.PI / 2)))
                                 puntoNodo1Final.SetY(puntoNodo1Inicial.GetY() + (distanciaEntreApoyos - distancia1Nodo1) * Math.Sin(anguloTotalNodo1 + (Math.PI / 2)))
                                 puntoNodo2Final.SetX(puntoNodo2Inicial.GetX() + (distancia2Nodo2 - distancia1Nodo2) * Math.Cos(anguloTotalNodo2 + (Math.PI / 2)))
