@@ -347,7 +347,7 @@ Partial Module MPlanta
                     If CType(datosCapa(1), Double) = 7 Then colorActual = 248 Else colorActual = CType(datosCapa(1), Integer)
                     If GUI.GetLinetypeByName(datosCapa(2)) <> 0 Then
 
-                        lineaPorDefecto = GUI.GetLinetypeByName(datosCapa(2))
+                        lineaPorDefecto = datosCapa(2)
                     Else
                         lineaPorDefecto = "Continuous"
                     End If
