@@ -464,14 +464,14 @@ Partial Module MPlanta
             ' on whichever value is returned. The header match ignores case.
             If StrComp(archivo.ReadLine, "[USUARIO]", CompareMethod.Text) = 0 Then
                 ' Expected format is layer name|X|Y|Z. Fewer fields throw on indexing, and text
-                ' that is not numeric throws in CDbl.
+                ' that is not numeric throws in Double.Parse.
                 Dim linea As String() = Split(archivo.ReadLine, "|")
                 General.SetNombreCapaTrazado(linea(0))
-                ' CDbl parses with the current culture. Swapping "." for "," assumes a comma
-                ' decimal separator, so "412.5" becomes "412,5" and reads as 412.5.
-                puntoOrigen.SetX(CDbl(linea(1).Replace(".", ",")))
-                puntoOrigen.SetY(CDbl(linea(2).Replace(".", ",")))
-                puntoOrigen.SetZ(CDbl(linea(3).Replace(".", ",")))
+                ' Values are parsed with the invariant culture. Swapping "," for "." accepts
+                ' either decimal separator, so "412,5" becomes "412.5" and reads as 412.5.
+                puntoOrigen.SetX(Double.Parse(linea(1).Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture))
+                puntoOrigen.SetY(Double.Parse(linea(2).Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture))
+                puntoOrigen.SetZ(Double.Parse(linea(3).Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture))
 
                 Return True
 
