@@ -195,7 +195,7 @@ Module MPlanta
                     ' The deviation of point i is added only after its vertex is placed, so it
                     ' turns the following segment and not the one ending at point i.
                     angulo += puntoTopograficoActual.GetAnguloSexagDesvio()
-                    longitudTrazadoPlanta += puntoTopograficoActual.GetCoordenadas.GetX
+                    longitudTrazadoPlanta = puntoTopograficoActual.GetCoordenadas.GetX - General.GetTrazadoPerfil.First.GetCoordenadas.GetX
                 Next
                 polilineaPlanta.SetColor(32)
                 polilineaPlanta.SetCerrado(False)
