@@ -84,6 +84,9 @@ Partial Module MPlanta
                             Next linea
                             entidad = polilineaTmp
                         Else
+                            For linea = 1 To numPuntos
+                                archivo.ReadLine()
+                            Next linea
                             entidad = Nothing
                         End If
 
@@ -174,10 +177,13 @@ Partial Module MPlanta
                         ' first line containing "|" holds the width, position, angle and
                         ' alignment. For example, "A", "B", then "10|..." gives the text "A" &
                         ' vbCrLf & "B".
-                        While (datos.Count = 1)
+                        While (datos.Count = 1) AndAlso archivo.Peek <> -1
                             cadenatexto &= vbCrLf & datos(0)
                             datos = Split(archivo.ReadLine, "|")
                         End While
+                        ' A file that ends inside the text has no geometry line, so the block
+                        ' ends here.
+                        If datos.Count = 1 Then Exit For
 
                         Dim textoMtexto As New MClases_Genericas.CMTexto("[MTEXT]", cadenatexto)
                         textoMtexto.SetAnchoRectangulo(datos(0).Replace(".", ","))
@@ -245,7 +251,7 @@ Partial Module MPlanta
                 'Carga los bloques en el vector bloques
                 For nBloque = 1 To numBloques
                     'Carga el bloque dado
-                    If StrComp(archivo.ReadLine, "[INSERT]", CompareMethod.Text) <> 0 Then
+                    If StrComp(archivo.ReadLine, "[INSERT]", CompareMethod.Text) = 0 Then
                         CargarBloque(archivo)
                     End If
                 Next nBloque
