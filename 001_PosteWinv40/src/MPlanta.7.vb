@@ -101,6 +101,8 @@ Partial Module MPlanta
                             End If
                         Next
                         elementoCargar = poli
+                    Else
+                        elementoCargar = Nothing
                     End If
                 ElseIf tmp_string = "[LINE]" Then
                     lin = New CLinea("[LINE]")
@@ -164,10 +166,13 @@ Partial Module MPlanta
                     ' width|x|y|angle|alignment, so a text line that itself contains "|" ends
                     ' the text there.
                     tmp = Split(archivo.ReadLine(), "|")
-                    While tmp.Count = 1
+                    While tmp.Count = 1 AndAlso archivo.Peek <> -1
                         multiLineaTexto = multiLineaTexto & vbCrLf & tmp(0)
                         tmp = Split(archivo.ReadLine(), "|")
                     End While
+                    If tmp.Count = 1 Then
+                        Return False
+                    End If
                     mtxt = New CMTexto("[MTEXT]", multiLineaTexto)
                     mtxt.SetAnchoRectangulo(CDbl(tmp(0).Replace(".", ",")))
                     mtxt.SetPosicion(New CPunto(CDbl(tmp(1).Replace(".", ",")), CDbl(tmp(2).Replace(".", ",")), 0))
