@@ -56,7 +56,7 @@ Partial Module MPlanta
                 ' rotation of minus ultimoAnguloRotacionEnGrados, so the same negative angle lines
                 ' them up with the plan. Example: after GirarPlanta(30) from 0, the plan sits at
                 ' -30°, and so do the crossings.
-                GUI.SelRotate(puntoOrigen.GetX, puntoOrigen.GetY, puntoOrigen.GetZ, MFuncionesGenericas.GradosARadianes(ultimoAnguloRotacionEnGrados * -1, True))
+                GUI.SelRotate(MFuncionesGenericas.CoordenadaXSegunEscala(puntoOrigen.GetX), MFuncionesGenericas.CoordenadaYSegunEscala(puntoOrigen.GetY), puntoOrigen.GetZ, MFuncionesGenericas.GradosARadianes(ultimoAnguloRotacionEnGrados * -1, True))
                 'Rotamos los cruzamientos y los movemos para recolocarlos alineados con su 'posición original en planta
                 For Each idGui In listaCruzamientosUModificados
                     GUI.SelectEntity(idGui, -1)
