@@ -41,7 +41,7 @@ Partial Module MPlanta
                         punto = CalcularInterseccionEntre2Rectas(listaNodos.Item(i), listaNodos.Item(i + 1), listaPuntosTrazado.Item(j), listaPuntosTrazado.Item(j + 1), True)
                         If Not punto Is Nothing Then
                             'SI EL NODO CALCULADO NO ES IGUAL QUE EL SIGUIENTE NODO DE LA LISTA DE NODOS, SE AÑADE LA DISTANCIA
-                            If (Not punto.SonIguales(listaNodos.Item(i + 1)) OrElse j = listaNodos.Count - 1) Then
+                            If (Not punto.SonIguales(listaNodos.Item(i + 1)) OrElse i = listaNodos.Count - 2) Then
                                 listaDist.Add(distPuntoOrigen + CalcularLongitudSegmento(listaPuntosTrazado.Item(j), punto, True))
                             End If
                         End If
