@@ -256,7 +256,7 @@ Friend Module MPlantillaInformes_NL
                                                 "<tr><td>Carga de Rotura</td><td>{2} Kg</td></tr>" & _
                                                 "<tr><td>Coef. Dilatación</td><td>{3} 1/ºC</td></tr>" & _
                                                 "<tr><td>Módulo elasticidad</td><td>{4} Kg/mm²</td></tr>" & _
-                                                "<tr><td>Módulo elasticidad</td><td>{5} mm</td></tr>" & _
+                                                "<tr><td>Diámetro</td><td>{5} mm</td></tr>" & _
                                            "</table>"
         ''' <summary>
         ''' Titles for the three tables of the report, in the order listed.
