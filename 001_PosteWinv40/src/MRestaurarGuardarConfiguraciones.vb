@@ -74,33 +74,44 @@ Module MRestaurarGuardarConfiguraciones
     End Sub
 
     Friend Sub CargarParametrosDeCalculo()
-        Dim aFileStream As IO.FileStream
+        Dim aFileStream As IO.FileStream = Nothing
         Dim aBinaryFormatter As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
-        If Not MConfiguracionEjecutable.General.EsModoNL Then
-            aFileStream = New IO.FileStream(directorioConfiguracion + MConfiguracion.NOMBRE_FICH_PARAM_CALCULO, IO.FileMode.Open)
-            MConfiguracionEjecutable.General.SetParametrosDeCalculo(aBinaryFormatter.Deserialize(aFileStream))
-            MConfiguracionEjecutable.General.GetParametrosDeCalculo.AdaptarAVersion()
-        Else
-            aFileStream = New IO.FileStream(directorioConfiguracion + "Parámetros de cálculo.datu", IO.FileMode.Open)
-            MConfiguracionEjecutable.General.SetParametrosDeCalculo(aBinaryFormatter.Deserialize(aFileStream))
-            MConfiguracionEjecutable.General.GetParametrosDeCalculo.AdaptarAVersion()
-        End If
-        aFileStream.Close()
+        Try
+            If Not MConfiguracionEjecutable.General.EsModoNL Then
+                aFileStream = New IO.FileStream(directorioConfiguracion + MConfiguracion.NOMBRE_FICH_PARAM_CALCULO, IO.FileMode.Open)
+                MConfiguracionEjecutable.General.SetParametrosDeCalculo(aBinaryFormatter.Deserialize(aFileStream))
+                MConfiguracionEjecutable.General.GetParametrosDeCalculo.AdaptarAVersion()
+            Else
+                aFileStream = New IO.FileStream(directorioConfiguracion + "Parámetros de cálculo.datu", IO.FileMode.Open)
+                MConfiguracionEjecutable.General.SetParametrosDeCalculo(aBinaryFormatter.Deserialize(aFileStream))
+                MConfiguracionEjecutable.General.GetParametrosDeCalculo.AdaptarAVersion()
+            End If
+        Finally
+            If aFileStream IsNot Nothing Then
+                aFileStream.Close()
+            End If
+        End Try
     End Sub
 
     Friend Sub CargarParametrosDeCalculoArticulo30(ByRef paramCalculo As CParametrosDeCalculo)
         Dim aFileStream As IO.FileStream = New IO.FileStream(directorioConfiguracion + "Parámetros de cálculo articulo 30.dat", IO.FileMode.Open)
         Dim aBinaryFormatter As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
-        paramCalculo = CType(aBinaryFormatter.Deserialize(aFileStream), CParametrosDeCalculo)
-        aFileStream.Close()
+        Try
+            paramCalculo = CType(aBinaryFormatter.Deserialize(aFileStream), CParametrosDeCalculo)
+        Finally
+            aFileStream.Close()
+        End Try
         paramCalculo.AdaptarAVersion()
     End Sub
 
     Friend Sub CargarConfiguracionGeneral()
         Dim aFileStream As IO.FileStream = New IO.FileStream(directorioConfiguracion + "Configuración general.dat", IO.FileMode.Open)
         Dim aBinaryFormatter As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
-        MConfiguracionEjecutable.General.SetConfiguracionGeneral(CType(aBinaryFormatter.Deserialize(aFileStream), CConfiguracionGeneral))
-        aFileStream.Close()
+        Try
+            MConfiguracionEjecutable.General.SetConfiguracionGeneral(CType(aBinaryFormatter.Deserialize(aFileStream), CConfiguracionGeneral))
+        Finally
+            aFileStream.Close()
+        End Try
     End Sub
 
 #End Region
@@ -155,8 +166,11 @@ Module MRestaurarGuardarConfiguraciones
         listaCoordenadas.Clear()
         Dim aFileStream As IO.FileStream = New IO.FileStream(nombreArchivo, IO.FileMode.Open)
         Dim aBinaryFormatter As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
-        listaCoordenadas = CType(aBinaryFormatter.Deserialize(aFileStream), List(Of CCoordenadasCabezaApoyo))
-        aFileStream.Close()
+        Try
+            listaCoordenadas = CType(aBinaryFormatter.Deserialize(aFileStream), List(Of CCoordenadasCabezaApoyo))
+        Finally
+            aFileStream.Close()
+        End Try
     End Sub
 
 #End Region
@@ -319,7 +333,7 @@ Module MRestaurarGuardarConfiguraciones
 
                 If Not IO.Directory.Exists(directorioActualSIG) Then
                     IO.Directory.CreateDirectory(directorioActualSIG)
-                Else
+                ElseIf FSIG.GetListadoGrids().Count > 0 OrElse Not directorioAnteriorSIG.ToLower.Equals(directorioActualSIG.ToLower) Then
                     VaciarDirectorio(directorioActualSIG)
                 End If
 
@@ -374,7 +388,7 @@ Module MRestaurarGuardarConfiguraciones
                                 _Shapefile.SaveAs(directorioActualSIG + IO.Path.GetFileName(_Shapefile.Filename), Nothing)
                             End If
                         Catch
-                            mensajeFicherosSIGNoCopiados += IO.Path.GetFileName(_Shapefile.Filename + vbNewLine)
+                            mensajeFicherosSIGNoCopiados += IO.Path.GetFileName(_Shapefile.Filename) + vbNewLine
                         Finally
                             n += 1
                         End Try
@@ -510,8 +524,8 @@ Module MRestaurarGuardarConfiguraciones
                 If OpenFileDialogImportar.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Dim tableAdapter As DBMS_Evravel_DataSetTableAdapters.AisladoresTableAdapter = New DBMS_Evravel_DataSetTableAdapters.AisladoresTableAdapter()
                     Dim dataSet As DBMS_Evravel_DataSet = New DBMS_Evravel_DataSet()
-                    tableAdapter.EliminarTodasLasTuplasAisladores()
                     dataSet.ReadXml(OpenFileDialogImportar.FileName, Data.XmlReadMode.IgnoreSchema)
+                    tableAdapter.EliminarTodasLasTuplasAisladores()
                     tableAdapter.Update(dataSet)
                     aux = True
                 End If
@@ -521,8 +535,8 @@ Module MRestaurarGuardarConfiguraciones
                 If OpenFileDialogImportar.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Dim tableAdapter As DBMS_Evravel_NL_DataSetTableAdapters.Aisladores_NLTableAdapter = New DBMS_Evravel_NL_DataSetTableAdapters.Aisladores_NLTableAdapter()
                     Dim dataSet As DBMS_Evravel_NL_DataSet = New DBMS_Evravel_NL_DataSet()
-                    tableAdapter.EliminarTodasLasTuplasAisladoresNL()
                     dataSet.ReadXml(OpenFileDialogImportar.FileName, Data.XmlReadMode.IgnoreSchema)
+                    tableAdapter.EliminarTodasLasTuplasAisladoresNL()
                     tableAdapter.Update(dataSet)
                     aux = True
                 End If
@@ -545,8 +559,8 @@ Module MRestaurarGuardarConfiguraciones
                 If OpenFileDialogImportar.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Dim tableAdapter As DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter = New DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter()
                     Dim dataSet As DBMS_Evravel_DataSet = New DBMS_Evravel_DataSet()
-                    tableAdapter.EliminarTodasLasTuplasConductores()
                     dataSet.ReadXml(OpenFileDialogImportar.FileName)
+                    tableAdapter.EliminarTodasLasTuplasConductores()
                     tableAdapter.Update(dataSet)
                     aux = True
                 End If
@@ -555,8 +569,8 @@ Module MRestaurarGuardarConfiguraciones
                 If OpenFileDialogImportar.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Dim tableAdapter As DBMS_Evravel_NL_DataSetTableAdapters.Conductores_NLTableAdapter = New DBMS_Evravel_NL_DataSetTableAdapters.Conductores_NLTableAdapter()
                     Dim dataSet As DBMS_Evravel_NL_DataSet = New DBMS_Evravel_NL_DataSet()
-                    tableAdapter.ELiminarTodasLasTuplasConductoresNL()
                     dataSet.ReadXml(OpenFileDialogImportar.FileName)
+                    tableAdapter.ELiminarTodasLasTuplasConductoresNL()
                     tableAdapter.Update(dataSet)
                     aux = True
                 End If
@@ -696,10 +710,13 @@ Module MRestaurarGuardarConfiguraciones
             If SaveFileDialogExportar.ShowDialog(FPlanos) = Windows.Forms.DialogResult.OK Then
                 Dim stream As IO.Stream = SaveFileDialogExportar.OpenFile()
                 If stream IsNot Nothing Then
-                    Dim _BinaryFormatter As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
-                    Dim paramCalculo As Object = MConfiguracionEjecutable.General.GetParametrosDeCalculo
-                    _BinaryFormatter.Serialize(stream, MConfiguracionEjecutable.General.GetParametrosDeCalculo())
-                    stream.Close()
+                    Try
+                        Dim _BinaryFormatter As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+                        Dim paramCalculo As Object = MConfiguracionEjecutable.General.GetParametrosDeCalculo
+                        _BinaryFormatter.Serialize(stream, MConfiguracionEjecutable.General.GetParametrosDeCalculo())
+                    Finally
+                        stream.Close()
+                    End Try
                 End If
             End If
         Catch
