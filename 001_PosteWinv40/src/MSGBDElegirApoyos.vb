@@ -13,7 +13,7 @@ Module MSGBDElegirApoyos
     'Cargamos todas las tablas en memoria
     Friend Function CargarSGBDEnMemoria() As Boolean
         Try
-            If Not AbiertaSGBD() Then
+            If ds_sgbd Is Nothing AndAlso Not AbiertaSGBD() Then
                 AbrirSGBD()
             End If
 
@@ -39,6 +39,8 @@ Module MSGBDElegirApoyos
             End If
             Return True
         Catch ex As Exception
+            ds_sgbd = Nothing
+            CerrarSGBD()
             MsgBox("Error al crear la conexión con la base de datos.", MsgBoxStyle.Critical, "Error en S.G.B.D.")
             Return False
         End Try
