@@ -131,7 +131,6 @@ Partial Class FCondicionesAngDesvioCadena
         '
         Me.BAceptar.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.BAceptar.BackColor = System.Drawing.SystemColors.Control
-        Me.BAceptar.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.BAceptar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.BAceptar.ImageIndex = 0
         Me.BAceptar.ImageList = Me.ListaImagenes

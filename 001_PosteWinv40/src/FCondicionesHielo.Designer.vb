@@ -100,7 +100,6 @@ Me.ListaImagenes.Images.SetKeyName(1, "Cancelar.bmp")
 '
 Me.BAceptar.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 Me.BAceptar.BackColor = System.Drawing.SystemColors.Control
-Me.BAceptar.DialogResult = System.Windows.Forms.DialogResult.OK
 Me.BAceptar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
 Me.BAceptar.ImageIndex = 0
 Me.BAceptar.ImageList = Me.ListaImagenes
