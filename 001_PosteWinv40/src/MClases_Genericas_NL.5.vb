@@ -33,6 +33,7 @@ Partial Public Module MClases_Genericas_NL
             ' File layout: three Int16 headers, then the coefficient table, then one tension
             ' capacity per matrix, then one compression capacity per matrix, all as Single. The
             ' reads must stay in this order.
+            Try
             numMatrices = br.ReadInt16
             numhipsXmatriz = br.ReadInt16
             ' numHipotesis is read only to move the stream past its header field.
@@ -58,8 +59,10 @@ Partial Public Module MClases_Genericas_NL
             Next
             ' Disposing the BinaryReader also closes the underlying stream, so the Close that
             ' follows has no further effect.
-            br.Dispose()
-            ficheroMatrices.Close()
+            Finally
+                br.Dispose()
+                ficheroMatrices.Close()
+            End Try
             esfuerzosDefinitivos = Nothing
 
             ' The zones come from the first cable point. Every other cable point must hold an
