@@ -38,6 +38,8 @@ Public Class FCondicionesTablaTendidosPlanos
         End If
         Dim cond As CCondicionTraccionOFlechasOTendidoOAngDesvCad
         For i As Integer = 0 To 11
+            ' A slot left empty by the constructor gets the default AdaptarAVersion gives it.
+            If condTendidosPlanos(i) Is Nothing Then condTendidosPlanos(i) = New CCondicionTraccionOFlechasOTendidoOAngDesvCad(-5 + 5 * i, 0, 0)
             cond = condTendidosPlanos(i)
             DGVTablaTendidos.Rows(i).Cells(0).Value = cond.GetTemperatura
             DGVTablaTendidos.Rows(i).Cells(1).Value = cond.GetViento
