@@ -777,9 +777,9 @@ Partial Public Class FEditarConductores
                      ' where it was.
                      Try
 
-                        ' incrementamos la fila y nos situamos en la primera columna
+                        ' incrementamos la fila y nos situamos en la primera columna visible
                         Me.DGVTablaConductores.CurrentCell =
-                        Me.DGVTablaConductores.Rows(filaActual + 1).Cells(0)
+                        Me.DGVTablaConductores.Rows(filaActual + 1).Cells(1)
                      Catch
                      End Try
                   End If
