@@ -294,7 +294,7 @@ Public Class FCondicionesFlechaMaxima
                     OrdenarLimite(indiceFilaActual)
                 End If
             Else
-                If indiceFilaActual > 0 Then
+                If indiceFilaActual >= 0 Then
                     'Saltamos todas las filas posteriores a la actual
                     For indice As Integer = indiceFilaActual + 1 To Me.DGVZonaActual.Rows.Count - 1
                         'Hasta encontrar alguna tupla informada

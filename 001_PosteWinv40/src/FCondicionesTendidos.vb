@@ -309,12 +309,12 @@ Public Class FCondicionesTendidos
         If Not BCancelar.Focused Then
             Dim r As Integer = DGVZonaActual.CurrentRow.Index
             If Not String.IsNullOrEmpty(DGVZonaActual.Rows(r).Cells(1).Value) Then
-                ' Row 0 is never moved up, and emptying row 0 does not pull later rows up.
+                ' Row 0 is never moved up; emptying any row, row 0 too, pulls later rows up.
                 If r > 0 Then
                     OrdenarLimite(r)
                 End If
             Else
-                If r > 0 Then
+                If r >= 0 Then
                     ' r advances after each move, so later filled rows fill consecutive slots.
                     ' Example: with r = 2 empty and rows 4 and 5 filled, row 4 goes to 2 and row 5
                     ' goes to 3.
