@@ -1450,7 +1450,7 @@ Public Class FGenerarPlanos
         PlanoGUI.SetCurLayerByName("Guitarra__ptw_")
         ' One kilometre mark per whole 1000 of the last support's X, truncated. Example: a last
         ' support at 3450 gives marks at 1000, 2000 and 3000.
-        Dim cnv As Integer = Math.Truncate(General.GetListadoApoyos().Last().GetPrimerNodo().GetX() / 1000)
+        Dim cnv As Integer = If(General.GetListadoApoyos().Count > 0, Math.Truncate(General.GetListadoApoyos().Last().GetPrimerNodo().GetX() / 1000), 0)
         For i As Integer = 1 To cnv
             PlanoGUI.AddLine(i * 1000, puntoBase.GetY() - 35, 0.0, i * 1000, puntoBase.GetY() - 40, 0.0)
             PlanoGUI.AddLine((i * 1000) - 2, puntoBase.GetY() - 37.5, 0.0, (i * 1000) + 2, puntoBase.GetY() - 37.5, 0.0)

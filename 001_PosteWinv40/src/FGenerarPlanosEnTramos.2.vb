@@ -77,8 +77,13 @@ Partial Public Class FGenerarPlanosEnTramos
     End Sub
     Private Sub ReDibujarTodo()
         Cursor = Cursors.WaitCursor
-        EliminarTodo()
-        DibujarTodo()
+        Me.Enabled = False
+        Try
+            EliminarTodo()
+            DibujarTodo()
+        Finally
+            Me.Enabled = True
+        End Try
         Cursor = Cursors.Default
     End Sub
     Private Sub EliminarTodo()
@@ -218,9 +223,10 @@ Partial Public Class FGenerarPlanosEnTramos
 
             If apoyo.GetCabezaApoyo IsNot Nothing Then
                 For Each linea In apoyo.GetCabezaApoyo
+                    Dim colorActualLinea As Integer = linea.GetColor()
                     linea.SetColor(7)
                     DibujarEntidadPerfil(linea, False, desplazamientoX)  '#DC#
-                    linea.SetColor(colorActualApoyo)
+                    linea.SetColor(colorActualLinea)
                 Next
             End If
 
@@ -271,9 +277,10 @@ Partial Public Class FGenerarPlanosEnTramos
 
                 If apoyo.GetCabezaApoyo IsNot Nothing Then
                     For Each linea In apoyo.GetCabezaApoyo
+                        Dim colorActualLinea As Integer = linea.GetColor()
                         linea.SetColor(7)
                         DibujarEntidadPerfil(linea, False, desplazamientoX) '#DC#
-                        linea.SetColor(colorActualApoyo)
+                        linea.SetColor(colorActualLinea)
                     Next
                 End If
 

@@ -207,6 +207,7 @@ Partial Public Class FGenerarPlanosEnTramos
         Else    ' else hay que cambiar el color del que provenga
             PlanoGUI.EntityPutColor(idEntity, (entityPlanta.GetColor()))
         End If
+        PlanoGUI.SetCurLinetypeByName("Continuous")
         Return idEntity
     End Function
 
