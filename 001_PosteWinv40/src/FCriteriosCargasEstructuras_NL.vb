@@ -65,7 +65,7 @@ Partial Public Class FCriteriosCargasEstructuras_NL
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
 
     'VARIABLES DE CONTROL.
-    Dim esPrimeraVez As Boolean
+    Dim esPrimeraVez As Boolean = True
     ''' <summary>
     ''' Dim at class level makes these fields Private to the form. Until they are set, Boolean
     ''' fields hold False, Integer fields hold 0 and object fields hold Nothing.

@@ -107,6 +107,7 @@ Public Class FVisorInformeCondCalculo_NL
             ' Carga acabada!
             My.Forms.FControladorMDI.InformeCargado()
         End SyncLock
+        Me.Cursor = Cursors.Default
     End Sub
 
     ''' <summary>

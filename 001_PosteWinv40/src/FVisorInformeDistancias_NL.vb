@@ -79,6 +79,7 @@ Public Class FVisorInformeDistancias_NL
             Me.navegadorWeb.Navigate(destino)
             FControladorMDI.InformeCargado()
         End SyncLock
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub CrearPaginaWeb(ByVal destino As String)

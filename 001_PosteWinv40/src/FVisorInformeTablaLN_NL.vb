@@ -84,6 +84,7 @@ Public Class FVisorInformeTablaLN_NL
             navegadorWeb.Navigate(destino)
             My.Forms.FControladorMDI.InformeCargado()
         End SyncLock
+        Cursor = Cursors.Default
     End Sub
 
     Private Sub CrearPaginaWeb(destino As String)
