@@ -217,6 +217,7 @@ Partial Public Class FControladorMDI
             ' program dies: there this progress window is not shown and the status bar gives the steps.
             If Type.GetType("Mono.Runtime") Is Nothing Then handThreadPaso.Start()
 
+            Try
             paso += 1
             AsignarProgresoBarraProgreso(PASOS_CALCULO_LINEA(paso), 5)
             FPlanos.GetPerfil.ActualizarAbaniqueoTodosApoyos()
@@ -296,6 +297,10 @@ Partial Public Class FControladorMDI
 
 
             Me.Activate()
+            Finally
+                ' ASEGURO EL FIN DEL HILO DE PROGRESO AUNQUE EL CALCULO SE INTERRUMPA
+                paso = PASOS_CALCULO_LINEA.Count - 1
+            End Try
         End If
 
         AsignarProgresoBarraProgreso("", 100)
@@ -326,6 +331,7 @@ Partial Public Class FControladorMDI
             ' program dies: there this progress window is not shown and the status bar gives the steps.
             If Type.GetType("Mono.Runtime") Is Nothing Then handThreadPaso.Start()
 
+            Try
             paso += 1
             AsignarProgresoBarraProgreso(PASOS_CALCULO_LINEA(paso), 5)
             FPlanos.GetPerfil.ActualizarAbaniqueoTodosApoyos()
@@ -399,6 +405,10 @@ Partial Public Class FControladorMDI
 
 
             Me.Activate()
+            Finally
+                ' ASEGURO EL FIN DEL HILO DE PROGRESO AUNQUE EL CALCULO SE INTERRUMPA
+                paso = PASOS_CALCULO_LINEA.Count - 1
+            End Try
         End If
 
         AsignarProgresoBarraProgreso("", 100)
