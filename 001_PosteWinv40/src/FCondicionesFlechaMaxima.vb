@@ -102,7 +102,7 @@ Public Class FCondicionesFlechaMaxima
     Private Sub GuardarDatosEnDGV(ByRef dgv As DataGridView, ByRef condiciones() As CCondicionTraccionOFlechasOTendidoOAngDesvCad)
         For fila As Integer = 0 To dgv.Rows.Count - 1
             'Leemos la temperatura para saber si la tupla está informada o no
-            If Not String.IsNullOrEmpty(dgv.Rows(fila).Cells(1).Value) Then
+            If Not String.IsNullOrEmpty(Convert.ToString(dgv.Rows(fila).Cells(1).Value)) Then
                 If condiciones(fila) Is Nothing Then
                     condiciones(fila) = New CCondicionTraccionOFlechasOTendidoOAngDesvCad
                 End If
@@ -130,9 +130,9 @@ Public Class FCondicionesFlechaMaxima
         End If
     End Sub
     Private Function EsNecesarioValidarTupla() As Boolean
-        Return Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(1).Value) _
-            Or Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(2).Value) _
-            Or Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(3).Value)
+        Return Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(1).Value)) _
+            Or Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(2).Value)) _
+            Or Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(3).Value))
     End Function
     Private Function VerificarDatosTipoNumericos() As Boolean
         Dim esValido As Boolean = True
@@ -288,7 +288,7 @@ Public Class FCondicionesFlechaMaxima
             'Comprobamos si la fila ha sido informada 
             'Es necesario ordenar la estructura
             'la fila se ha informado
-            If Not String.IsNullOrEmpty(Me.DGVZonaActual.Rows(indiceFilaActual).Cells(1).Value) Then
+            If Not String.IsNullOrEmpty(Convert.ToString(Me.DGVZonaActual.Rows(indiceFilaActual).Cells(1).Value)) Then
                 If indiceFilaActual > 0 Then
                     'Realizamos la ordenación de la estructura
                     OrdenarLimite(indiceFilaActual)
@@ -298,7 +298,7 @@ Public Class FCondicionesFlechaMaxima
                     'Saltamos todas las filas posteriores a la actual
                     For indice As Integer = indiceFilaActual + 1 To Me.DGVZonaActual.Rows.Count - 1
                         'Hasta encontrar alguna tupla informada
-                        If Not String.IsNullOrEmpty(Me.DGVZonaActual.Rows(indice).Cells(1).Value) Then
+                        If Not String.IsNullOrEmpty(Convert.ToString(Me.DGVZonaActual.Rows(indice).Cells(1).Value)) Then
                             'Intercambiamos la fila indice con la fila actual
                             IntercambiarFilas(indice, indiceFilaActual)
                             ' After a swap the next free slot is the following row. Example:
@@ -320,7 +320,7 @@ Public Class FCondicionesFlechaMaxima
         ' The loop runs downward and keeps overwriting posDestino, so the earliest empty row wins.
         ' Example: rows 1 and 2 empty and row 3 edited gives destination 1.
         For indice = posLimite - 1 To 0 Step -1
-            If String.IsNullOrEmpty(Me.DGVZonaActual.Rows(indice).Cells(1).Value) Then
+            If String.IsNullOrEmpty(Convert.ToString(Me.DGVZonaActual.Rows(indice).Cells(1).Value)) Then
                 'Si el indice anterior no está informado es candidato a ser la posición de destino
                 posDestino = indice
             End If

@@ -185,11 +185,11 @@ Public Class FCondicionesLimitantesTense
     ''' <remarks>Hay que hacer la valdiación cuando se ha modificococualquier campo de la tupla</remarks>
     Private Function EsNecesarioValidarTupla() As Boolean
 
-        If Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(1).Value) Or _
-           Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(2).Value) Or _
-           Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(3).Value) Or _
-           Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(4).Value) Or _
-           Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(5).Value) Then
+        If Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(1).Value)) Or _
+           Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(2).Value)) Or _
+           Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(3).Value)) Or _
+           Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(4).Value)) Or _
+           Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(5).Value)) Then
             Return True
         End If
 
@@ -227,7 +227,7 @@ Public Class FCondicionesLimitantesTense
             'Dejamos un hueco para poder hacer la comprobación con otras condiciones limitantes de sobrecarga
             If (i <> DGVZonaActual.CurrentRow.Index) Then
                 'Si no es hueco, comprobamos que no esté repetido el valor
-                If (Not String.IsNullOrEmpty(DGVZonaActual.Rows(i).Cells(1).Value)) Then
+                If (Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.Rows(i).Cells(1).Value))) Then
                     ' Names are compared trimmed and upper-cased. "Viento " and "viento" therefore
                     ' count as duplicates.
                     If Trim(UCase(nombre)) = Trim(UCase(DGVZonaActual.Rows(i).Cells(1).Value)) Then
@@ -301,7 +301,7 @@ Public Class FCondicionesLimitantesTense
             ' The name decides whether a slot is used. A row with no name clears its slot to
             ' Nothing, whatever its other cells hold. An existing object is updated in place
             ' rather than replaced.
-            If Not String.IsNullOrEmpty(dgv.Rows(i).Cells(1).Value) Then
+            If Not String.IsNullOrEmpty(Convert.ToString(dgv.Rows(i).Cells(1).Value)) Then
                 If condiciones(i) Is Nothing Then
                     condiciones(i) = New CCondicionLimTense()
                 End If
@@ -396,7 +396,7 @@ Public Class FCondicionesLimitantesTense
             filaActual = DGVZonaActual.CurrentRow.Index
 
             'Comprobamos si hay que ordenar los límites
-            If Not String.IsNullOrEmpty(DGVZonaActual.Rows(filaActual).Cells(1).Value) Then
+            If Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.Rows(filaActual).Cells(1).Value)) Then
                 If filaActual > 0 Then
                     OrdenarLimite(filaActual)
                 End If
@@ -405,7 +405,7 @@ Public Class FCondicionesLimitantesTense
                     ' Example: row 1 is cleared and rows 2 and 3 are filled. Row 2 moves to row 1,
                     ' row 3 moves to row 2, and row 3 is left empty.
                     For i As Integer = filaActual + 1 To DGVZonaActual.Rows.Count - 1
-                        If Not String.IsNullOrEmpty(DGVZonaActual.Rows(i).Cells(1).Value) Then
+                        If Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.Rows(i).Cells(1).Value)) Then
                             'Si toca intercambiar filas
                             IntercambiarFilas(i, filaActual)
                             filaActual = filaActual + 1
@@ -429,7 +429,7 @@ Public Class FCondicionesLimitantesTense
         ' posLimite. Example: rows 0 and 1 are filled, row 2 is empty, and row 3 was just filled,
         ' so row 3 moves to row 2.
         While posicionAntesValida >= 0
-            If String.IsNullOrEmpty(DGVZonaActual.Rows(posicionAntesValida).Cells(1).Value) Then
+            If String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.Rows(posicionAntesValida).Cells(1).Value)) Then
                 nuevaPosicion = posicionAntesValida
             End If
             posicionAntesValida = posicionAntesValida - 1

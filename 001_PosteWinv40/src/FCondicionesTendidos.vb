@@ -89,7 +89,7 @@ Public Class FCondicionesTendidos
         ' Walks all 12 rows, so condiciones needs 12 slots. A row with an empty temperature clears
         ' its slot to Nothing.
         For i = 0 To dgv.Rows.Count - 1
-            If Not String.IsNullOrEmpty(dgv.Rows(i).Cells(1).Value) Then 'está asignado
+            If Not String.IsNullOrEmpty(Convert.ToString(dgv.Rows(i).Cells(1).Value)) Then 'está asignado
                 If condiciones(i) Is Nothing Then
                     condiciones(i) = New MClases_Genericas.CCondicionTraccionOFlechasOTendidoOAngDesvCad()
                 End If
@@ -308,7 +308,7 @@ Public Class FCondicionesTendidos
     Private Sub DGVCondFlechaMaxima_RowValidated(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
         If Not BCancelar.Focused Then
             Dim r As Integer = DGVZonaActual.CurrentRow.Index
-            If Not String.IsNullOrEmpty(DGVZonaActual.Rows(r).Cells(1).Value) Then
+            If Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.Rows(r).Cells(1).Value)) Then
                 ' Row 0 is never moved up; emptying any row, row 0 too, pulls later rows up.
                 If r > 0 Then
                     OrdenarLimite(r)
@@ -319,7 +319,7 @@ Public Class FCondicionesTendidos
                     ' Example: with r = 2 empty and rows 4 and 5 filled, row 4 goes to 2 and row 5
                     ' goes to 3.
                     For i = r + 1 To DGVZonaActual.Rows.Count - 1
-                        If Not String.IsNullOrEmpty(DGVZonaActual.Rows(i).Cells(1).Value) Then
+                        If Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.Rows(i).Cells(1).Value)) Then
                             IntercambiarFilas(i, r)
                             r = r + 1
                         End If
@@ -335,7 +335,7 @@ Public Class FCondicionesTendidos
         ' empty row. Example: with row 0 filled, rows 1 and 2 empty and posLimite 3, posDestino
         ' ends as 1.
         For i = posLimite - 1 To 0 Step -1
-            If String.IsNullOrEmpty(DGVZonaActual.Rows(i).Cells(1).Value) Then
+            If String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.Rows(i).Cells(1).Value)) Then
                 posDestino = i
             End If
         Next

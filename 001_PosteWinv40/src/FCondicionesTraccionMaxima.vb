@@ -114,7 +114,7 @@ Public Class FCondicionesTraccionMaxima
         For filaCont As Integer = 0 To dgv.Rows.Count - 1
             ' Only the temperature cell decides whether a row is stored. Row validation makes the
             ' other two cells filled whenever this one is.
-            If Not String.IsNullOrEmpty(dgv.Rows(filaCont).Cells(1).Value) Then
+            If Not String.IsNullOrEmpty(Convert.ToString(dgv.Rows(filaCont).Cells(1).Value)) Then
                 If condiciones(filaCont) Is Nothing Then
                     condiciones(filaCont) = New CCondicionTraccionOFlechasOTendidoOAngDesvCad
                 End If
@@ -143,9 +143,9 @@ Public Class FCondicionesTraccionMaxima
     Private Function EsNecesarioValidarTupla() As Boolean
         ' A row needs checking if any of its three value cells has text. A fully empty row passes
         ' and is saved as Nothing.
-        Return (Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(1).Value) Or
-                Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(2).Value) Or
-                Not String.IsNullOrEmpty(DGVZonaActual.CurrentRow.Cells(3).Value))
+        Return (Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(1).Value)) Or
+                Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(2).Value)) Or
+                Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.CurrentRow.Cells(3).Value)))
     End Function
 
     Private Function VerificarDatosTipoNumericos() As Boolean
@@ -285,14 +285,14 @@ Public Class FCondicionesTraccionMaxima
         If Not BCancelar.Focused Then
             Dim filaActual As Integer = DGVZonaActual.CurrentRow.Index
 
-            If Not String.IsNullOrEmpty(DGVZonaActual.Rows(filaActual).Cells(1).Value) Then
+            If Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.Rows(filaActual).Cells(1).Value)) Then
                 If filaActual > 0 Then
                     OrdenarLimite(filaActual)
                 End If
             Else
                 If filaActual >= 0 Then
                     For i As Integer = filaActual + 1 To DGVZonaActual.Rows.Count - 1
-                        If Not String.IsNullOrEmpty(DGVZonaActual.Rows(i).Cells(1).Value) Then
+                        If Not String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.Rows(i).Cells(1).Value)) Then
                             IntercambiarFilas(i, filaActual)
                             filaActual += 1
                         End If
@@ -306,7 +306,7 @@ Public Class FCondicionesTraccionMaxima
         Dim posIns As Integer = posLimite
         ' No early exit, so posIns ends at the lowest-index empty row above, not the nearest one.
         For i As Integer = posLimite - 1 To 0 Step -1
-            If String.IsNullOrEmpty(DGVZonaActual.Rows(i).Cells(1).Value) Then
+            If String.IsNullOrEmpty(Convert.ToString(DGVZonaActual.Rows(i).Cells(1).Value)) Then
                 posIns = i
             End If
         Next
@@ -345,7 +345,7 @@ Public Class FCondicionesTraccionMaxima
 
     Private Sub DGVCondTraccionMaxima_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DGVCondTraccionMaximaZonaA.CellFormatting, DGVCondTraccionMaximaZonaB.CellFormatting, DGVCondTraccionMaximaZonaC.CellFormatting, DGVCondTraccionMaximaZonaU.CellFormatting
         If e.RowIndex > -1 AndAlso e.Value IsNot DBNull.Value _
-          AndAlso Not String.IsNullOrEmpty(e.Value) Then
+          AndAlso Not String.IsNullOrEmpty(Convert.ToString(e.Value)) Then
             e.Value = e.Value.ToString().Trim()
         End If
     End Sub
