@@ -544,6 +544,8 @@ Public Class FCondicionesClima_NL
             Case Keys.Escape
                 Me.DGVClima.CancelEdit()
                 Me.DGVClima.CausesValidation = False
+                ' Validation is switched back on once this key has been processed.
+                Me.BeginInvoke(New MethodInvoker(Sub() Me.DGVClima.CausesValidation = True))
                 Return False
         End Select
 

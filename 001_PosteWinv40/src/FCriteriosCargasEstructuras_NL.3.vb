@@ -226,6 +226,8 @@ Partial Public Class FCriteriosCargasEstructuras_NL
         If keyData = Keys.Escape Then
             DGVCargasEstructuras.CancelEdit()
             DGVCargasEstructuras.CausesValidation = False
+            ' Validation is switched back on once this key has been processed.
+            Me.BeginInvoke(New MethodInvoker(Sub() DGVCargasEstructuras.CausesValidation = True))
             Return False
         ElseIf (Not DGVCargasEstructuras.Focused AndAlso Not DGVCargasEstructuras.IsCurrentCellInEditMode) Or DGVCargasEstructuras.CurrentCell Is Nothing Then
             Return MyBase.ProcessCmdKey(msg, keyData)

@@ -350,6 +350,8 @@ Public Class FTiposYFuncionesApoyos_NL
 
             'Se eliminan las validaciones que hay en una celda al cambiar de celda (y así no detecta la validación al cerrar el formulario).
             DGVTiposApoyos.CausesValidation = False
+            ' Validation is switched back on once this key has been processed.
+            Me.BeginInvoke(New MethodInvoker(Sub() DGVTiposApoyos.CausesValidation = True))
 
             Return False
 

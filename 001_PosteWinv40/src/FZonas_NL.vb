@@ -69,6 +69,8 @@ Public Class FZonas_NL
     End Sub
 
     Private Sub FZonas_NL_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' Escape switched validation off when it closed this dialog the last time.
+        DGVZonas.CausesValidation = True
         If esPrimeraVez Then
             MFuncionesGenericas.EscalarFormulario(Me)
             esPrimeraVez = False
