@@ -851,14 +851,17 @@ Public Class FGenerarPlanos
                                               textoMultiLinea.GetAlineacion(), textoMultiLinea.GetAnguloRotacion)
             Case "[INSERT]"
                 Dim insert As MClases_Genericas.CReferenciaBloque = entityPlanta
-                ' The block must be present in GetListadoBloques under its exact name. For an
-                ' unknown name, ObtenerBloqueSegunNombre returns Nothing and the late-bound getId
-                ' call throws. The insert is made at scale 1 and then given its per-axis scale.
-                idEntidad = PlanoGUI.AddInsBlock(PlanoGUI.BlockGetID(ObtenerBloqueSegunNombre(insert.GetNombreBloque()).getId), CoordenadaXSegunEscala(insert.GetPuntoInserccion().GetX() + desplazamientoXEnPlanta),
-                                              CoordenadaYSegunEscala(insert.GetPuntoInserccion().GetY() + desplazamientoYEnPlanta), 0, 1, insert.GetAnguloRotacion)
-                PlanoGUI.InsBlockPutScaleX(idEntidad, insert.GetEscala.GetX())
-                PlanoGUI.InsBlockPutScaleY(idEntidad, insert.GetEscala.GetY())
-                PlanoGUI.InsBlockPutScaleZ(idEntidad, insert.GetEscala.GetZ())
+                ' The block is looked up in GetListadoBloques under its exact name; an insert of
+                ' an unknown block is not drawn. The insert is made at scale 1 and then given its
+                ' per-axis scale.
+                Dim bloque As Object = ObtenerBloqueSegunNombre(insert.GetNombreBloque())
+                If bloque IsNot Nothing Then
+                    idEntidad = PlanoGUI.AddInsBlock(PlanoGUI.BlockGetID(bloque.getId), CoordenadaXSegunEscala(insert.GetPuntoInserccion().GetX() + desplazamientoXEnPlanta),
+                                                  CoordenadaYSegunEscala(insert.GetPuntoInserccion().GetY() + desplazamientoYEnPlanta), 0, 1, insert.GetAnguloRotacion)
+                    PlanoGUI.InsBlockPutScaleX(idEntidad, insert.GetEscala.GetX())
+                    PlanoGUI.InsBlockPutScaleY(idEntidad, insert.GetEscala.GetY())
+                    PlanoGUI.InsBlockPutScaleZ(idEntidad, insert.GetEscala.GetZ())
+                End If
         End Select
 
         ' Colours 248 and 249 are written as 7. The colour list built in DibujarPlanta and

@@ -242,10 +242,13 @@ Partial Module MPlanta
                     mTexto.SetID(GUI.AddMText(mTexto.GetTexto, CoordenadaXSegunEscala(mTexto.GetAnchoRectangulo), CoordenadaXSegunEscala(mTexto.GetPosicion.GetX), CoordenadaYSegunEscala(mTexto.GetPosicion.GetY), 0, mTexto.GetAlineacion, mTexto.GetAnguloRotacion))
                 Case "[INSERT]"
                     insert = entidadPlanta
-                    insert.SetID(GUI.AddInsBlock(GUI.BlockGetID(ObtenerBloqueSegunNombre(insert.GetNombreBloque()).getId), insert.GetPuntoInserccion.GetX, insert.GetPuntoInserccion.GetY, insert.GetPuntoInserccion.GetZ, 1, insert.GetAnguloRotacion))
-                    GUI.InsBlockPutScaleX(insert.GetID(), insert.GetEscala.GetX)
-                    GUI.InsBlockPutScaleY(insert.GetID(), insert.GetEscala.GetY)
-                    GUI.InsBlockPutScaleZ(insert.GetID(), insert.GetEscala.GetZ)
+                    Dim bloque As Object = ObtenerBloqueSegunNombre(insert.GetNombreBloque())
+                    If bloque IsNot Nothing Then
+                        insert.SetID(GUI.AddInsBlock(GUI.BlockGetID(bloque.getId), insert.GetPuntoInserccion.GetX, insert.GetPuntoInserccion.GetY, insert.GetPuntoInserccion.GetZ, 1, insert.GetAnguloRotacion))
+                        GUI.InsBlockPutScaleX(insert.GetID(), insert.GetEscala.GetX)
+                        GUI.InsBlockPutScaleY(insert.GetID(), insert.GetEscala.GetY)
+                        GUI.InsBlockPutScaleZ(insert.GetID(), insert.GetEscala.GetZ)
+                    End If
             End Select
 
             EstablecerColorEntidad(entidadPlanta, nombreCapa)
