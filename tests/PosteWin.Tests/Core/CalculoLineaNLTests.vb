@@ -47,4 +47,32 @@ Public Class CalculoLineaNLTests
         Assert.Equal(1200.0 * sobrecarga, condicion.CalcularTenseCriterio(conductor), 6)
     End Sub
 
+    <Fact>
+    Public Sub CadaHipotesisDeCargaSobreEstructurasSeCompruebaConSusEsfuerzos()
+        PrepararConfiguracion()
+        Dim general As CGeneralNL = CrearLineaTresApoyosNL()
+        Dim p As CParametrosDeCalculoNL = general.GetParametrosDeCalculo
+        ' Dos hipótesis de cargas sobre estructuras con el clima EDS para el tipo de los apoyos; la segunda con el doble de carga longitudinal.
+        For Each factor As Double In {1, 2}
+            Dim carga As New CCargaEstructuraNL()
+            carga.SetDescripcion("Tendido x" & factor)
+            carga.SetCondicionClima(p.GetCondicionesClimasNL.GetListadoClimas()(0)(0))
+            carga.SetFactorCargaFuerzasVerticales(1) : carga.SetFactorCargaFuerzasSegunViento(1)
+            carga.SetFactorCargaLongitudinalSegunTension(factor) : carga.SetFactorCargaTransversalSegunTension(1)
+            carga.SetCoeficienteSeguridadTorre(1)
+            carga.GetListadoTiposTorreAplicados().Add(p.GetTiposYFuncionesApoyosNL()(0))
+            p.GetCargasSobreEstructurasNL()(0).Add(carga)
+        Next
+        Invocar(VentanaPrincipal(), "CalcularLineaNL", False)
+        Dim apoyo As CApoyo = general.GetListadoApoyos(0)
+        general.CalcularApoyo("C2000_12_BH175.dat", apoyo)
+        Dim segunda As Double = apoyo.GetVectorPorcentajes()(1)
+
+        ' La segunda hipótesis da el mismo % de uso que sola.
+        p.GetCargasSobreEstructurasNL()(0).RemoveAt(0)
+        general.CalcularEsfuerzos()
+        general.CalcularApoyo("C2000_12_BH175.dat", apoyo)
+        Assert.Equal(apoyo.GetVectorPorcentajes().Single(), segunda, 6)
+    End Sub
+
 End Class
