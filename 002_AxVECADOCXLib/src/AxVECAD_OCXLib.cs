@@ -6,7 +6,7 @@ namespace AxVECAD_OCXLib
     public partial class AxVecad : System.Windows.Forms.AxHost
     {
         /// <summary>
-        /// Handlers for this event live in the field ae. Adding and removing swap that field with a
+        /// Handlers for this event live in the field viewHandlers. Adding and removing swap that field with a
         /// compare-and-exchange loop rather than a lock, so subscription from several threads never
         /// loses a handler.
         /// </summary>
@@ -16,29 +16,29 @@ namespace AxVECAD_OCXLib
             {
                 // Take a snapshot of the list. The loop below only publishes a new list if the
                 // field still holds this snapshot at the moment of the swap.
-                _DVecadEvents_ViewEventHandler current = ae, previous;
+                _DVecadEvents_ViewEventHandler current = viewHandlers, previous;
                 do
                 {
                     previous = current;
                     // Delegates are immutable, so Combine builds a new list and leaves the
-                    // snapshot as it was. If another thread changed ae after the snapshot,
+                    // snapshot as it was. If another thread changed viewHandlers after the snapshot,
                     // CompareExchange writes nothing and returns the newer value, which becomes
                     // the next snapshot. Combine with a null list returns the handler itself, and
                     // combining with a null value returns the snapshot unchanged.
-                    current = System.Threading.Interlocked.CompareExchange(ref ae, (_DVecadEvents_ViewEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref viewHandlers, (_DVecadEvents_ViewEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_ViewEventHandler current = ae, previous;
+                _DVecadEvents_ViewEventHandler current = viewHandlers, previous;
                 do
                 {
                     previous = current;
                     // Remove drops the last occurrence of value from the list. If value is not in
                     // the list, or is null, the snapshot comes back unchanged and the swap stores
-                    // the same reference. Removing the only handler leaves ae null, so whatever
+                    // the same reference. Removing the only handler leaves viewHandlers null, so whatever
                     // raises the event has to allow for null.
-                    current = System.Threading.Interlocked.CompareExchange(ref ae, (_DVecadEvents_ViewEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref viewHandlers, (_DVecadEvents_ViewEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -47,24 +47,24 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field af. A handler added twice is called
+                // Same lock-free pattern as View, on the field engraveHandlers. A handler added twice is called
                 // twice and needs two removals.
-                _DVecadEvents_EngraveEventHandler current = af, previous;
+                _DVecadEvents_EngraveEventHandler current = engraveHandlers, previous;
                 do
                 {
                     previous = current;
                     // The cast is needed because Combine returns the base Delegate type. The
                     // pieces always share this handler type, so the cast cannot fail here.
-                    current = System.Threading.Interlocked.CompareExchange(ref af, (_DVecadEvents_EngraveEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref engraveHandlers, (_DVecadEvents_EngraveEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_EngraveEventHandler current = af, previous;
+                _DVecadEvents_EngraveEventHandler current = engraveHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref af, (_DVecadEvents_EngraveEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref engraveHandlers, (_DVecadEvents_EngraveEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -73,23 +73,23 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field ag.
-                _DVecadEvents_EntEraseEventHandler current = ag, previous;
+                // Same lock-free pattern as View, on the field entEraseHandlers.
+                _DVecadEvents_EntEraseEventHandler current = entEraseHandlers, previous;
                 do
                 {
                     previous = current;
                     // If the exchange fails, the loop repeats with the value another thread
                     // stored. A new list is combined from that value, so its handlers are kept.
-                    current = System.Threading.Interlocked.CompareExchange(ref ag, (_DVecadEvents_EntEraseEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref entEraseHandlers, (_DVecadEvents_EntEraseEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_EntEraseEventHandler current = ag, previous;
+                _DVecadEvents_EntEraseEventHandler current = entEraseHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ag, (_DVecadEvents_EntEraseEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref entEraseHandlers, (_DVecadEvents_EntEraseEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -98,21 +98,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field ah.
-                _DVecadEvents_EntMoveEventHandler current = ah, previous;
+                // Same lock-free pattern as View, on the field entMoveHandlers.
+                _DVecadEvents_EntMoveEventHandler current = entMoveHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ah, (_DVecadEvents_EntMoveEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref entMoveHandlers, (_DVecadEvents_EntMoveEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_EntMoveEventHandler current = ah, previous;
+                _DVecadEvents_EntMoveEventHandler current = entMoveHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ah, (_DVecadEvents_EntMoveEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref entMoveHandlers, (_DVecadEvents_EntMoveEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -121,21 +121,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field ai.
-                _DVecadEvents_CEntGetNameEventHandler current = ai, previous;
+                // Same lock-free pattern as View, on the field cEntGetNameHandlers.
+                _DVecadEvents_CEntGetNameEventHandler current = cEntGetNameHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ai, (_DVecadEvents_CEntGetNameEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntGetNameHandlers, (_DVecadEvents_CEntGetNameEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CEntGetNameEventHandler current = ai, previous;
+                _DVecadEvents_CEntGetNameEventHandler current = cEntGetNameHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ai, (_DVecadEvents_CEntGetNameEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntGetNameHandlers, (_DVecadEvents_CEntGetNameEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -144,21 +144,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field aj.
-                _DVecadEvents_CEntGetPropsEventHandler current = aj, previous;
+                // Same lock-free pattern as View, on the field cEntGetPropsHandlers.
+                _DVecadEvents_CEntGetPropsEventHandler current = cEntGetPropsHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref aj, (_DVecadEvents_CEntGetPropsEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntGetPropsHandlers, (_DVecadEvents_CEntGetPropsEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CEntGetPropsEventHandler current = aj, previous;
+                _DVecadEvents_CEntGetPropsEventHandler current = cEntGetPropsHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref aj, (_DVecadEvents_CEntGetPropsEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntGetPropsHandlers, (_DVecadEvents_CEntGetPropsEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -167,21 +167,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field ak.
-                _DVecadEvents_CEntPutPropEventHandler current = ak, previous;
+                // Same lock-free pattern as View, on the field cEntPutPropHandlers.
+                _DVecadEvents_CEntPutPropEventHandler current = cEntPutPropHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ak, (_DVecadEvents_CEntPutPropEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntPutPropHandlers, (_DVecadEvents_CEntPutPropEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CEntPutPropEventHandler current = ak, previous;
+                _DVecadEvents_CEntPutPropEventHandler current = cEntPutPropHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ak, (_DVecadEvents_CEntPutPropEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntPutPropHandlers, (_DVecadEvents_CEntPutPropEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -190,21 +190,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field al.
-                _DVecadEvents_CEntGetExtsEventHandler current = al, previous;
+                // Same lock-free pattern as View, on the field cEntGetExtsHandlers.
+                _DVecadEvents_CEntGetExtsEventHandler current = cEntGetExtsHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref al, (_DVecadEvents_CEntGetExtsEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntGetExtsHandlers, (_DVecadEvents_CEntGetExtsEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CEntGetExtsEventHandler current = al, previous;
+                _DVecadEvents_CEntGetExtsEventHandler current = cEntGetExtsHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref al, (_DVecadEvents_CEntGetExtsEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntGetExtsHandlers, (_DVecadEvents_CEntGetExtsEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -213,21 +213,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field am.
-                _DVecadEvents_CEntNumGripsEventHandler current = am, previous;
+                // Same lock-free pattern as View, on the field cEntNumGripsHandlers.
+                _DVecadEvents_CEntNumGripsEventHandler current = cEntNumGripsHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref am, (_DVecadEvents_CEntNumGripsEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntNumGripsHandlers, (_DVecadEvents_CEntNumGripsEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CEntNumGripsEventHandler current = am, previous;
+                _DVecadEvents_CEntNumGripsEventHandler current = cEntNumGripsHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref am, (_DVecadEvents_CEntNumGripsEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntNumGripsHandlers, (_DVecadEvents_CEntNumGripsEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -236,21 +236,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field an.
-                _DVecadEvents_CEntGetGripEventHandler current = an, previous;
+                // Same lock-free pattern as View, on the field cEntGetGripHandlers.
+                _DVecadEvents_CEntGetGripEventHandler current = cEntGetGripHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref an, (_DVecadEvents_CEntGetGripEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntGetGripHandlers, (_DVecadEvents_CEntGetGripEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CEntGetGripEventHandler current = an, previous;
+                _DVecadEvents_CEntGetGripEventHandler current = cEntGetGripHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref an, (_DVecadEvents_CEntGetGripEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntGetGripHandlers, (_DVecadEvents_CEntGetGripEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -259,21 +259,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field ao.
-                _DVecadEvents_CEntMoveGripEventHandler current = ao, previous;
+                // Same lock-free pattern as View, on the field cEntMoveGripHandlers.
+                _DVecadEvents_CEntMoveGripEventHandler current = cEntMoveGripHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ao, (_DVecadEvents_CEntMoveGripEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntMoveGripHandlers, (_DVecadEvents_CEntMoveGripEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CEntMoveGripEventHandler current = ao, previous;
+                _DVecadEvents_CEntMoveGripEventHandler current = cEntMoveGripHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ao, (_DVecadEvents_CEntMoveGripEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntMoveGripHandlers, (_DVecadEvents_CEntMoveGripEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -282,22 +282,22 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field ap. This field is separate from ah,
+                // Same lock-free pattern as View, on the field cEntMoveHandlers. This field is separate from entMoveHandlers,
                 // which backs EntMove, so the two events keep separate handler lists.
-                _DVecadEvents_CEntMoveEventHandler current = ap, previous;
+                _DVecadEvents_CEntMoveEventHandler current = cEntMoveHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ap, (_DVecadEvents_CEntMoveEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntMoveHandlers, (_DVecadEvents_CEntMoveEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CEntMoveEventHandler current = ap, previous;
+                _DVecadEvents_CEntMoveEventHandler current = cEntMoveHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ap, (_DVecadEvents_CEntMoveEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntMoveHandlers, (_DVecadEvents_CEntMoveEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -306,22 +306,22 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field aq. This list is separate from bb,
+                // Same lock-free pattern as View, on the field cEntRotateHandlers. This list is separate from entRotateHandlers,
                 // which backs EntRotate.
-                _DVecadEvents_CEntRotateEventHandler current = aq, previous;
+                _DVecadEvents_CEntRotateEventHandler current = cEntRotateHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref aq, (_DVecadEvents_CEntRotateEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntRotateHandlers, (_DVecadEvents_CEntRotateEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CEntRotateEventHandler current = aq, previous;
+                _DVecadEvents_CEntRotateEventHandler current = cEntRotateHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref aq, (_DVecadEvents_CEntRotateEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntRotateHandlers, (_DVecadEvents_CEntRotateEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -330,22 +330,22 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field ar. This list is separate from bc,
+                // Same lock-free pattern as View, on the field cEntScaleHandlers. This list is separate from entScaleHandlers,
                 // which backs EntScale.
-                _DVecadEvents_CEntScaleEventHandler current = ar, previous;
+                _DVecadEvents_CEntScaleEventHandler current = cEntScaleHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ar, (_DVecadEvents_CEntScaleEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntScaleHandlers, (_DVecadEvents_CEntScaleEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CEntScaleEventHandler current = ar, previous;
+                _DVecadEvents_CEntScaleEventHandler current = cEntScaleHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ar, (_DVecadEvents_CEntScaleEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntScaleHandlers, (_DVecadEvents_CEntScaleEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -354,21 +354,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field at.
-                _DVecadEvents_CEntMirrorEventHandler current = at, previous;
+                // Same lock-free pattern as View, on the field cEntMirrorHandlers.
+                _DVecadEvents_CEntMirrorEventHandler current = cEntMirrorHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref at, (_DVecadEvents_CEntMirrorEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntMirrorHandlers, (_DVecadEvents_CEntMirrorEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CEntMirrorEventHandler current = at, previous;
+                _DVecadEvents_CEntMirrorEventHandler current = cEntMirrorHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref at, (_DVecadEvents_CEntMirrorEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntMirrorHandlers, (_DVecadEvents_CEntMirrorEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -377,21 +377,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field au.
-                _DVecadEvents_CEntDisplayEventHandler current = au, previous;
+                // Same lock-free pattern as View, on the field cEntDisplayHandlers.
+                _DVecadEvents_CEntDisplayEventHandler current = cEntDisplayHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref au, (_DVecadEvents_CEntDisplayEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntDisplayHandlers, (_DVecadEvents_CEntDisplayEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CEntDisplayEventHandler current = au, previous;
+                _DVecadEvents_CEntDisplayEventHandler current = cEntDisplayHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref au, (_DVecadEvents_CEntDisplayEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cEntDisplayHandlers, (_DVecadEvents_CEntDisplayEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -400,21 +400,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field av.
-                _DVecadEvents_EntLoadEventHandler current = av, previous;
+                // Same lock-free pattern as View, on the field entLoadHandlers.
+                _DVecadEvents_EntLoadEventHandler current = entLoadHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref av, (_DVecadEvents_EntLoadEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref entLoadHandlers, (_DVecadEvents_EntLoadEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_EntLoadEventHandler current = av, previous;
+                _DVecadEvents_EntLoadEventHandler current = entLoadHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref av, (_DVecadEvents_EntLoadEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref entLoadHandlers, (_DVecadEvents_EntLoadEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -423,21 +423,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field aw.
-                _DVecadEvents_EntCopyEventHandler current = aw, previous;
+                // Same lock-free pattern as View, on the field entCopyHandlers.
+                _DVecadEvents_EntCopyEventHandler current = entCopyHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref aw, (_DVecadEvents_EntCopyEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref entCopyHandlers, (_DVecadEvents_EntCopyEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_EntCopyEventHandler current = aw, previous;
+                _DVecadEvents_EntCopyEventHandler current = entCopyHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref aw, (_DVecadEvents_EntCopyEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref entCopyHandlers, (_DVecadEvents_EntCopyEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -446,21 +446,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field ax.
-                _DVecadEvents_CCmdExecuteEventHandler current = ax, previous;
+                // Same lock-free pattern as View, on the field cCmdExecuteHandlers.
+                _DVecadEvents_CCmdExecuteEventHandler current = cCmdExecuteHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ax, (_DVecadEvents_CCmdExecuteEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cCmdExecuteHandlers, (_DVecadEvents_CCmdExecuteEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CCmdExecuteEventHandler current = ax, previous;
+                _DVecadEvents_CCmdExecuteEventHandler current = cCmdExecuteHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ax, (_DVecadEvents_CCmdExecuteEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cCmdExecuteHandlers, (_DVecadEvents_CCmdExecuteEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -469,21 +469,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field ay.
-                _DVecadEvents_CCmdMouseMoveEventHandler current = ay, previous;
+                // Same lock-free pattern as View, on the field cCmdMouseMoveHandlers.
+                _DVecadEvents_CCmdMouseMoveEventHandler current = cCmdMouseMoveHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ay, (_DVecadEvents_CCmdMouseMoveEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cCmdMouseMoveHandlers, (_DVecadEvents_CCmdMouseMoveEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_CCmdMouseMoveEventHandler current = ay, previous;
+                _DVecadEvents_CCmdMouseMoveEventHandler current = cCmdMouseMoveHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ay, (_DVecadEvents_CCmdMouseMoveEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref cCmdMouseMoveHandlers, (_DVecadEvents_CCmdMouseMoveEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -492,21 +492,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field az.
-                _DVecadEvents_MouseSnapEventHandler current = az, previous;
+                // Same lock-free pattern as View, on the field mouseSnapHandlers.
+                _DVecadEvents_MouseSnapEventHandler current = mouseSnapHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref az, (_DVecadEvents_MouseSnapEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref mouseSnapHandlers, (_DVecadEvents_MouseSnapEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_MouseSnapEventHandler current = az, previous;
+                _DVecadEvents_MouseSnapEventHandler current = mouseSnapHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref az, (_DVecadEvents_MouseSnapEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref mouseSnapHandlers, (_DVecadEvents_MouseSnapEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -515,21 +515,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field ba.
-                _DVecadEvents_PolyFillEventHandler current = ba, previous;
+                // Same lock-free pattern as View, on the field polyFillHandlers.
+                _DVecadEvents_PolyFillEventHandler current = polyFillHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ba, (_DVecadEvents_PolyFillEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref polyFillHandlers, (_DVecadEvents_PolyFillEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_PolyFillEventHandler current = ba, previous;
+                _DVecadEvents_PolyFillEventHandler current = polyFillHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref ba, (_DVecadEvents_PolyFillEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref polyFillHandlers, (_DVecadEvents_PolyFillEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -538,21 +538,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field bb.
-                _DVecadEvents_EntRotateEventHandler current = bb, previous;
+                // Same lock-free pattern as View, on the field entRotateHandlers.
+                _DVecadEvents_EntRotateEventHandler current = entRotateHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref bb, (_DVecadEvents_EntRotateEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref entRotateHandlers, (_DVecadEvents_EntRotateEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_EntRotateEventHandler current = bb, previous;
+                _DVecadEvents_EntRotateEventHandler current = entRotateHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref bb, (_DVecadEvents_EntRotateEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref entRotateHandlers, (_DVecadEvents_EntRotateEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -561,21 +561,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field bc.
-                _DVecadEvents_EntScaleEventHandler current = bc, previous;
+                // Same lock-free pattern as View, on the field entScaleHandlers.
+                _DVecadEvents_EntScaleEventHandler current = entScaleHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref bc, (_DVecadEvents_EntScaleEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref entScaleHandlers, (_DVecadEvents_EntScaleEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_EntScaleEventHandler current = bc, previous;
+                _DVecadEvents_EntScaleEventHandler current = entScaleHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref bc, (_DVecadEvents_EntScaleEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref entScaleHandlers, (_DVecadEvents_EntScaleEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -584,23 +584,23 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field bd. This event is declared
+                // Same lock-free pattern as View, on the field mouseWheelHandlers. This event is declared
                 // separately from the MouseWheel event inherited from Control, so a handler
                 // attached there is not called for this one.
-                _DVecadEvents_MouseWheelEventHandler current = bd, previous;
+                _DVecadEvents_MouseWheelEventHandler current = mouseWheelHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref bd, (_DVecadEvents_MouseWheelEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref mouseWheelHandlers, (_DVecadEvents_MouseWheelEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_MouseWheelEventHandler current = bd, previous;
+                _DVecadEvents_MouseWheelEventHandler current = mouseWheelHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref bd, (_DVecadEvents_MouseWheelEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref mouseWheelHandlers, (_DVecadEvents_MouseWheelEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }
@@ -609,21 +609,21 @@ namespace AxVECAD_OCXLib
         {
             add
             {
-                // Same lock-free pattern as View, on the field be.
-                _DVecadEvents_BlockCreateEventHandler current = be, previous;
+                // Same lock-free pattern as View, on the field blockCreateHandlers.
+                _DVecadEvents_BlockCreateEventHandler current = blockCreateHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref be, (_DVecadEvents_BlockCreateEventHandler)System.Delegate.Combine(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref blockCreateHandlers, (_DVecadEvents_BlockCreateEventHandler)System.Delegate.Combine(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
             remove
             {
-                _DVecadEvents_BlockCreateEventHandler current = be, previous;
+                _DVecadEvents_BlockCreateEventHandler current = blockCreateHandlers, previous;
                 do
                 {
                     previous = current;
-                    current = System.Threading.Interlocked.CompareExchange(ref be, (_DVecadEvents_BlockCreateEventHandler)System.Delegate.Remove(previous, value), previous);
+                    current = System.Threading.Interlocked.CompareExchange(ref blockCreateHandlers, (_DVecadEvents_BlockCreateEventHandler)System.Delegate.Remove(previous, value), previous);
                 } while (!object.ReferenceEquals(current, previous));
             }
         }

@@ -14,32 +14,32 @@ namespace AxVECAD_OCXLib
 
         private System.Windows.Forms.AxHost.ConnectionPointCookie cookie;
 
-        private _DVecadEvents_ViewEventHandler ae;
-        private _DVecadEvents_EngraveEventHandler af;
-        private _DVecadEvents_EntEraseEventHandler ag;
-        private _DVecadEvents_EntMoveEventHandler ah;
-        private _DVecadEvents_CEntGetNameEventHandler ai;
-        private _DVecadEvents_CEntGetPropsEventHandler aj;
-        private _DVecadEvents_CEntPutPropEventHandler ak;
-        private _DVecadEvents_CEntGetExtsEventHandler al;
-        private _DVecadEvents_CEntNumGripsEventHandler am;
-        private _DVecadEvents_CEntGetGripEventHandler an;
-        private _DVecadEvents_CEntMoveGripEventHandler ao;
-        private _DVecadEvents_CEntMoveEventHandler ap;
-        private _DVecadEvents_CEntRotateEventHandler aq;
-        private _DVecadEvents_CEntScaleEventHandler ar;
-        private _DVecadEvents_CEntMirrorEventHandler at;
-        private _DVecadEvents_CEntDisplayEventHandler au;
-        private _DVecadEvents_EntLoadEventHandler av;
-        private _DVecadEvents_EntCopyEventHandler aw;
-        private _DVecadEvents_CCmdExecuteEventHandler ax;
-        private _DVecadEvents_CCmdMouseMoveEventHandler ay;
-        private _DVecadEvents_MouseSnapEventHandler az;
-        private _DVecadEvents_PolyFillEventHandler ba;
-        private _DVecadEvents_EntRotateEventHandler bb;
-        private _DVecadEvents_EntScaleEventHandler bc;
-        private _DVecadEvents_MouseWheelEventHandler bd;
-        private _DVecadEvents_BlockCreateEventHandler be;
+        private _DVecadEvents_ViewEventHandler viewHandlers;
+        private _DVecadEvents_EngraveEventHandler engraveHandlers;
+        private _DVecadEvents_EntEraseEventHandler entEraseHandlers;
+        private _DVecadEvents_EntMoveEventHandler entMoveHandlers;
+        private _DVecadEvents_CEntGetNameEventHandler cEntGetNameHandlers;
+        private _DVecadEvents_CEntGetPropsEventHandler cEntGetPropsHandlers;
+        private _DVecadEvents_CEntPutPropEventHandler cEntPutPropHandlers;
+        private _DVecadEvents_CEntGetExtsEventHandler cEntGetExtsHandlers;
+        private _DVecadEvents_CEntNumGripsEventHandler cEntNumGripsHandlers;
+        private _DVecadEvents_CEntGetGripEventHandler cEntGetGripHandlers;
+        private _DVecadEvents_CEntMoveGripEventHandler cEntMoveGripHandlers;
+        private _DVecadEvents_CEntMoveEventHandler cEntMoveHandlers;
+        private _DVecadEvents_CEntRotateEventHandler cEntRotateHandlers;
+        private _DVecadEvents_CEntScaleEventHandler cEntScaleHandlers;
+        private _DVecadEvents_CEntMirrorEventHandler cEntMirrorHandlers;
+        private _DVecadEvents_CEntDisplayEventHandler cEntDisplayHandlers;
+        private _DVecadEvents_EntLoadEventHandler entLoadHandlers;
+        private _DVecadEvents_EntCopyEventHandler entCopyHandlers;
+        private _DVecadEvents_CCmdExecuteEventHandler cCmdExecuteHandlers;
+        private _DVecadEvents_CCmdMouseMoveEventHandler cCmdMouseMoveHandlers;
+        private _DVecadEvents_MouseSnapEventHandler mouseSnapHandlers;
+        private _DVecadEvents_PolyFillEventHandler polyFillHandlers;
+        private _DVecadEvents_EntRotateEventHandler entRotateHandlers;
+        private _DVecadEvents_EntScaleEventHandler entScaleHandlers;
+        private _DVecadEvents_MouseWheelEventHandler mouseWheelHandlers;
+        private _DVecadEvents_BlockCreateEventHandler blockCreateHandlers;
 
         public AxVecad() :
                 base("fbeb757f-da29-412d-a107-a29ba6d8d554")
@@ -94,17 +94,17 @@ namespace AxVECAD_OCXLib
 
         internal void RaiseOnView(object sender, _DVecadEvents_ViewEvent e)
         {
-            if ((this.ae != null))
+            if ((this.viewHandlers != null))
             {
-                this.ae(sender, e);
+                this.viewHandlers(sender, e);
             }
         }
 
         internal void RaiseOnMouseWheel(object sender, _DVecadEvents_MouseWheelEvent e)
         {
-            if ((this.bd != null))
+            if ((this.mouseWheelHandlers != null))
             {
-                this.bd(sender, e);
+                this.mouseWheelHandlers(sender, e);
             }
         }
 
