@@ -83,6 +83,8 @@ Namespace Reports
                     Dim apoyo As CApoyo = general.GetListadoApoyos(i)
                     Assert.Equal(apoyo.GetDenominacion, Lineas(filas(i)(0)).First())
                     Assert.Equal(Math.Round(apoyo.GetAlturaUtil, 2), CDbl(Lineas(filas(i)(0)).Last()))
+                    ' One safety coefficient for each hypothesis.
+                    Assert.Equal(Lineas(filas(i)(3)).Length, Lineas(filas(i)(4)).Count(Function(l) l <> ""))
                 Next
                 ' The suspension pole between two spans of one section takes no longitudinal load
                 ' in the first three hypotheses; the end poles take the cable's tension.
