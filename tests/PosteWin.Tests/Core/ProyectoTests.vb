@@ -73,4 +73,23 @@ Public Class ProyectoTests
         Assert.NotEqual(primero, File.ReadAllBytes(Path.Combine(dir, "Linea2.plp")))
     End Sub
 
+    <Fact>
+    Public Sub GuardarDosVecesUnProyectoSIGConservaSusFicherosSIG()
+        ' Un proyecto SIG sin grids, con una capa shapefile en la carpeta SIG de su proyecto anterior.
+        Dim general As CGeneral = CrearLineaTresApoyos()
+        general.SetModoEntradaDatos(EModoEntradaDatos.MODO_SIG)
+        general.SetDirectorioProyecto(Path.Combine(DirectorioCore, "LineaSIGAnterior"))
+        Dim capa As String = general.GetDirectorioSIG() & "caminos.shp"
+        Directory.CreateDirectory(general.GetDirectorioSIG())
+        File.WriteAllText(capa, "")
+        general.CrearSIG()
+        general.GetSIG.GetListadoCapas.Add(New CCapaSIG(capa, CCapaSIG.ETipoCapa.ShapeFile))
+        Dim dir As String = Path.Combine(DirectorioCore, "LineaSIG")
+
+        InvocarModulo("MRestaurarGuardarConfiguraciones", "GuardarProyecto", dir, False)
+        InvocarModulo("MRestaurarGuardarConfiguraciones", "GuardarProyecto", dir, False)
+
+        Assert.Equal({"caminos.shp"}, Directory.GetFiles(Path.Combine(dir, "SIG")).Select(Function(f) Path.GetFileName(f)))
+    End Sub
+
 End Class
