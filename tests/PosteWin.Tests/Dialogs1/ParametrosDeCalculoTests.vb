@@ -125,6 +125,30 @@ Public Class ParametrosDeCalculoTests
         Assert.Equal({"Valor inválido: El campo modificado no admite dicho valor, introduce un valor numérico."}, u.Mensajes)
     End Sub
 
+    ''' <summary>Empties a box of the condition dialog behind boton and accepts it: the message, and the dialog stays open until cancelled.</summary>
+    Private Sub UnaCajaVaciaSeRechaza(Of T As Form)(boton As String, caja As String)
+        Dim u = New Usuario().Luego(Of FParametrosDeCalculo)(Sub(f) f.Pulsar(boton)) _
+                             .Luego(Of T)(Sub(f)
+                                              f.Buscar(Of TextBox)(caja).Text = ""
+                                              f.Pulsar("BAceptar")
+                                          End Sub) _
+                             .Luego(Of T)(Sub(f) f.Pulsar("BCancelar")) _
+                             .Luego(Of FParametrosDeCalculo)(Sub(f) f.Pulsar("BCancelar"))
+        u.Ejecutar(Function() New FParametrosDeCalculo().ShowDialog(200))
+
+        Assert.Equal({"Valor inválido: El campo modificado no admite dicho valor, introduce un valor numérico."}, u.Mensajes)
+    End Sub
+
+    <Fact>
+    Public Sub UnaCajaVaciaNoSeAceptaEnLasCondiciones()
+        UnaCajaVaciaSeRechaza(Of FCondicionesFlechaMinima)("BCondicionesFlechaMinima", "TBTemperaturaZonaB")
+        UnaCajaVaciaSeRechaza(Of FCondicionesViento)("BCondicionesViento", "TBSobreCargaAisladores")
+        UnaCajaVaciaSeRechaza(Of FCondicionesHielo)("BCondicionesHielo", "TBPesoVolumetricoHielo")
+        UnaCajaVaciaSeRechaza(Of FCondicionesContraPeso)("BContraPeso", "TBPeso")
+        UnaCajaVaciaSeRechaza(Of FCondicionesAngDesvioPlanta)("BCondicionesAngDesvPlanta", "TBTemperatura")
+        UnaCajaVaciaSeRechaza(Of FCondicionesAngDesvioCadena)("BCondicionesAngDesvCadena", "TBAnguloMaxDesvioCadena")
+    End Sub
+
     <Fact>
     Public Sub FlechaMinima()
         AceptarCondicion(Of FCondicionesFlechaMinima)("BCondicionesFlechaMinima", Sub(f) f.Buscar(Of TextBox)("TBTemperaturaZonaB").Text = "-10")
