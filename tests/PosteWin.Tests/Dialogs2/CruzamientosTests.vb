@@ -92,6 +92,23 @@ Namespace Dialogs2
         End Sub
 
         <Fact>
+        Public Sub UnGenericoSinAnchuraAdmiteLaDistanciaYLuegoLaAnchura()
+            CrearLineaTresApoyos().SetConfiguracionGeneral(New CConfiguracionGeneral())
+            Dim editor As Form = Ventana("FEditarCruzamiento")
+            Dim segundoPunto As String = Nothing
+            AlMostrar(editor, Sub()
+                                  CType(Ctl(editor, "CBTiposCruzamiento"), ComboBox).SelectedIndex = TiposCruzamiento.GENERICO
+                                  Ctl(editor, "TBAnchuraEnTrazadoCruzGen").Text = ""
+                                  Ctl(editor, "TBDistOrigen").Text = "120"
+                                  Ctl(editor, "TBAnchuraEnTrazadoCruzGen").Text = "6"
+                                  ' El segundo punto es la distancia más la anchura.
+                                  segundoPunto = Ctl(editor, "TBSegundoPuntoCruzGen").Text
+                              End Sub)
+            Ejecutar(editor, "Show", 1, 250.0, New List(Of String))
+            Assert.Equal("126", segundoPunto)
+        End Sub
+
+        <Fact>
         Public Sub ElPuntoDeColisionEsElElegido()
             Dim f As Form = Ventana("FSeleccionarPuntoColision")
             AlMostrar(f, Sub()
