@@ -12,6 +12,7 @@ Friend Class Usuario
     Private ReadOnly pasos As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly reloj As New System.Windows.Forms.Timer With {.Interval = 40}
     Private esperas As Integer
+    Private arriba As Form
     Public ReadOnly Mensajes As New List(Of String)
     Public Property RespuestaMensajes As DialogResult = DialogResult.OK
     Private fallo As Exception
@@ -68,9 +69,13 @@ Friend Class Usuario
             Fallar(Me, New ThreadExceptionEventArgs(New TimeoutException("Sin pasos posibles en: " & String.Join(", ", abiertas.Select(Function(f) f.Name)))))
         ElseIf pasos.Count > 0 Then
             Dim siguiente = pasos.Peek()
-            ' Only the dialog on top takes input, as with a real user.
+            ' Only the dialog on top takes input, as with a real user; a dialog that has just come
+            ' back on top gets its input a tick later, once the one closed over it has ended its
+            ' ShowDialog.
             Dim destino = abiertas.LastOrDefault()
-            If destino IsNot Nothing AndAlso destino.GetType() Is siguiente.Key Then
+            Dim yaArriba = destino Is arriba
+            arriba = destino
+            If yaArriba AndAlso destino IsNot Nothing AndAlso destino.GetType() Is siguiente.Key Then
                 pasos.Dequeue()
                 esperas = 0
                 destino.BeginInvoke(New Action(Sub()
