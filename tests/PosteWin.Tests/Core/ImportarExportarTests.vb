@@ -97,4 +97,15 @@ Public Class ImportarExportarTests
         Assert.Contains("Linea7", ventana.Text)
     End Sub
 
+    <Fact>
+    Public Sub PlanoAIPPConUnArcoSeImportaUnaVezConElTipoDeLineaDeSuCapa()
+        Dim planos As FPlanos = Drawing.AbrirPlanos()
+        ' Tras el arco, una polilínea de un solo punto, que no se importa.
+        Assert.True(Drawing.ImportarAIPP(planos, {}, "[ARC]", "Textos|Continuous|3", "50|10|5", "55|10|45|10", "[LWPOLYLINE]", "1|Textos|Continuous|False|3", "60|10"))
+        Dim arco As CArco = CType(MConfiguracionEjecutable.General.GetListadoCapasPlanta("Textos"), IList(Of CEntidadBase)).Cast(Of CArco)().Single()
+        Assert.Equal(45.0, arco.GetPuntoFinal.GetX, 6)
+        Dim gui As AxVECAD_OCXLib.AxVecad = Drawing.Llamar(planos, "GetPlantaGUI")
+        Assert.Equal(CStr(gui.GetLinetypeByName("Continuous")), Drawing.Llamar(arco, "GetTipoLinea"))
+    End Sub
+
 End Class
