@@ -239,6 +239,26 @@ Public Class SIGTests
         Assert.Equal(2, sig.GetListaPuntosPlanta().Count)
     End Sub
 
+    <Fact>
+    Public Sub BorradosTodosLosPuntosDelTrazadoSeAgregaUnoNuevo()
+        Dim sig As FSIG = NuevoSIG()
+        Trazar(sig, 1105, 2255, 1305, 2255)
+        Dim f As Form = Formulario("FCoordenadasTrazadoSIG")
+        AlMostrar(f, Sub()
+                         f.Pulsar("BEliminarPunto")
+                         f.Pulsar("BEliminarPunto")
+                         f.Pulsar("BAgregarNuevoPunto")
+                         Dim dgv As DataGridView = CType(Campo(f, "_DGVCoordendasUTM"), DataGridView)
+                         dgv.Escribir(0, 0, "1200")
+                         dgv.Escribir(0, 1, "2300")
+                         f.BeginInvoke(New Action(Sub() f.Pulsar("BAceptar")))
+                     End Sub)
+        Llamar(sig, "BCoordenadasTrazado_Click", sig, EventArgs.Empty)
+        Dim planta As List(Of CPunto) = sig.GetListaPuntosPlanta()
+        Assert.Single(planta)
+        Assert.Equal(2300, planta(0).GetY, 6)
+    End Sub
+
 End Class
 
 End Namespace
