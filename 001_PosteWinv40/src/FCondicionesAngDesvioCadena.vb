@@ -96,12 +96,7 @@ Public Class FCondicionesAngDesvioCadena
     ''' Saves before setting DialogResult, because setting it closes the modal dialog.
     ''' </summary>
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
-        For Each tb As TextBox In New TextBox() {TBTemperaturaZonaA, TBVientoCondTenseZonaA, TBHieloZonaA, TBVientoCondVientoZonaA, TBTemperaturaZonaB, TBVientoCondTenseZonaB, TBHieloZonaB, TBVientoCondVientoZonaB, TBTemperaturaZonaC, TBVientoCondTenseZonaC, TBHieloZonaC, TBVientoCondVientoZonaC, TBTemperaturaZonaU, TBVientoCondTenseZonaU, TBHieloZonaU, TBVientoCondVientoZonaU, TBAnguloMaxDesvioCadena}
-            If Not IsNumeric(tb.Text) Then
-                MsgBox("El campo modificado no admite dicho valor, introduce un valor numérico.", MsgBoxStyle.Critical, "Valor inválido")
-                Exit Sub
-            End If
-        Next
+        If Not MFuncionesGenericas.CajasConNumero(TBTemperaturaZonaA, TBVientoCondTenseZonaA, TBHieloZonaA, TBVientoCondVientoZonaA, TBTemperaturaZonaB, TBVientoCondTenseZonaB, TBHieloZonaB, TBVientoCondVientoZonaB, TBTemperaturaZonaC, TBVientoCondTenseZonaC, TBHieloZonaC, TBVientoCondVientoZonaC, TBTemperaturaZonaU, TBVientoCondTenseZonaU, TBHieloZonaU, TBVientoCondVientoZonaU, TBAnguloMaxDesvioCadena) Then Exit Sub
         Guardar()
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub

@@ -39,12 +39,7 @@ Public Class FCondicionesAngDesvioPlanta
     End Sub
 
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
-        For Each tb As TextBox In New TextBox() {TBTemperatura, TBViento, TBHielo}
-            If Not IsNumeric(tb.Text) Then
-                MsgBox("El campo modificado no admite dicho valor, introduce un valor numérico.", MsgBoxStyle.Critical, "Valor inválido")
-                Exit Sub
-            End If
-        Next
+        If Not MFuncionesGenericas.CajasConNumero(TBTemperatura, TBViento, TBHielo) Then Exit Sub
         Guardar()
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub

@@ -54,12 +54,7 @@ Public Class FCondicionesContraPeso
 #Region "Eventos"
 
     Private Sub BAceptar_Click(sender As System.Object, e As System.EventArgs) Handles BAceptar.Click
-        For Each tb As TextBox In New TextBox() {TBPeso, TBSuperficie}
-            If Not IsNumeric(tb.Text) Then
-                MsgBox("El campo modificado no admite dicho valor, introduce un valor numérico.", MsgBoxStyle.Critical, "Valor inválido")
-                Exit Sub
-            End If
-        Next
+        If Not MFuncionesGenericas.CajasConNumero(TBPeso, TBSuperficie) Then Exit Sub
         Guardar()
         DialogResult = Windows.Forms.DialogResult.OK
     End Sub

@@ -71,12 +71,7 @@ Public Class FCondicionesFlechaMinima
     End Sub
 
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
-        For Each tb As TextBox In New TextBox() {TBTemperaturaZonaA, TBVientoZonaA, TBHieloZonaA, TBTemperaturaZonaB, TBVientoZonaB, TBHieloZonaB, TBTemperaturaZonaC, TBVientoZonaC, TBHieloZonaC, TBTemperaturaZonaU, TBVientoZonaU, TBHieloZonaU}
-            If Not IsNumeric(tb.Text) Then
-                MsgBox("El campo modificado no admite dicho valor, introduce un valor numérico.", MsgBoxStyle.Critical, "Valor inválido")
-                Exit Sub
-            End If
-        Next
+        If Not MFuncionesGenericas.CajasConNumero(TBTemperaturaZonaA, TBVientoZonaA, TBHieloZonaA, TBTemperaturaZonaB, TBVientoZonaB, TBHieloZonaB, TBTemperaturaZonaC, TBVientoZonaC, TBHieloZonaC, TBTemperaturaZonaU, TBVientoZonaU, TBHieloZonaU) Then Exit Sub
         Guardar()
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub

@@ -112,12 +112,7 @@ Public Class FCondicionesHielo
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub BAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAceptar.Click
-        For Each tb As TextBox In New TextBox() {TBSobreCargaZonaA, TBSobreCargaZonaB, TBSobreCargaZonaC, TBSobreCargaZonaU, TBPesoVolumetricoHielo}
-            If Not IsNumeric(tb.Text) Then
-                MsgBox("El campo modificado no admite dicho valor, introduce un valor numérico.", MsgBoxStyle.Critical, "Valor inválido")
-                Exit Sub
-            End If
-        Next
+        If Not MFuncionesGenericas.CajasConNumero(TBSobreCargaZonaA, TBSobreCargaZonaB, TBSobreCargaZonaC, TBSobreCargaZonaU, TBPesoVolumetricoHielo) Then Exit Sub
 
         Me.Guardar()
         ' Guardar runs before the dialog closes. The Cancel path never calls it.

@@ -677,6 +677,20 @@ Partial Public Module MFuncionesGenericas
     End Function
 
     ''' <summary>
+    ''' True when every box holds a number; at the first one that does not, the program's message for a value that is
+    ''' not a number is shown and the result is False.
+    ''' </summary>
+    Friend Function CajasConNumero(ParamArray cajas() As TextBox) As Boolean
+        For Each tb As TextBox In cajas
+            If Not IsNumeric(tb.Text) Then
+                MsgBox("El campo modificado no admite dicho valor, introduce un valor numérico.", MsgBoxStyle.Critical, "Valor inválido")
+                Return False
+            End If
+        Next
+        Return True
+    End Function
+
+    ''' <summary>
     ''' Mono's grid raises no RowValidating: this runs a grid's row check (the one leaving a row runs) on each row of
     ''' one grid, skipping rows whose cells given in vacias are all empty, and is False at the first row refused.
     ''' </summary>
