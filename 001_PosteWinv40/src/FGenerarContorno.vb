@@ -221,12 +221,13 @@ Public Class FGenerarContorno
                 End If
             Next shpTmp
 
+            res = outSF.StopEditingShapes(True, True)
             outSF.Close()
         Else
             Return False
         End If
 
-        Return True
+        Return res
 
     End Function
 

@@ -160,6 +160,24 @@ Public Class SIGTests
     End Sub
 
     <Fact>
+    Public Sub ContornoDeDosGridsGuardaLasCurvasDeAmbos()
+        Dim sig As FSIG = NuevoSIG()
+        CargarCapa(sig, CrearGrid("mdt8a"))
+        CargarCapa(sig, CrearGrid("mdt8b"))
+        Dim f As Form = Formulario("FGenerarContorno")
+        Dim mensajes As List(Of String) = Nothing
+        AlMostrar(f, Sub()
+                         CType(Campo(f, "_txtInterval"), TextBox).Text = "10"
+                         mensajes = MensajesAl(Sub() Llamar(f, "BGenerar_Click", f, EventArgs.Empty))
+                     End Sub)
+        Llamar(sig, "BContorno_Click", sig, EventArgs.Empty)
+        Assert.Single(mensajes)
+        Dim contorno As CShapeFile_SIG = CType(Campo(sig, "shapeFiles"), List(Of CShapeFile_SIG)).Last()
+        Assert.Equal(FUNCION_SHAPEFILE.CONTORNO, contorno.funcionShapeFile)
+        Assert.True(contorno.shapeFile.NumShapes > 0)
+    End Sub
+
+    <Fact>
     Public Sub CapaOnlineDesdeElServidorDeLaLista()
         Dim datos As String = Path.Combine(Directorio, "wms")
         Directory.CreateDirectory(datos)
