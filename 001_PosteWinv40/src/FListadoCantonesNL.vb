@@ -144,6 +144,8 @@ Public Class FListadoCantonesNL
 
             Next
 
+            ' Keeps what was read as the rows' original values, which FormClosing puts back on cancel.
+            auxDT.AcceptChanges()
             Me.DSCantones.Tables.Add(auxDT)
 
         Next
@@ -494,6 +496,14 @@ Public Class FListadoCantonesNL
         ' Under Mono the grid would go on reading the emptied source; it is bound again on the next page load.
         Me.DGVCantones.DataSource = Nothing
         Me.BSCantones.DataMember = Nothing
+        ' ValidarCanton copies availability into the cantons as rows are left; without Aceptar it goes back.
+        If Me.DialogResult <> Windows.Forms.DialogResult.OK Then
+            For i As Integer = 0 To Me.DSCantones.Tables.Count - 1
+                For j As Integer = 0 To Me.listadoCantonesNL.Count - 1
+                    Me.listadoCantonesNL(j).GetConductoresDisponibles()(i) = CBool(Me.DSCantones.Tables(i).Rows(j)(3, DataRowVersion.Original))
+                Next
+            Next
+        End If
         VaciarDataSet()
 
     End Sub

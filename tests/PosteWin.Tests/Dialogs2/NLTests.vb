@@ -70,6 +70,21 @@ Namespace Dialogs2
         End Sub
 
         <Fact>
+        Public Sub UnaDisponibilidadRechazadaAlAceptarNoQuedaTrasCancelarElListadoDeCantonesNL()
+            Dim general As CGeneralNL = CrearLineaTresApoyosNL()
+            general.SetConfiguracionGeneral(New PosteWin_v4._0.MClases_Genericas.CConfiguracionGeneral())
+            Ejecutar(VentanaPrincipal(), "CalcularLineaNL", False)
+            Dim f As Form = Ventana("FListadoCantonesNL")
+            ' Sin el único conductor el cantón no tiene sus cables: Aceptar lo rechaza y el cuadro se cancela.
+            AlMostrar(f, Sub()
+                             CType(Ctl(f, "DGVCantones"), DataGridView).Rows(0).Cells(3).Value = False
+                             Pulsar(f, "BAceptar")
+                         End Sub)
+            Ejecutar(VentanaPrincipal(), "BListadoCantonesNL_Click", Nothing, EventArgs.Empty)
+            Assert.True(general.GetListadoCantonesNL(0).GetConductoresDisponibles()(0))
+        End Sub
+
+        <Fact>
         Public Sub LaGraficaDelCableSumaLasTensionesExteriorEInterior()
             Dim f As Form = Ventana("FGraficaCable_NL")
             Dim series As New List(Of Object)
