@@ -4,7 +4,7 @@ Partial Public Class FEditarConductores
 
    ''' <summary>
    ''' While this is True, row validation and the data-error messages are skipped. It is set when
-   ''' the navigator's delete button is clicked.
+   ''' the navigator's delete button is clicked and cleared when the row has been removed.
    ''' </summary>
    Private eliminandoConductor As Boolean = False
    ''' <summary>
@@ -490,6 +490,13 @@ Partial Public Class FEditarConductores
       ' Mono's grid moves to the next row before the removal and keeps that place after it, editing another row than
       ' it shows (or the removed one, with a data error): the grid is left with no current cell.
       If Type.GetType("Mono.Runtime") IsNot Nothing Then DGVTablaConductores.CurrentCell = Nothing
+   End Sub
+
+   ''' <summary>
+   ''' The row has gone, so row validation and the data-error messages apply again.
+   ''' </summary>
+   Private Sub ConductorEliminado(sender As Object, e As DataGridViewRowsRemovedEventArgs) Handles DGVTablaConductores.RowsRemoved
+      eliminandoConductor = False
    End Sub
 
    ''' <name>BAceptar_Click</name>

@@ -32,6 +32,24 @@ Partial Public Class CatalogoTests
     End Sub
 
     <Fact>
+    Public Sub CatalogoDeConductoresSigueComprobandoLasFilasTrasEliminarUna()
+        Dim ventana As New FEditarConductores()
+        ventana.Show()
+        Dim rejilla As DataGridView = Campo(ventana, "DGVTablaConductores")
+        Dim mensajes As List(Of String) = MensajesAl(
+            Sub()
+                rejilla.CurrentCell = rejilla.Rows.Cast(Of DataGridViewRow)().First(Function(f) CStr(f.Cells(1).Value) = "LA-110").Cells(1)
+                CType(Campo(ventana, "bEliminarConductor"), ToolStripButton).PerformClick()
+                rejilla.Escribir(0, 1, CStr(rejilla.Rows(1).Cells(1).Value))
+                CType(Campo(ventana, "BAceptar"), Button).PerformClick()
+            End Sub)
+
+        Assert.Equal({"Error en duplicado"}, mensajes)
+        MensajesAl(AddressOf ventana.Close)
+        Assert.Equal({"LA-110", "LA-180", "LA-56"}, New DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter().GetData().Select(Function(f) f.Nombre).OrderBy(Function(n) n).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub PropiedadesDeUnConductorDelCatalogoSeVenDesdeLosCablesDeLaLinea()
         Dim cuadro As New FSeleccionarConductores()
         Dim catalogo As DBMS_Evravel_DataSet = Campo(cuadro, "DBMS_Evravel_DataSet")
