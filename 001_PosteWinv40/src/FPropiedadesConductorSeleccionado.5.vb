@@ -39,12 +39,14 @@ Partial Public Class FPropiedadesConductorSeleccionado
                 TBTextControl.Text = CStr(IIf(tenseEnPorcentaje, Math.Round(DaNaPorcentaje(conductorEnLinea.GetCargaRotura(), valorCampoConductorNoNuevo), 2), Math.Round(valorCampoConductorNoNuevo, 1)))
             Else
                 ' Option Compare Text makes this comparison case-insensitive. Any zone other than
-                ' the first two entries of ZONAS_COTA gets zone C values.
+                ' the first two entries of ZONAS_COTA and zone U (the fourth) gets zone C values.
                 Select Case zona
                     Case MConfiguracion.ZONAS_COTA(0)
                         TBTextControl.Text = CStr(Me.AsignaValoresSegunUsuario(tenseEnPorcentaje, conductorEnLinea.GetValoresCondiciones.GetCondicionesZonaA(posCondicion), conductorEnLinea.GetCargaRotura()))
                     Case MConfiguracion.ZONAS_COTA(1) 'Claramente optimizable, pero se mantiene asín por claridad.
                         TBTextControl.Text = CStr(Me.AsignaValoresSegunUsuario(tenseEnPorcentaje, conductorEnLinea.GetValoresCondiciones.GetCondicionesZonaB(posCondicion), conductorEnLinea.GetCargaRotura()))
+                    Case MConfiguracion.ZONAS_COTA(3)
+                        TBTextControl.Text = CStr(Me.AsignaValoresSegunUsuario(tenseEnPorcentaje, conductorEnLinea.GetValoresCondiciones.GetCondicionesZonaU(posCondicion), conductorEnLinea.GetCargaRotura()))
                     Case Else 'En caso de zona C (última posible).
                         TBTextControl.Text = CStr(Me.AsignaValoresSegunUsuario(tenseEnPorcentaje, conductorEnLinea.GetValoresCondiciones.GetCondicionesZonaC(posCondicion), conductorEnLinea.GetCargaRotura()))
                 End Select

@@ -65,4 +65,24 @@ Partial Public Class CatalogoTests
         Assert.Equal({"LA-180", CStr(6390)}, vistos)
     End Sub
 
+    <Fact>
+    Public Sub UnCableNuevoMuestraEnLaZonaUsuarioSusValoresYNoLosDeLaZonaC()
+        With MConfiguracionEjecutable.General.GetParametrosDeCalculo.GetCondicionesLimitanteTense
+            .GetListaCondTenseZonaC()(0) = New MClases_Genericas.CCondicionLimTense()
+            .GetListaCondTenseZonaU()(0) = New MClases_Genericas.CCondicionLimTense()
+        End With
+        Dim cuadro As New FSeleccionarConductores()
+        Dim catalogo As DBMS_Evravel_DataSet = Campo(cuadro, "DBMS_Evravel_DataSet")
+        CType(Campo(cuadro, "ConductoresTableAdapter"), DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter).ObtenerTodasLasTuplasConductores(catalogo.Conductores)
+        CType(Campo(cuadro, "CBTipoConductores"), ComboBox).SelectedItem = "Aluminio"
+        Llamar(cuadro, "ActualizarConductoresDisponibles")
+        Dim disponibles As DataGridView = Campo(cuadro, "DGVConductoresDisponibles")
+        disponibles.CurrentCell = disponibles.Rows.Cast(Of DataGridViewRow)().First(Function(f) CStr(f.Cells(0).Value) = "LA-110").Cells(0)
+        Dim vistos As New List(Of String)
+        PulsarAlAbrir("BCancelar", Sub(propiedades) vistos.AddRange({"TBZonaCCond1", "TBZonaUcond1"}.Select(Function(n) propiedades.Controls.Find(n, True)(0).Text)))
+        Llamar(cuadro, "BAnadirCond_Click", cuadro, EventArgs.Empty)
+
+        Assert.Equal({CStr(catalogo.Conductores.Single(Function(f) f.Nombre = "LA-110").Zona_C_Cond_1), "0"}, vistos)
+    End Sub
+
 End Class
