@@ -493,11 +493,12 @@ Partial Public Class FSIG
 
             If longitudTrazado <> longitudModuloVector Then
                 If grid IsNot Nothing Then
-                    puntoPlantaAnterior.SetZ(grid.Value(columna, fila))
+                    grid.ProjToCell(puntoPlantaMinimoModulo.GetX, puntoPlantaMinimoModulo.GetY, columna, fila)
+                    puntoPlantaMinimoModulo.SetZ(grid.Value(columna, fila))
                 Else
-                    puntoPlantaAnterior.SetZ(-999)
+                    puntoPlantaMinimoModulo.SetZ(-999)
                 End If
-                listaPuntosPerfil.Add(New MClases_Genericas.CPuntoTopografico(listaPuntosPerfil.Count + 1, New MClases_Genericas.CPunto(CoordCabeceraX + longitudTrazado, puntoPlantaAnterior.GetY, puntoPlantaAnterior.GetZ)))
+                listaPuntosPerfil.Add(New MClases_Genericas.CPuntoTopografico(listaPuntosPerfil.Count + 1, New MClases_Genericas.CPunto(CoordCabeceraX + longitudTrazado, puntoPlantaMinimoModulo.GetY, puntoPlantaMinimoModulo.GetZ)))
             End If
         Next
     End Sub

@@ -57,7 +57,7 @@ Public Class SIGTests
         Llamar(sig, "ObtenerCoordenadasPerfil")
         Dim perfil As List(Of CPuntoTopografico) = sig.GetListaPuntosPerfil()
         Assert.True(perfil.Count > 10)
-        For Each punto As CPuntoTopografico In perfil.Take(perfil.Count - 1)
+        For Each punto As CPuntoTopografico In perfil
             Assert.Equal(100 + Math.Floor((punto.GetCoordenadas.GetX - 1000) / 10), punto.GetCoordenadas.GetZ, 6)
         Next
         Assert.Equal(planta(1).GetX, perfil.Last.GetCoordenadas.GetX, 6)
