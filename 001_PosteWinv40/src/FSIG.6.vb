@@ -112,7 +112,7 @@ Partial Public Class FSIG
                                                                                                   "&query_layers=" & capa.Name & "&feature_count=50&BBOX=" & extensionCapaON.MinX.ToString(Globalization.CultureInfo.InvariantCulture) & "," & extensionCapaON.MinY.ToString(Globalization.CultureInfo.InvariantCulture) & _
                                                                                                   "," & extensionCapaON.MaxX.ToString(Globalization.CultureInfo.InvariantCulture) & "," & extensionCapaON.MaxY.ToString(Globalization.CultureInfo.InvariantCulture) & "&WIDTH=" & "512" & "&HEIGHT=" & "512" & "&" & _
                                                                                                   "X=" & PosicioncabeceraX.ToString & "&Y=" & PosicioncabeceraY.ToString & "&INFO_FORMAT=application/vnd.ogc.gml&exceptions=application/vnd.ogc.gml")
-                    puntoPlantaMinimoModulo.SetZ(MClases_Genericas.CSIGOnlineComunicaciones.GetParametroInfoWMS(parametroXML, "Altitud_m"))
+                    puntoPlantaAcomprobar.SetZ(MClases_Genericas.CSIGOnlineComunicaciones.GetParametroInfoWMS(parametroXML, "Altitud_m"))
 
                     puntoPlantaAcomprobar.SetX(CoordCabeceraX + multiploModulo)
 

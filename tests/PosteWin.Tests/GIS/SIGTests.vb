@@ -208,6 +208,12 @@ Public Class SIGTests
         Assert.Equal(1000 + 500 / 1024, imagen.XllCenter, 6)
         Dim mapa As New System.Drawing.Bitmap(imagen.Picture)
         Assert.True(mapa.GetPixel(500, 256).R > mapa.GetPixel(10, 256).R)
+
+        Trazar(sig, 1103, 2255, 1303, 2255)
+        Llamar(sig, "ObtenerTrazadoPerfilViaOnline")
+        Dim perfil As List(Of CPuntoTopografico) = sig.GetListaPuntosPerfil()
+        Assert.True(perfil.Count > 5)
+        Assert.All(perfil, Sub(p) Assert.InRange(p.GetCoordenadas.GetZ, 100, 149))
     End Sub
 
     <Fact>
