@@ -107,7 +107,7 @@ Partial Public Class FSIG
                     MFuncionesGenericas.ObtenerPuntoRectaSegunDistanciaModulo(desplazamientoX, desplazamientoY, anguloEntreRectas, multiploModulo, puntoPlantaAnterior, puntoPlantaAcomprobar, True)
 
                     'Calculo de las coordenadas de la imagen en pixels.
-                    imagen.GetImagen.ProjectionToImage(puntoPlantaNuevo.GetX, puntoPlantaNuevo.GetY, PosicioncabeceraX, PosicioncabeceraY)
+                    imagen.GetImagen.ProjectionToImage(puntoPlantaAcomprobar.GetX, puntoPlantaAcomprobar.GetY, PosicioncabeceraX, PosicioncabeceraY)
                     parametroXML = MClases_Genericas.CSIGOnlineComunicaciones.ObtenerXMLDesdeWeb(MFuncionesGenericas.QuitarParametrosURL(capa.ResourceLink) & "?SERVICE=WMS&REQUEST=GetFeatureInfo&FORMAT=image/png&SRS=" & capa.GetSRS & "&VERSION=1.1.1&layers=" & capa.Name & _
                                                                                                   "&query_layers=" & capa.Name & "&feature_count=50&BBOX=" & extensionCapaON.MinX.ToString(Globalization.CultureInfo.InvariantCulture) & "," & extensionCapaON.MinY.ToString(Globalization.CultureInfo.InvariantCulture) & _
                                                                                                   "," & extensionCapaON.MaxX.ToString(Globalization.CultureInfo.InvariantCulture) & "," & extensionCapaON.MaxY.ToString(Globalization.CultureInfo.InvariantCulture) & "&WIDTH=" & "512" & "&HEIGHT=" & "512" & "&" & _

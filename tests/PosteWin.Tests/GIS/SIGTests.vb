@@ -213,7 +213,9 @@ Public Class SIGTests
         Llamar(sig, "ObtenerTrazadoPerfilViaOnline")
         Dim perfil As List(Of CPuntoTopografico) = sig.GetListaPuntosPerfil()
         Assert.True(perfil.Count > 5)
-        Assert.All(perfil, Sub(p) Assert.InRange(p.GetCoordenadas.GetZ, 100, 149))
+        For Each punto As CPuntoTopografico In perfil
+            Assert.Equal(100 + Math.Floor((punto.GetCoordenadas.GetX - 1000) / 10), punto.GetCoordenadas.GetZ, 6)
+        Next
     End Sub
 
     <Fact>
