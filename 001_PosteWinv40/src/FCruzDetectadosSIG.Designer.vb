@@ -407,7 +407,7 @@ Partial Class FCruzDetectadosSIG
     '
     'ControlErrores
     '
-    Me.ControlErrores.BlinkRate = 0
+    Me.ControlErrores.BlinkRate = 250
     Me.ControlErrores.BlinkStyle = System.Windows.Forms.ErrorBlinkStyle.NeverBlink
     Me.ControlErrores.ContainerControl = Me
     '

@@ -85,6 +85,27 @@ Public Class SIGReglasTests
         Assert.Equal(30, cruce.GetAnchuraCruzEnTrazado(), 6)
     End Sub
 
+    ''' <summary>Una carretera cruzada en x = 1200, ensanchado a 200 m: su borde cercano pasa del origen del trazado (x = 1105).</summary>
+    <Theory>
+    <InlineData(2)>
+    Public Sub CruzamientoEnsanchadoMasAllaDelOrigenNoSePuedeAceptar(tipo As Integer)
+        Dim sig As FSIG = CruzarCapa(20 + tipo, tipo, CrearShapefile("via" & (20 + tipo), SHP_POLYLINE, 1200, 2400, 1200, 2100))
+        Formulario("FCruzDetectadosSIG").Dispose()
+        Dim detectados As FCruzDetectadosSIG = Formulario("FCruzDetectadosSIG")
+        Dim aceptarHabilitado As Boolean = True
+        AlMostrar(detectados, Sub()
+                                  Dim tabla As DataGridView = Campo(detectados, "_DGVCruzamientos")
+                                  tabla.CurrentCell = tabla.Rows(0).Cells(3)
+                                  tabla.BeginEdit(True)
+                                  tabla.EditingControl.Text = "200"
+                                  Llamar(detectados, "CellDGV_KeyUp", tabla, EventArgs.Empty)
+                                  aceptarHabilitado = CType(Campo(detectados, "_BAceptar"), Button).Enabled
+                                  detectados.Close()
+                              End Sub)
+        detectados.ShowDialog(Campo(sig, "listaCruzamientos"), Campo(sig, "listaDatosCruzamientosSIG"), sig.GetListaPuntosPlanta())
+        Assert.False(aceptarHabilitado)
+    End Sub
+
     <Fact>
     Public Sub DosCruzamientosConElMismoNombreNoSeAceptan()
         Dim sig As FSIG = CruzarCapa(18, 0, CrearShapefile("lineas18", SHP_POLYLINE, 1200, 2400, 1200, 2100, 1250, 2100, 1250, 2400))
