@@ -377,6 +377,8 @@ Public Class FCruzDetectadosSIG
         ' For example, distances of 104 and 98 give a width of 6 and an origin distance of 98.
         cruz.SetAnchuraCruzEnTrazado(Math.Abs(distMinCruz2 - distMinCruz1))
 
+        'actualizamos el estado de la anchura de los cruzamientos
+        ComprobarAnchuraCruzamientos()
     End Select
     Return cruz
   End Function

@@ -85,9 +85,10 @@ Public Class SIGReglasTests
         Assert.Equal(30, cruce.GetAnchuraCruzEnTrazado(), 6)
     End Sub
 
-    ''' <summary>Una carretera cruzada en x = 1200, ensanchado a 200 m: su borde cercano pasa del origen del trazado (x = 1105).</summary>
+    ''' <summary>Una carretera o un lugar señalado cruzado en x = 1200, ensanchado a 200 m: su borde cercano pasa del origen del trazado (x = 1105).</summary>
     <Theory>
     <InlineData(2)>
+    <InlineData(9)>
     Public Sub CruzamientoEnsanchadoMasAllaDelOrigenNoSePuedeAceptar(tipo As Integer)
         Dim sig As FSIG = CruzarCapa(20 + tipo, tipo, CrearShapefile("via" & (20 + tipo), SHP_POLYLINE, 1200, 2400, 1200, 2100))
         Formulario("FCruzDetectadosSIG").Dispose()
