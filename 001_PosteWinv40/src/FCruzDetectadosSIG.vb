@@ -300,8 +300,8 @@ Public Class FCruzDetectadosSIG
     Dim cruz As Object = listaCruzamientos(posCruz)
     Dim distPuntoOrigenCruz1, distPuntoOrigenCruz2 As Double
     Select Case cruz.GetTipoCruzamiento()
-      ' Any type outside these two Case lists, including DENTRO_POBLADO, is returned unchanged, so
-      ' the caller just rewrites its current distance.
+      ' Any type outside these two Case lists is returned unchanged, so the caller just rewrites its
+      ' current distance.
       Case Is = TCruzamientos.BORDILLO, TCruzamientos.CAMINOS, TCruzamientos.CAMINOS_CON_AVISO, _
       TCruzamientos.DESCAMPADO_ESPECIAL_2, TCruzamientos.DESCAMPADO_ESPECIAL_2_CON_AVISO
 
@@ -356,9 +356,9 @@ Public Class FCruzDetectadosSIG
 
         'actualizamos el estado de la anchura de los cruzamientos
         ComprobarAnchuraCruzamientos()
-      ' For marked places only the origin distance and in-trace width change; the border entities
-      ' are not touched.
-      Case Is = TCruzamientos.LUGAR_SEÑALADO
+      ' For marked places and inside-town crossings only the origin distance and in-trace width
+      ' change; the border entities are not touched.
+      Case Is = TCruzamientos.LUGAR_SEÑALADO, TCruzamientos.DENTRO_POBLADO
 
         '01. Creamos una copia del listado original y calculamos las distancias al punto origen
         Dim distMinCruz1 As Double = _

@@ -85,6 +85,26 @@ Public Class SIGReglasTests
         Assert.Equal(30, cruce.GetAnchuraCruzEnTrazado(), 6)
     End Sub
 
+    ''' <summary>Un edificio dado por una línea en x = 1200, que el trazado cruza a 95 m: 10 m de ancho lo llevan de 90 a 100 m.</summary>
+    <Fact>
+    Public Sub AnchuraEditadaDeUnEdificioPasaAlCruzamiento()
+        Dim sig As FSIG = CruzarCapa(27, 7, CrearShapefile("via27", SHP_POLYLINE, 1200, 2400, 1200, 2100))
+        Formulario("FCruzDetectadosSIG").Dispose()
+        Dim detectados As FCruzDetectadosSIG = Formulario("FCruzDetectadosSIG")
+        AlMostrar(detectados, Sub()
+                                  Dim tabla As DataGridView = Campo(detectados, "_DGVCruzamientos")
+                                  tabla.CurrentCell = tabla.Rows(0).Cells(3)
+                                  tabla.BeginEdit(True)
+                                  tabla.EditingControl.Text = "10"
+                                  Llamar(detectados, "CellDGV_KeyUp", tabla, EventArgs.Empty)
+                                  Llamar(detectados, "BAceptar_Click", detectados, EventArgs.Empty)
+                              End Sub)
+        detectados.ShowDialog(Campo(sig, "listaCruzamientos"), Campo(sig, "listaDatosCruzamientosSIG"), sig.GetListaPuntosPlanta())
+        Dim cruce As Object = detectados.GetListaCuzamientos().Single()
+        Assert.Equal(90, cruce.GetDistanciaPuntoOrigen(), 6)
+        Assert.Equal(10, cruce.GetAnchuraCruzEnTrazado(), 6)
+    End Sub
+
     ''' <summary>Una carretera o un lugar señalado cruzado en x = 1200, ensanchado a 200 m: su borde cercano pasa del origen del trazado (x = 1105).</summary>
     <Theory>
     <InlineData(2)>
