@@ -142,17 +142,17 @@ Partial Public Class FEditarApoyo
                                 If apoyoSeleccionadoDR("MONOL/4PATAS") = MConfiguracion.TIPOS_SUJECION(0) Then
                                     ' Monolithic block: volume am²·hm, footprint am². Example am
                                     ' 1.2, hm 2 gives 2.88 and 1.44.
-                                    apoyoSeleccionadoDR("Excavación") = (DRsF(0)("am") ^ 2 * DRsF(0)("hm")) 'v = a^2 * h   
-                                    apoyoSeleccionadoDR("Ocupación") = DRsF(0)("am") ^ 2
+                                    apoyoSeleccionadoDR("Excavación") = (DRsF(index)("am") ^ 2 * DRsF(index)("hm")) 'v = a^2 * h   
+                                    apoyoSeleccionadoDR("Ocupación") = DRsF(index)("am") ^ 2
                                 Else 'Fundacion de 4 patas
                                     ' A null field leaves the local at 0 and writes 0 back into
                                     ' the returned row. The later IsDBNull checks then see 0, so
                                     ' in this branch bF4p, aF4p and the rest are always copied.
-                                    If Not IsDBNull(DRsF(0)("b4p")) Then b4p = DRsF(0)("b4p") Else DRsF(0)("b4p") = 0
-                                    If Not IsDBNull(DRsF(0)("a4p")) Then a4p = DRsF(0)("a4p") Else DRsF(0)("a4p") = 0
-                                    If Not IsDBNull(DRsF(0)("h4p")) Then h4p = DRsF(0)("h4p") Else DRsF(0)("h4p") = 0
-                                    If Not IsDBNull(DRsF(0)("Hp")) Then Hp = DRsF(0)("Hp") Else DRsF(0)("Hp") = 0
-                                    If Not IsDBNull(DRsF(0)("c4p")) Then c4p = DRsF(0)("c4p") Else DRsF(0)("c4p") = 0
+                                    If Not IsDBNull(DRsF(index)("b4p")) Then b4p = DRsF(index)("b4p") Else DRsF(index)("b4p") = 0
+                                    If Not IsDBNull(DRsF(index)("a4p")) Then a4p = DRsF(index)("a4p") Else DRsF(index)("a4p") = 0
+                                    If Not IsDBNull(DRsF(index)("h4p")) Then h4p = DRsF(index)("h4p") Else DRsF(index)("h4p") = 0
+                                    If Not IsDBNull(DRsF(index)("Hp")) Then Hp = DRsF(index)("Hp") Else DRsF(index)("Hp") = 0
+                                    If Not IsDBNull(DRsF(index)("c4p")) Then c4p = DRsF(index)("c4p") Else DRsF(index)("c4p") = 0
                                     Dim tipoFundacion4p As eTipoFundacion4p = eTipoFundacion4p.Normal
                                     If apoyoClonado.GetDatosTemporalesApoyoElegido IsNot Nothing Then
                                         tipoFundacion4p = apoyoClonado.GetDatosTemporalesApoyoElegido().GetTipoFundacion4p()
@@ -175,64 +175,64 @@ Partial Public Class FEditarApoyo
                                     apoyoSeleccionadoDR("Ocupación") = (c4p + a4p) ^ 2
                                 End If
 
-                                If Not IsDBNull(DRsF(0)("k")) Then
-                                    apoyoSeleccionadoDR("k") = DRsF(0)("k")
+                                If Not IsDBNull(DRsF(index)("k")) Then
+                                    apoyoSeleccionadoDR("k") = DRsF(index)("k")
                                 Else
-                                    DRsF(0)("k") = 0
+                                    DRsF(index)("k") = 0
                                 End If
 
-                                If Not IsDBNull(DRsF(0)("hm")) Then
-                                    apoyoSeleccionadoDR("hFm") = DRsF(0)("hm")
+                                If Not IsDBNull(DRsF(index)("hm")) Then
+                                    apoyoSeleccionadoDR("hFm") = DRsF(index)("hm")
                                 Else
-                                    DRsF(0)("hm") = 0
+                                    DRsF(index)("hm") = 0
                                 End If
 
-                                If Not IsDBNull(DRsF(0)("am")) Then
-                                    apoyoSeleccionadoDR("aFm") = CDbl(DRsF(0)("am"))
+                                If Not IsDBNull(DRsF(index)("am")) Then
+                                    apoyoSeleccionadoDR("aFm") = CDbl(DRsF(index)("am"))
                                 Else
-                                    DRsF(0)("am") = 0
+                                    DRsF(index)("am") = 0
                                 End If
 
-                                If Not IsDBNull(DRsF(0)("Sigma ADM")) Then
-                                    apoyoSeleccionadoDR("SigmaF4p") = DRsF(0)("Sigma ADM")
+                                If Not IsDBNull(DRsF(index)("Sigma ADM")) Then
+                                    apoyoSeleccionadoDR("SigmaF4p") = DRsF(index)("Sigma ADM")
                                 Else
-                                    DRsF(0)("Sigma ADM") = 0
+                                    DRsF(index)("Sigma ADM") = 0
                                 End If
 
-                                If Not IsDBNull(DRsF(0)("Alfa")) Then
-                                    apoyoSeleccionadoDR("AlfaF4p") = DRsF(0)("Alfa")
+                                If Not IsDBNull(DRsF(index)("Alfa")) Then
+                                    apoyoSeleccionadoDR("AlfaF4p") = DRsF(index)("Alfa")
                                 Else
-                                    DRsF(0)("Alfa") = 0
+                                    DRsF(index)("Alfa") = 0
                                 End If
 
-                                If Not IsDBNull(DRsF(0)("Hp")) Then
-                                    apoyoSeleccionadoDR("HF4p") = DRsF(0)("Hp")
+                                If Not IsDBNull(DRsF(index)("Hp")) Then
+                                    apoyoSeleccionadoDR("HF4p") = DRsF(index)("Hp")
                                 Else
-                                    DRsF(0)("Hp") = 0
+                                    DRsF(index)("Hp") = 0
                                 End If
 
-                                If Not IsDBNull(DRsF(0)("h4p")) Then
-                                    apoyoSeleccionadoDR("hmF4p") = DRsF(0)("h4p")
+                                If Not IsDBNull(DRsF(index)("h4p")) Then
+                                    apoyoSeleccionadoDR("hmF4p") = DRsF(index)("h4p")
                                 Else
-                                    DRsF(0)("h4p") = 0
+                                    DRsF(index)("h4p") = 0
                                 End If
 
-                                If Not IsDBNull(DRsF(0)("a4p")) Then
-                                    apoyoSeleccionadoDR("aF4p") = DRsF(0)("a4p")
+                                If Not IsDBNull(DRsF(index)("a4p")) Then
+                                    apoyoSeleccionadoDR("aF4p") = DRsF(index)("a4p")
                                 Else
-                                    DRsF(0)("a4p") = 0
+                                    DRsF(index)("a4p") = 0
                                 End If
 
-                                If Not IsDBNull(DRsF(0)("b4p")) Then
-                                    apoyoSeleccionadoDR("bF4p") = DRsF(0)("b4p")
+                                If Not IsDBNull(DRsF(index)("b4p")) Then
+                                    apoyoSeleccionadoDR("bF4p") = DRsF(index)("b4p")
                                 Else
-                                    DRsF(0)("b4p") = 0
+                                    DRsF(index)("b4p") = 0
                                 End If
 
-                                If Not IsDBNull(DRsF(0)("c4p")) Then
-                                    apoyoSeleccionadoDR("cF4p") = DRsF(0)("c4p")
+                                If Not IsDBNull(DRsF(index)("c4p")) Then
+                                    apoyoSeleccionadoDR("cF4p") = DRsF(index)("c4p")
                                 Else
-                                    DRsF(0)("c4p") = 0
+                                    DRsF(index)("c4p") = 0
                                 End If
                             End If
                         End If

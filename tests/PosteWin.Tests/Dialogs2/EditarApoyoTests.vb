@@ -68,6 +68,33 @@ Namespace Dialogs2
             Assert.Equal(14.0, general.GetListadoApoyos(1).GetAltura)
         End Sub
 
+        <Fact>
+        Public Sub OtraAlturaDelApoyoElegidoGuardaLaCimentacionDeEsaAltura()
+            Dim general As CGeneral = CrearLineaTresApoyos()
+            general.SetConfiguracionGeneral(New CConfiguracionGeneral())
+            ElegirApoyoDelCatalogo(general)
+            Dim editor As Form = Ventana("FEditarApoyo")
+            AlMostrar(editor, Sub()
+                                  CType(Ctl(editor, "CBAlturaApoyoElegido"), ComboBox).SelectedIndex = 1
+                                  Pulsar(editor, "BAceptar")
+                              End Sub)
+            Assert.Equal(DialogResult.OK, CType(Ejecutar(editor, "ShowDialog", 1), DialogResult))
+            Ejecutar(Ventana("FPlanos"), "ActualizarApoyosTrasEditarlos", Ejecutar(editor, "GetListadoApoyosModificados"))
+            ' La fila del catálogo FC del C-2000 de 14 m con k = 6: am 1,04 y hm 2,08.
+            Dim apoyo As CApoyo = general.GetListadoApoyos(1)
+            Dim elegido As DataRow = apoyo.GetDataTableApoyosSeleccionados.Rows(apoyo.GetIndexApoyoSeleccionado)
+            Assert.Equal({14.0, 1.04, 2.08}, {CDbl(elegido("Altura Total")), CDbl(elegido("aFm")), CDbl(elegido("hFm"))})
+        End Sub
+
+        ''' <summary>Al apoyo del medio, de 8 m de altura útil, le elige el catálogo entregado el C-2000 de 12 m.</summary>
+        Private Shared Sub ElegirApoyoDelCatalogo(general As CGeneral)
+            PrepararConfiguracion()
+            GetType(CGeneral).Assembly.GetType("PosteWin_v4._0.MConfiguracion").GetField("CONEXION_SGBD_APOYOS").SetValue(Nothing, "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & CStr(Ejecutar("MRestaurarGuardarConfiguraciones", "GetDirectorioConfiguracion")) & "DBMS_Apoyos_Evravel.mdb;")
+            Assert.True(CBool(Ejecutar("MSGBDElegirApoyos", "CargarSGBDEnMemoria")))
+            general.GetListadoApoyos(1).SetAltura(8, False)
+            Assert.Contains("C-2000-12-TR15", general.ElegirApoyo(general.GetListadoApoyos(1), 0, 0, {"C"}, "", False))
+        End Sub
+
     End Class
 
 End Namespace
