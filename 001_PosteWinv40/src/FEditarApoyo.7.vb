@@ -33,7 +33,7 @@ Partial Public Class FEditarApoyo
                         ' Culture formatting may give a decimal comma, so it is turned into a dot
                         ' for the filter. The query must return at least one row; row 0 is the
                         ' lowest qualifying Altura Suelo_Cruceta.
-                        Dim drsSeleccion() = MSGBDElegirApoyos.EjecutarConsultaEnMemoria("Tabla Seleccion", "Familia='" & apoyoSeleccionadoDR("Familia") & "' AND  Denominación='" & apoyoSeleccionadoDR("Denominación") & "' AND `Den armado`='" & apoyoSeleccionadoDR("Den armado") & "' AND `Altura Suelo_Cruceta`>=" & alturaUtilInicialApoyoElegido.ToString.Replace(",", "."), "Altura Suelo_Cruceta ASC")
+                        Dim drsSeleccion() = MSGBDElegirApoyos.EjecutarConsultaEnMemoria("Tabla Seleccion", "Familia='" & apoyoSeleccionadoDR("Familia") & "' AND  Denominación='" & apoyoSeleccionadoDR("Denominación") & "' AND " & If(IsDBNull(apoyoSeleccionadoDR("Den armado")), "`Den armado` IS NULL", "`Den armado`='" & apoyoSeleccionadoDR("Den armado") & "'") & " AND `Altura Suelo_Cruceta`>=" & alturaUtilInicialApoyoElegido.ToString.Replace(",", "."), "Altura Suelo_Cruceta ASC")
                         apoyoSeleccionadoDR("Archivo") = drsSeleccion(0)("Archivo")
                     End If
 

@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports System.Windows.Forms
 Imports PosteWin_v4._0.MClases_Genericas
 Imports Xunit
@@ -86,13 +87,48 @@ Namespace Dialogs2
             Assert.Equal({14.0, 1.04, 2.08}, {CDbl(elegido("Altura Total")), CDbl(elegido("aFm")), CDbl(elegido("hFm"))})
         End Sub
 
-        ''' <summary>Al apoyo del medio, de 8 m de altura útil, le elige el catálogo entregado el C-2000 de 12 m.</summary>
-        Private Shared Sub ElegirApoyoDelCatalogo(general As CGeneral)
+        <Fact>
+        Public Sub OtraAlturaDeUnApoyoElegidoSinNombreDeArmadoSeGuarda()
+            Dim general As CGeneral = CrearLineaTresApoyos()
+            general.SetConfiguracionGeneral(New CConfiguracionGeneral())
+            Try
+                ElegirApoyoDelCatalogo(general, sinNombreDeArmado:=True)
+                Dim editor As Form = Ventana("FEditarApoyo")
+                Dim fallo As Exception = Nothing
+                AlMostrar(editor, Sub()
+                                      Try
+                                          CType(Ctl(editor, "CBAlturaApoyoElegido"), ComboBox).SelectedIndex = 1
+                                      Catch ex As Exception
+                                          fallo = ex
+                                      End Try
+                                      Pulsar(editor, "BAceptar")
+                                  End Sub)
+                Assert.Equal(DialogResult.OK, CType(Ejecutar(editor, "ShowDialog", 1), DialogResult))
+                Assert.Null(fallo)
+                Ejecutar(Ventana("FPlanos"), "ActualizarApoyosTrasEditarlos", Ejecutar(editor, "GetListadoApoyosModificados"))
+                Dim apoyo As CApoyo = general.GetListadoApoyos(1)
+                Assert.Equal(14.0, CDbl(apoyo.GetDataTableApoyosSeleccionados.Rows(apoyo.GetIndexApoyoSeleccionado)("Altura Total")))
+            Finally
+                ' El catálogo se vuelve a cargar entero la próxima vez.
+                GetType(CGeneral).Assembly.GetType("PosteWin_v4._0.MSGBDElegirApoyos").GetField("ds_sgbd", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Nothing)
+            End Try
+        End Sub
+
+        ''' <summary>
+        ''' Al apoyo del medio, de 8 m de altura útil, le elige el catálogo entregado el C-2000 de 12 m; sinNombreDeArmado
+        ''' quita antes a las filas del catálogo cargado en memoria su nombre de armado.
+        ''' </summary>
+        Private Shared Sub ElegirApoyoDelCatalogo(general As CGeneral, Optional sinNombreDeArmado As Boolean = False)
             PrepararConfiguracion()
             GetType(CGeneral).Assembly.GetType("PosteWin_v4._0.MConfiguracion").GetField("CONEXION_SGBD_APOYOS").SetValue(Nothing, "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & CStr(Ejecutar("MRestaurarGuardarConfiguraciones", "GetDirectorioConfiguracion")) & "DBMS_Apoyos_Evravel.mdb;")
             Assert.True(CBool(Ejecutar("MSGBDElegirApoyos", "CargarSGBDEnMemoria")))
+            If sinNombreDeArmado Then
+                Dim filas As DataRow() = CType(Ejecutar("MSGBDElegirApoyos", "EjecutarConsultaEnMemoria", "TABLA SELECCION", "", ""), DataRow())
+                Array.ForEach(filas, Sub(f) f("Den armado") = DBNull.Value)
+                filas(0).Table.AcceptChanges()
+            End If
             general.GetListadoApoyos(1).SetAltura(8, False)
-            Assert.Contains("C-2000-12-TR15", general.ElegirApoyo(general.GetListadoApoyos(1), 0, 0, {"C"}, "", False))
+            Assert.Contains("C-2000-12", general.ElegirApoyo(general.GetListadoApoyos(1), 0, 0, {"C"}, "", False))
         End Sub
 
     End Class
