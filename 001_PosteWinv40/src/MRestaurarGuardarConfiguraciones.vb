@@ -462,6 +462,7 @@ Module MRestaurarGuardarConfiguraciones
             Dim rutaNombreProyecto As String = directorioProyecto + IO.Path.DirectorySeparatorChar + IO.Path.GetFileName(directorioProyecto) + "." + If(MConfiguracionEjecutable.General.EsModoNL, "pnl", "plp")
             _FileStream = New IO.FileStream(rutaNombreProyecto, IO.FileMode.Open)
             Dim _BinaryFormatter As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+            _BinaryFormatter.Binder = New CBinderFicherosDelPrograma()
             Dim objeto As Object
             _FileStream.Position = 0
             objeto = _BinaryFormatter.Deserialize(_FileStream)
@@ -725,5 +726,43 @@ Module MRestaurarGuardarConfiguraciones
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' Para los ficheros que elige el usuario (proyectos, parámetros de cálculo, cabezas de apoyo): sólo deja leer
+    ''' los tipos que guarda el programa, es decir sus propias clases y enumeraciones, List(Of ...) y Hashtable;
+    ''' cualquier otro tipo da SerializationException antes de crearse.
+    ''' </summary>
+    Private Class CBinderFicherosDelPrograma
+        Inherits Runtime.Serialization.SerializationBinder
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            Dim tipo As Type = Type.GetType(typeName + ", " + assemblyName, AddressOf EnsambladoPermitido, Nothing, False)
+            If tipo Is Nothing OrElse Not TipoPermitido(tipo) Then
+                Throw New Runtime.Serialization.SerializationException("Tipo no admitido en el fichero: " + typeName)
+            End If
+            Return tipo
+        End Function
+
+        Private Shared Function EnsambladoPermitido(ByVal nombre As Reflection.AssemblyName) As Reflection.Assembly
+            For Each ensamblado As Reflection.Assembly In {GetType(CGeneral).Assembly, GetType(Object).Assembly}
+                If nombre.Name = ensamblado.GetName().Name Then Return ensamblado
+            Next
+            Return Nothing
+        End Function
+
+        Private Shared Function TipoPermitido(ByVal tipo As Type) As Boolean
+            If tipo.IsArray Then Return TipoPermitido(tipo.GetElementType())
+            If tipo.IsGenericType Then Return tipo.GetGenericTypeDefinition() Is GetType(List(Of)) AndAlso tipo.GetGenericArguments().All(AddressOf TipoPermitido)
+            If tipo.Assembly Is GetType(CGeneral).Assembly Then
+                'Las clases del programa que derivan de tipos del framework (DataSet, delegados) no se guardan en estos ficheros.
+                Dim base As Type = tipo
+                Do While base.Assembly Is GetType(CGeneral).Assembly
+                    base = base.BaseType
+                Loop
+                Return base Is GetType(Object) OrElse base Is GetType(System.Enum)
+            End If
+            Return tipo.IsPrimitive OrElse tipo Is GetType(String) OrElse tipo Is GetType(Hashtable)
+        End Function
+    End Class
 
 End Module
