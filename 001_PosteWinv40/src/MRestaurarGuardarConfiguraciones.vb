@@ -166,6 +166,7 @@ Module MRestaurarGuardarConfiguraciones
         listaCoordenadas.Clear()
         Dim aFileStream As IO.FileStream = New IO.FileStream(nombreArchivo, IO.FileMode.Open)
         Dim aBinaryFormatter As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+        aBinaryFormatter.Binder = New CBinderFicherosDelPrograma()
         Try
             listaCoordenadas = CType(aBinaryFormatter.Deserialize(aFileStream), List(Of CCoordenadasCabezaApoyo))
         Finally
@@ -595,6 +596,7 @@ Module MRestaurarGuardarConfiguraciones
                 Try
                     stream = OpenFileDialogImportar.OpenFile()
                     Dim _BinaryFormatter As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+                    _BinaryFormatter.Binder = New CBinderFicherosDelPrograma()
                     Dim resultadoSN As Boolean = True
                     Dim mismosTiposYFunciones As Boolean = True
 
