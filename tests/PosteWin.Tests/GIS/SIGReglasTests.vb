@@ -66,20 +66,29 @@ Public Class SIGReglasTests
         Assert.Equal(5, CType(cruce.GetEntidadBorder1(), CPolilinea).GetListaPuntos().Count)
     End Sub
 
-    <Fact>
-    Public Sub AnchuraEditadaDeUnaCarreteraDibujadaHaciaElOrigenEsPositiva()
-        Dim sig As FSIG = CruzarCapa(16, 2, CrearShapefile("via16", SHP_POLYLINE, 1200, 2400, 1200, 2100))
+    ''' <summary>Abre los cruzamientos detectados en el SIG, escribe la anchura dada en la primera fila y hace lo dado con el cuadro abierto.</summary>
+    Private Function EditarAnchura(sig As FSIG, anchura As String, despues As Action(Of FCruzDetectadosSIG)) As FCruzDetectadosSIG
         Formulario("FCruzDetectadosSIG").Dispose()
         Dim detectados As FCruzDetectadosSIG = Formulario("FCruzDetectadosSIG")
         AlMostrar(detectados, Sub()
                                   Dim tabla As DataGridView = Campo(detectados, "_DGVCruzamientos")
                                   tabla.CurrentCell = tabla.Rows(0).Cells(3)
                                   tabla.BeginEdit(True)
-                                  tabla.EditingControl.Text = "30"
+                                  tabla.EditingControl.Text = anchura
                                   Llamar(detectados, "CellDGV_KeyUp", tabla, EventArgs.Empty)
-                                  Llamar(detectados, "BAceptar_Click", detectados, EventArgs.Empty)
+                                  despues(detectados)
                               End Sub)
         detectados.ShowDialog(Campo(sig, "listaCruzamientos"), Campo(sig, "listaDatosCruzamientosSIG"), sig.GetListaPuntosPlanta())
+        Return detectados
+    End Function
+
+    Private Sub Aceptar(detectados As FCruzDetectadosSIG)
+        Llamar(detectados, "BAceptar_Click", detectados, EventArgs.Empty)
+    End Sub
+
+    <Fact>
+    Public Sub AnchuraEditadaDeUnaCarreteraDibujadaHaciaElOrigenEsPositiva()
+        Dim detectados As FCruzDetectadosSIG = EditarAnchura(CruzarCapa(16, 2, CrearShapefile("via16", SHP_POLYLINE, 1200, 2400, 1200, 2100)), "30", AddressOf Aceptar)
         Dim cruce As Object = detectados.GetListaCuzamientos().Single()
         Assert.Equal(80, cruce.GetDistanciaPuntoOrigen(), 6)
         Assert.Equal(30, cruce.GetAnchuraCruzEnTrazado(), 6)
@@ -88,18 +97,7 @@ Public Class SIGReglasTests
     ''' <summary>Un edificio dado por una línea en x = 1200, que el trazado cruza a 95 m: 10 m de ancho lo llevan de 90 a 100 m.</summary>
     <Fact>
     Public Sub AnchuraEditadaDeUnEdificioPasaAlCruzamiento()
-        Dim sig As FSIG = CruzarCapa(27, 7, CrearShapefile("via27", SHP_POLYLINE, 1200, 2400, 1200, 2100))
-        Formulario("FCruzDetectadosSIG").Dispose()
-        Dim detectados As FCruzDetectadosSIG = Formulario("FCruzDetectadosSIG")
-        AlMostrar(detectados, Sub()
-                                  Dim tabla As DataGridView = Campo(detectados, "_DGVCruzamientos")
-                                  tabla.CurrentCell = tabla.Rows(0).Cells(3)
-                                  tabla.BeginEdit(True)
-                                  tabla.EditingControl.Text = "10"
-                                  Llamar(detectados, "CellDGV_KeyUp", tabla, EventArgs.Empty)
-                                  Llamar(detectados, "BAceptar_Click", detectados, EventArgs.Empty)
-                              End Sub)
-        detectados.ShowDialog(Campo(sig, "listaCruzamientos"), Campo(sig, "listaDatosCruzamientosSIG"), sig.GetListaPuntosPlanta())
+        Dim detectados As FCruzDetectadosSIG = EditarAnchura(CruzarCapa(27, 7, CrearShapefile("via27", SHP_POLYLINE, 1200, 2400, 1200, 2100)), "10", AddressOf Aceptar)
         Dim cruce As Object = detectados.GetListaCuzamientos().Single()
         Assert.Equal(90, cruce.GetDistanciaPuntoOrigen(), 6)
         Assert.Equal(10, cruce.GetAnchuraCruzEnTrazado(), 6)
@@ -110,20 +108,12 @@ Public Class SIGReglasTests
     <InlineData(2)>
     <InlineData(9)>
     Public Sub CruzamientoEnsanchadoMasAllaDelOrigenNoSePuedeAceptar(tipo As Integer)
-        Dim sig As FSIG = CruzarCapa(20 + tipo, tipo, CrearShapefile("via" & (20 + tipo), SHP_POLYLINE, 1200, 2400, 1200, 2100))
-        Formulario("FCruzDetectadosSIG").Dispose()
-        Dim detectados As FCruzDetectadosSIG = Formulario("FCruzDetectadosSIG")
         Dim aceptarHabilitado As Boolean = True
-        AlMostrar(detectados, Sub()
-                                  Dim tabla As DataGridView = Campo(detectados, "_DGVCruzamientos")
-                                  tabla.CurrentCell = tabla.Rows(0).Cells(3)
-                                  tabla.BeginEdit(True)
-                                  tabla.EditingControl.Text = "200"
-                                  Llamar(detectados, "CellDGV_KeyUp", tabla, EventArgs.Empty)
-                                  aceptarHabilitado = CType(Campo(detectados, "_BAceptar"), Button).Enabled
-                                  detectados.Close()
-                              End Sub)
-        detectados.ShowDialog(Campo(sig, "listaCruzamientos"), Campo(sig, "listaDatosCruzamientosSIG"), sig.GetListaPuntosPlanta())
+        EditarAnchura(CruzarCapa(20 + tipo, tipo, CrearShapefile("via" & (20 + tipo), SHP_POLYLINE, 1200, 2400, 1200, 2100)), "200",
+                      Sub(detectados)
+                          aceptarHabilitado = CType(Campo(detectados, "_BAceptar"), Button).Enabled
+                          detectados.Close()
+                      End Sub)
         Assert.False(aceptarHabilitado)
     End Sub
 
