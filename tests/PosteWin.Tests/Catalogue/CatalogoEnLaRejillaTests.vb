@@ -49,15 +49,21 @@ Partial Public Class CatalogoTests
         Assert.Equal({"LA-110", "LA-180", "LA-56"}, New DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter().GetData().Select(Function(f) f.Nombre).OrderBy(Function(n) n).ToArray())
     End Sub
 
-    <Fact>
-    Public Sub PropiedadesDeUnConductorDelCatalogoSeVenDesdeLosCablesDeLaLinea()
+    ''' <summary>La selección de conductores con el catálogo leído y el conductor de aluminio dado elegido entre los disponibles.</summary>
+    Private Shared Function SeleccionConDisponible(nombre As String) As FSeleccionarConductores
         Dim cuadro As New FSeleccionarConductores()
         Dim catalogo As DBMS_Evravel_DataSet = Campo(cuadro, "DBMS_Evravel_DataSet")
         CType(Campo(cuadro, "ConductoresTableAdapter"), DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter).ObtenerTodasLasTuplasConductores(catalogo.Conductores)
         CType(Campo(cuadro, "CBTipoConductores"), ComboBox).SelectedItem = "Aluminio"
         Llamar(cuadro, "ActualizarConductoresDisponibles")
         Dim disponibles As DataGridView = Campo(cuadro, "DGVConductoresDisponibles")
-        disponibles.CurrentCell = disponibles.Rows.Cast(Of DataGridViewRow)().First(Function(f) CStr(f.Cells(0).Value) = "LA-180").Cells(0)
+        disponibles.CurrentCell = disponibles.Rows.Cast(Of DataGridViewRow)().First(Function(f) CStr(f.Cells(0).Value) = nombre).Cells(0)
+        Return cuadro
+    End Function
+
+    <Fact>
+    Public Sub PropiedadesDeUnConductorDelCatalogoSeVenDesdeLosCablesDeLaLinea()
+        Dim cuadro As FSeleccionarConductores = SeleccionConDisponible("LA-180")
         Dim vistos As New List(Of String)
         PulsarAlAbrir("BContinuar", Sub(propiedades) vistos.AddRange({"TBNombre", "TBCargaRotura"}.Select(Function(n) propiedades.Controls.Find(n, True)(0).Text)))
         Llamar(cuadro, "BEditCondDisponible_Click", cuadro, EventArgs.Empty)
@@ -71,13 +77,8 @@ Partial Public Class CatalogoTests
             .GetListaCondTenseZonaC()(0) = New MClases_Genericas.CCondicionLimTense()
             .GetListaCondTenseZonaU()(0) = New MClases_Genericas.CCondicionLimTense()
         End With
-        Dim cuadro As New FSeleccionarConductores()
+        Dim cuadro As FSeleccionarConductores = SeleccionConDisponible("LA-110")
         Dim catalogo As DBMS_Evravel_DataSet = Campo(cuadro, "DBMS_Evravel_DataSet")
-        CType(Campo(cuadro, "ConductoresTableAdapter"), DBMS_Evravel_DataSetTableAdapters.ConductoresTableAdapter).ObtenerTodasLasTuplasConductores(catalogo.Conductores)
-        CType(Campo(cuadro, "CBTipoConductores"), ComboBox).SelectedItem = "Aluminio"
-        Llamar(cuadro, "ActualizarConductoresDisponibles")
-        Dim disponibles As DataGridView = Campo(cuadro, "DGVConductoresDisponibles")
-        disponibles.CurrentCell = disponibles.Rows.Cast(Of DataGridViewRow)().First(Function(f) CStr(f.Cells(0).Value) = "LA-110").Cells(0)
         Dim vistos As New List(Of String)
         PulsarAlAbrir("BCancelar", Sub(propiedades) vistos.AddRange({"TBZonaCCond1", "TBZonaUcond1"}.Select(Function(n) propiedades.Controls.Find(n, True)(0).Text)))
         Llamar(cuadro, "BAnadirCond_Click", cuadro, EventArgs.Empty)
